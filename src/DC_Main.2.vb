@@ -1,0 +1,199 @@
+Partial Public Class DC_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents _markMasterFolderItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _markMasterFolderSubsItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _unmarkAllByTypeItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _unmarkAllFolderItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _unmarkAllFolderTreeItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _unmarkMasterFolderItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _unmarkMasterFolderSubsItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _openFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents _saveFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents _label2 As System.Windows.Forms.Label
+    Friend WithEvents _versionLabel As System.Windows.Forms.Label
+    Friend WithEvents _startScanButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents _markAllSelectedItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _unmarkAllSelectedItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _followReparseItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _contextMenuSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _enterManuallyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _contextMenuSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _contextMenuSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mExportMarked As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _viewGroupsButton As System.Windows.Forms.Button
+    Friend WithEvents _viewImageTagsButton As System.Windows.Forms.Button
+    Friend WithEvents _moreOptionsButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents _contextMenuSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _contextMenuSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _readImageTagsItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _jumpNextMarkedItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _jumpPrevMarkedItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _contextMenuSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _refreshFolderTreeButton As System.Windows.Forms.Button
+    Friend WithEvents _enterManualButton As System.Windows.Forms.Button
+    Friend WithEvents _progressBar As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents _allGroupsSelectButton As System.Windows.Forms.Button
+    Friend WithEvents _label1 As System.Windows.Forms.Label
+
+    Private Sub HandleFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+
+            ' Upgrade copies user settings kept by an earlier version; clearing the flag
+            ' afterwards stops it from running on every start.
+            If My.Settings.ShouldUpgrade Then       'Upgrades the User settings (to keep changes between version)
+                My.Settings.Upgrade()
+                My.Settings.ShouldUpgrade = False
+            End If
+
+            AppState.LoadLanguageFiles()
+            ' With no language file chosen, the config dialog is shown modally so the user can
+            ' pick one before the settings are applied.
+            If AppState.LanguageFilePath = "" Then       'if its empty, then show the config form to choose language, etc
+                Config_Main.ShowDialog()
+            Else
+                AppState.LoadLanguage(AppState.LanguageFilePath)
+            End If
+
+            AppState.LoadSettingsToForm()
+
+            ' If this fails, the show-hidden option is unchecked and disabled so it cannot be
+            ' turned on.
+            If Not AppState.TryInitialize() Then
+                ShowHiddenMenuItem.Checked = False
+                ShowHiddenMenuItem.Enabled = False
+            End If
+
+            AppState.InitializePaths()
+
+            ' Texts are applied only after the language and settings have been loaded above.
+            Apply_Lang()                            'thios applies the current Language file
+
+            ' Default file types are built only when none were loaded.
+            If AppState.FileTypeNames Is Nothing Then
+                AppState.InitializeFileTypes()
+            End If
+
+            Me.Text = My.Application.Info.Title & " , V:" & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor
+            _progressBar.Visible = False
+            _versionLabel.Text = "Ver: " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision
+
+            SetMenuOpts()                           'Sets our menu states etc
+            MoreOptsSet()
+            ResetButtons()                          'resets the buttons to start value, enabled etc
+            InitListColumns()
+            UpdateFuzzyChk()                        'Sets our fuzzy checkbox state
+            UpdateFilterEnabledState()
+
+            'Now To set some of the buttons, and menu item images, to the same as other Icons
+            HelpMenuItem.Image = ExitMenuItem.Image
+            RemoveToolButton.Image = RemoveBtn.Image
+            SortMenuItem.Image = SecondToolButton.Image
+            _markAllSelectedItem.Image = FilterMenuItem.Image
+            _unmarkAllSelectedItem.Image = WebsiteMenuItem.Image
+            _unmarkAllByTypeItem.Image = UpdateMenuItem.Image
+            _unmarkAllFolderItem.Image = RecentFoldersMenuItem.Image
+            _unmarkAllFolderTreeItem.Image = OptionsMenuItem.Image
+            _unmarkMasterFolderItem.Image = _markMasterFolderItem.Image
+            _unmarkMasterFolderSubsItem.Image = _markMasterFolderSubsItem.Image
+            LanguageMenuItem.Image = WebsiteMenuItem.Image
+            mPreview.Image = FourthToolButton.Image
+            mImport.Image = mExport.Image
+            mExportMarked.Image = mExport.Image
+            mAbout.Image = FirstToolButton.Image
+            ShowLogMenuItem.Image = _moreOptionsButton.Image
+            _refreshFolderTreeButton.Image = ExitMenuItem.Image
+            _enterManuallyMenuItem.Image = _enterManualButton.Image
+            SMtext.Text = String.Empty
+            StatusCountLabel.Text = String.Empty
+
+        Catch ex As Exception       'Did an error occur
+            ' Setting IsInitialized before closing skips both the exit confirmation and the
+            ' settings save, so a failed start does not store half-loaded values.
+            MsgBox("An error occured in the applications starting..." & ex.Message, MsgBoxStyle.Exclamation)
+            AppState.IsInitialized = True
+            Me.Close()
+        End Try
+
+    End Sub
+
+    Private Sub HandleStartup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' This runs on Shown, after Load, so a language file that gave no text at index 1 closes
+        ' the window the same way as a startup error.
+        If AppState.Translations(1) = "" Then
+            AppState.IsInitialized = True
+            Me.Close()
+        End If
+
+        If My.Settings.ShowSplash = True Then
+            Splash_Main.ShowDialog(Me)      'Shows a splash , after our form loads, and is visible
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The menu check marks follow the AppState flags; this sets the menu from them and never
+    ''' writes back, so call it again after the flags change.
+    ''' </summary>
+    Public Sub SetMenuOpts()
+
+        mWinSys.Checked = AppState.ProtectWindows
+        mProgfiles.Checked = AppState.ProtectProgramFiles
+        mExeDll.Checked = AppState.ProtectSystemDlls
+        mIgZero.Checked = AppState.IgnoreZeroSize
+        mIgHardLink.Checked = AppState.IgnoreHardLinks
+        mSysScan.Checked = AppState.IgnoreSystemFiles
+        _followReparseItem.Checked = AppState.IgnoreReparsePoints
+        AboutMenuItem.Checked = AppState.RemoveOrphans
+
+    End Sub
+
+    Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+
+        ' Confirmation is asked only when the user setting asks for it and IsInitialized is False;
+        ' the error paths set it True so the form closes without asking.
+        If My.Settings.ConfirmExit And Not AppState.IsInitialized Then 'does user want confirmation, has it closed normally
+            If MsgBox(AppState.GetTranslation(80, String.Empty, String.Empty, String.Empty), MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.No Then 'does user want to close
+                e.Cancel = True
+            End If
+        End If
+    End Sub
+
+    Private Sub HandleFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' Settings are saved only on a normal close; after a startup error or missing translations
+        ' IsInitialized is True and nothing is written back.
+        If Not AppState.IsInitialized Then     'Did it close normally
+            AppState.SaveSettingsFromForm()
+        End If
+    End Sub
+
+
+    Private Sub HandleResize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+        ResizeControls()
+    End Sub
+
+    Private Sub HandleHelpClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim helpFile As String = ""
+        AppState.OpenFile(helpFile)
+    End Sub
+
+    ''' <summary>
+    ''' Sizes are fixed offsets from the window. For a 1000 x 700 window, the tabs are 970 x 570,
+    ''' the file list 930 x 490, the folder box 520 wide and 290 high, and the path list 460 x 240.
+    ''' </summary>
+    Private Sub ResizeControls()
+        MainTabs.Width = Me.Width - 30
+        MainTabs.Height = Me.Height - 130
+        FileListView.Width = MainTabs.Width - 40
+        FileListView.Height = MainTabs.Height - 80
+        FolderGroupBox.Width = Me.Width - 480
+        PathListView.Width = FolderGroupBox.Width - 60
+        ' The filter box height must be set before the folder box, path list and tree copy or
+        ' subtract from it.
+        FilterGroupBox.Height = Me.Height - 410
+        FolderGroupBox.Height = FilterGroupBox.Height
+        PathListView.Height = FolderGroupBox.Height - 50
+        FolderTree.Height = FilterGroupBox.Height - 50
+    End Sub
+
+
+End Class
