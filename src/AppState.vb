@@ -262,21 +262,21 @@ Module AppState
 
     Public Sub LoadSettingsToForm()
         Try
-            My.Forms.MainForm.mScanSubChk.Checked = My.Settings.ScanSub
+            My.Forms.DC_Main.mScanSubChk.Checked = My.Settings.ScanSub
 
             IgnoreZeroSize = My.Settings.IgnoreZero
             ProtectWindows = My.Settings.ProtectWin
             ProtectSystemDlls = My.Settings.ProtectDLL
             ProtectProgramFiles = My.Settings.ProtectPF
             IgnoreHardLinks = My.Settings.IgnoreHardLinks
-            My.Forms.MainForm.System_HardLinks.Checked = My.Settings.CountHardLinks
+            My.Forms.DC_Main.ShowSizesMenuItem.Checked = My.Settings.CountHardLinks
             IgnoreSystemFiles = My.Settings.IgnoreSys
             IgnoreReparsePoints = My.Settings.IgnoreReparse
             HashType = My.Settings.HashType
             RemoveEmptyFolders = My.Settings.RemoveEmptyFolders
             DeleteToRecycleBin = My.Settings.DelRecycle
             RemoveOrphans = My.Settings.RemoveOrphans
-            My.Forms.MainForm.System_ReadImage.Checked = My.Settings.ReadImageTags
+            My.Forms.DC_Main.ReadImageTagsItem.Checked = My.Settings.ReadImageTags
             RetainFileSystem = My.Settings.RetainFS
 
             MoveFolderPath = My.Settings.MoveFolder
@@ -284,14 +284,14 @@ Module AppState
             CheckedListFont = My.Settings.ListFontChecked
             ' FuzzyMatching 0 keeps only the file filter, 1 adds the name filter, and any other
             ' value selects similar names with the file filter turned off.
-            My.Forms.MainForm.Filter_File.Checked = True
+            My.Forms.DC_Main.RescanMenuItem.Checked = True
             If My.Settings.FuzzyMatching = 0 Then
             ElseIf My.Settings.FuzzyMatching = 1 Then
-                My.Forms.MainForm.Filter_Name.Checked = True
+                My.Forms.DC_Main.ReportMenuItem.Checked = True
             Else
-                My.Forms.MainForm.Filter_Name.Checked = True
-                My.Forms.MainForm.SimilarNames.Checked = True
-                My.Forms.MainForm.Filter_File.Checked = False
+                My.Forms.DC_Main.ReportMenuItem.Checked = True
+                My.Forms.DC_Main.ReportSaveMenuItem.Checked = True
+                My.Forms.DC_Main.RescanMenuItem.Checked = False
             End If
             PrimaryListColor = My.Settings.ListColour1
             SecondaryListColor = My.Settings.ListColour2
@@ -309,7 +309,7 @@ Module AppState
                     If My.Settings.PathFlags(i) = "True" Then
                         isStandard = True
                     End If
-                    My.Forms.MainForm.AddPathLine(anEntry, isStandard)
+                    My.Forms.DC_Main.AddPathLine(anEntry, isStandard)
                 Next
             End If
 
@@ -318,20 +318,20 @@ Module AppState
                 Dim anEntryEnumerator As System.Collections.Specialized.StringEnumerator = My.Settings.FilterList.GetEnumerator
                 While anEntryEnumerator.MoveNext
                     anEntry = anEntryEnumerator.Current
-                    My.Forms.MainForm.FileFilter.Items.Add(anEntry)
+                    My.Forms.DC_Main.FileFilter.Items.Add(anEntry)
                 End While
             End If
-            My.Forms.MainForm.FileFilter.Text = My.Settings.FileFilter_current
+            My.Forms.DC_Main.FileFilter.Text = My.Settings.FileFilter_current
 
             If Not IsNothing(My.Settings.ExcludeList) Then
                 Dim anEntry As String
                 Dim anEntryEnumerator As System.Collections.Specialized.StringEnumerator = My.Settings.ExcludeList.GetEnumerator
                 While anEntryEnumerator.MoveNext
                     anEntry = anEntryEnumerator.Current
-                    My.Forms.MainForm.ExcludeFilter.Items.Add(anEntry)
+                    My.Forms.DC_Main.ExcludeFilter.Items.Add(anEntry)
                 End While
             End If
-            My.Forms.MainForm.ExcludeFilter.Text = My.Settings.ExcludeFilter_current
+            My.Forms.DC_Main.ExcludeFilter.Text = My.Settings.ExcludeFilter_current
 
             If Not IsNothing(My.Settings.FileTypeNames) Then
                 ' Both arrays are sized from the names. The filters collection is saved alongside
@@ -349,33 +349,33 @@ Module AppState
                 Dim anEntryEnumerator As System.Collections.Specialized.StringEnumerator = My.Settings.SelectionPatterns.GetEnumerator
                 While anEntryEnumerator.MoveNext
                     anEntry = anEntryEnumerator.Current
-                    My.Forms.SelectDialog.SelectStrings.Items.Add(anEntry)
+                    My.Forms.SelectionDialog.PatternTextBox.Items.Add(anEntry)
                 End While
             End If
-            My.Forms.MainForm.FileSizeAny.Checked = My.Settings.FileSizeAny
+            My.Forms.DC_Main.UseDateCheck.Checked = My.Settings.FileSizeAny
             ' Val turns missing or non-numeric text into 0.
-            My.Forms.MainForm.MaxFileSizeTxt.Text = Val(My.Settings.FileSizeMax)
-            My.Forms.MainForm.MinFileSizeTxt.Text = Val(My.Settings.FileSizeMin)
+            My.Forms.DC_Main.MaxFileSizeTxt.Text = Val(My.Settings.FileSizeMax)
+            My.Forms.DC_Main.MinFileSizeTxt.Text = Val(My.Settings.FileSizeMin)
             Select Case My.Settings.DateAny
                 Case 1
-                    My.Forms.MainForm.DateBefore.Checked = True
+                    My.Forms.DC_Main.NameModeRadio.Checked = True
                 Case 2
-                    My.Forms.MainForm.DateAfter.Checked = True
+                    My.Forms.DC_Main.ExactModeRadio.Checked = True
                 Case Else
-                    My.Forms.MainForm.DateNone.Checked = True
+                    My.Forms.DC_Main.ContentModeRadio.Checked = True
             End Select
-            My.Forms.MainForm.MaxModDateTxt.Value = My.Settings.DateMax
-            My.Forms.MainForm.MinModDateTxt.Value = My.Settings.DateMin
-            My.Forms.MainForm.ExamineTags.Checked = My.Settings.ReadTags
-            My.Forms.MainForm.SameAlbumMP3.Checked = My.Settings.Check_Album
-            My.Forms.MainForm.SameTitleMP3.Checked = My.Settings.Check_Title
-            My.Forms.MainForm.SameArtistMP3.Checked = My.Settings.Check_Artist
+            My.Forms.DC_Main.MaxDatePicker.Value = My.Settings.DateMax
+            My.Forms.DC_Main.MinDatePicker.Value = My.Settings.DateMin
+            My.Forms.DC_Main.ShowHiddenMenuItem.Checked = My.Settings.ReadTags
+            My.Forms.DC_Main.SameAlbumMP3.Checked = My.Settings.Check_Album
+            My.Forms.DC_Main.SameTitleMP3.Checked = My.Settings.Check_Title
+            My.Forms.DC_Main.SameArtistMP3.Checked = My.Settings.Check_Artist
 
-            My.Forms.MainForm.SameDate.Checked = My.Settings.Check_Mod_Date
-            My.Forms.MainForm.SameCrDateChk.Checked = My.Settings.Check_Create_Date
-            My.Forms.MainForm.SameCRC.Checked = My.Settings.Check_Hash
-            My.Forms.MainForm.SameName.Checked = My.Settings.Check_Name
-            My.Forms.MainForm.SameSize.Checked = My.Settings.Check_Size
+            My.Forms.DC_Main.SameDate.Checked = My.Settings.Check_Mod_Date
+            My.Forms.DC_Main.SameCrDateChk.Checked = My.Settings.Check_Create_Date
+            My.Forms.DC_Main.SameCRC.Checked = My.Settings.Check_Hash
+            My.Forms.DC_Main.SameName.Checked = My.Settings.Check_Name
+            My.Forms.DC_Main.SameSize.Checked = My.Settings.Check_Size
 
             ' Each column is read on its own, so a missing collection or entry falls back to 30
             ' without aborting the others. Non-numeric text becomes 0 through Val.
@@ -394,10 +394,10 @@ Module AppState
                 End Try
             Next
             ' Form_Location holds the location as a Size; see SaveSettingsFromForm.
-            My.Forms.MainForm.Location = CType(My.Settings.Form_Location, Point)
-            My.Forms.MainForm.Size = My.Settings.Form_Size
+            My.Forms.DC_Main.Location = CType(My.Settings.Form_Location, Point)
+            My.Forms.DC_Main.Size = My.Settings.Form_Size
             If My.Settings.Form_Maximized = 1 Then
-                My.Forms.MainForm.WindowState = FormWindowState.Maximized
+                My.Forms.DC_Main.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
             MsgBox("Error loading program settings: " & ex.Message)
@@ -407,7 +407,7 @@ Module AppState
     Public Sub SaveSettingsFromForm()
         Try
             My.Settings.Language = Language
-            My.Settings.ScanSub = My.Forms.MainForm.mScanSubChk.Checked
+            My.Settings.ScanSub = My.Forms.DC_Main.mScanSubChk.Checked
             My.Settings.IgnoreZero = IgnoreZeroSize
             My.Settings.ProtectWin = ProtectWindows
             My.Settings.ProtectDLL = ProtectSystemDlls
@@ -415,53 +415,53 @@ Module AppState
             My.Settings.IgnoreSys = IgnoreSystemFiles
             My.Settings.IgnoreReparse = IgnoreReparsePoints
             My.Settings.IgnoreHardLinks = IgnoreHardLinks
-            My.Settings.CountHardLinks = My.Forms.MainForm.System_HardLinks.Checked
+            My.Settings.CountHardLinks = My.Forms.DC_Main.ShowSizesMenuItem.Checked
             My.Settings.RemoveEmptyFolders = RemoveEmptyFolders
             My.Settings.DelRecycle = DeleteToRecycleBin
             My.Settings.RemoveOrphans = RemoveOrphans
             My.Settings.RetainFS = RetainFileSystem
             My.Settings.MoveFolder = MoveFolderPath
             My.Settings.HashType = HashType
-            My.Settings.ReadImageTags = My.Forms.MainForm.System_ReadImage.Checked
+            My.Settings.ReadImageTags = My.Forms.DC_Main.ReadImageTagsItem.Checked
             My.Settings.ListFont = ListFont
             My.Settings.ListFontChecked = CheckedListFont
 
             ' This is the inverse of the mapping in LoadSettingsToForm. SimilarNames is tested
             ' last, so it wins over Filter_File. If the name filter is on but neither box is
             ' checked, the stored value is left as it was.
-            If My.Forms.MainForm.Filter_Name.Checked = False Then
+            If My.Forms.DC_Main.ReportMenuItem.Checked = False Then
                 My.Settings.FuzzyMatching = 0
             Else
-                If My.Forms.MainForm.Filter_File.Checked = True Then
+                If My.Forms.DC_Main.RescanMenuItem.Checked = True Then
                     My.Settings.FuzzyMatching = 1
                 End If
-                If My.Forms.MainForm.SimilarNames.Checked = True Then
+                If My.Forms.DC_Main.ReportSaveMenuItem.Checked = True Then
                     My.Settings.FuzzyMatching = 2
                 End If
             End If
 
-            My.Settings.FileSizeAny = My.Forms.MainForm.FileSizeAny.Checked
-            My.Settings.FileSizeMax = Val(My.Forms.MainForm.MaxFileSizeTxt.Text)
-            My.Settings.FileSizeMin = Val(My.Forms.MainForm.MinFileSizeTxt.Text)
-            If My.Forms.MainForm.DateNone.Checked = True Then My.Settings.DateAny = 0
-            If My.Forms.MainForm.DateBefore.Checked = True Then My.Settings.DateAny = 1
-            If My.Forms.MainForm.DateAfter.Checked = True Then My.Settings.DateAny = 2
-            My.Settings.DateMax = My.Forms.MainForm.MaxModDateTxt.Value
-            My.Settings.DateMin = My.Forms.MainForm.MinModDateTxt.Value
-            My.Settings.ReadTags = My.Forms.MainForm.ExamineTags.Checked
-            My.Settings.Check_Album = My.Forms.MainForm.SameAlbumMP3.Checked
-            My.Settings.Check_Title = My.Forms.MainForm.SameTitleMP3.Checked
-            My.Settings.Check_Artist = My.Forms.MainForm.SameArtistMP3.Checked
+            My.Settings.FileSizeAny = My.Forms.DC_Main.UseDateCheck.Checked
+            My.Settings.FileSizeMax = Val(My.Forms.DC_Main.MaxFileSizeTxt.Text)
+            My.Settings.FileSizeMin = Val(My.Forms.DC_Main.MinFileSizeTxt.Text)
+            If My.Forms.DC_Main.ContentModeRadio.Checked = True Then My.Settings.DateAny = 0
+            If My.Forms.DC_Main.NameModeRadio.Checked = True Then My.Settings.DateAny = 1
+            If My.Forms.DC_Main.ExactModeRadio.Checked = True Then My.Settings.DateAny = 2
+            My.Settings.DateMax = My.Forms.DC_Main.MaxDatePicker.Value
+            My.Settings.DateMin = My.Forms.DC_Main.MinDatePicker.Value
+            My.Settings.ReadTags = My.Forms.DC_Main.ShowHiddenMenuItem.Checked
+            My.Settings.Check_Album = My.Forms.DC_Main.SameAlbumMP3.Checked
+            My.Settings.Check_Title = My.Forms.DC_Main.SameTitleMP3.Checked
+            My.Settings.Check_Artist = My.Forms.DC_Main.SameArtistMP3.Checked
 
-            My.Settings.Check_Mod_Date = My.Forms.MainForm.SameDate.Checked
-            My.Settings.Check_Create_Date = My.Forms.MainForm.SameCrDateChk.Checked
-            My.Settings.Check_Hash = My.Forms.MainForm.SameCRC.Checked
-            My.Settings.Check_Name = My.Forms.MainForm.SameName.Checked
-            My.Settings.Check_Size = My.Forms.MainForm.SameSize.Checked
+            My.Settings.Check_Mod_Date = My.Forms.DC_Main.SameDate.Checked
+            My.Settings.Check_Create_Date = My.Forms.DC_Main.SameCrDateChk.Checked
+            My.Settings.Check_Hash = My.Forms.DC_Main.SameCRC.Checked
+            My.Settings.Check_Name = My.Forms.DC_Main.SameName.Checked
+            My.Settings.Check_Size = My.Forms.DC_Main.SameSize.Checked
             My.Settings.ListColour1 = PrimaryListColor
             My.Settings.ListColour2 = SecondaryListColor
 
-            For Each ListItem As ColumnHeader In My.Forms.MainForm.FileListView.Columns
+            For Each ListItem As ColumnHeader In My.Forms.DC_Main.FileListView.Columns
                 ' Columns of width zero are skipped, so their stored width stays as it was.
                 ' Entries are written by column index, so the stored collection must already hold
                 ' an entry for every column; otherwise the exception ends the save at this point.
@@ -470,21 +470,21 @@ Module AppState
                 End If
             Next
 
-            For Each ListItem As ColumnHeader In My.Forms.MainForm.PathListView.Columns
+            For Each ListItem As ColumnHeader In My.Forms.DC_Main.PathListView.Columns
                 If ListItem.Width > 0 Then
                     My.Settings.PathListColWidths(ListItem.Index) = ListItem.Width.ToString()
                 End If
             Next
             Dim ThisEntryArray As New Specialized.StringCollection
             Dim tmpEntry As String
-            For Each tmpEntry In My.Forms.SelectDialog.SelectStrings.Items
+            For Each tmpEntry In My.Forms.SelectionDialog.PatternTextBox.Items
                 ThisEntryArray.Add(tmpEntry)
             Next
             My.Settings.SelectionPatterns = ThisEntryArray
 
             Dim PathStrings As New Specialized.StringCollection
             Dim PathFlags As New Specialized.StringCollection
-            For Each lvi As ListViewItem In My.Forms.MainForm.PathListView.Items
+            For Each lvi As ListViewItem In My.Forms.DC_Main.PathListView.Items
                 PathStrings.Add(lvi.Text)
                 PathFlags.Add(CStr(lvi.Tag))
             Next
@@ -492,18 +492,18 @@ Module AppState
             My.Settings.PathFlags = PathFlags
 
             ThisEntryArray = New Specialized.StringCollection
-            For Each anEntry As String In My.Forms.MainForm.FileFilter.Items
+            For Each anEntry As String In My.Forms.DC_Main.FileFilter.Items
                 ThisEntryArray.Add(anEntry.ToString)
             Next
             My.Settings.FilterList = ThisEntryArray
-            My.Settings.FileFilter_current = My.Forms.MainForm.FileFilter.Text
+            My.Settings.FileFilter_current = My.Forms.DC_Main.FileFilter.Text
 
             ThisEntryArray = New Specialized.StringCollection
-            For Each anEntry As String In My.Forms.MainForm.ExcludeFilter.Items
+            For Each anEntry As String In My.Forms.DC_Main.ExcludeFilter.Items
                 ThisEntryArray.Add(anEntry.ToString)
             Next
             My.Settings.ExcludeList = ThisEntryArray
-            My.Settings.ExcludeFilter_current = My.Forms.MainForm.ExcludeFilter.Text
+            My.Settings.ExcludeFilter_current = My.Forms.DC_Main.ExcludeFilter.Text
 
             PathStrings = New Specialized.StringCollection
             PathStrings.AddRange(FileTypeNames)
@@ -515,17 +515,17 @@ Module AppState
 
             ' Nothing about the window is stored while it is minimized, so the previous layout
             ' survives.
-            If My.Forms.MainForm.WindowState <> FormWindowState.Minimized Then
+            If My.Forms.DC_Main.WindowState <> FormWindowState.Minimized Then
                 ' CShort(True) is -1, so the flag is stored as 1 for maximized and 0 otherwise,
                 ' matching the test in LoadSettingsToForm.
-                My.Settings.Form_Maximized = CShort(My.Forms.MainForm.WindowState = FormWindowState.Maximized) * -1
+                My.Settings.Form_Maximized = CShort(My.Forms.DC_Main.WindowState = FormWindowState.Maximized) * -1
                 ' Location and size are kept only in the normal state, so a maximized window later
                 ' restores to its last normal bounds.
-                If My.Forms.MainForm.WindowState <> FormWindowState.Maximized Then
+                If My.Forms.DC_Main.WindowState <> FormWindowState.Maximized Then
                     ' The location is stored as a Size; LoadSettingsToForm converts it back to a
                     ' Point.
-                    My.Settings.Form_Location = CType(My.Forms.MainForm.Location, Size)
-                    My.Settings.Form_Size = My.Forms.MainForm.Size
+                    My.Settings.Form_Location = CType(My.Forms.DC_Main.Location, Size)
+                    My.Settings.Form_Size = My.Forms.DC_Main.Size
                 End If
             End If
 

@@ -1,40 +1,40 @@
 Partial Public Class DC_Main
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents _markMasterFolderItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _markMasterFolderSubsItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _unmarkAllByTypeItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _unmarkAllFolderItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _unmarkAllFolderTreeItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _unmarkMasterFolderItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _unmarkMasterFolderSubsItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _openFileDialog As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents _saveFileDialog As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents _label2 As System.Windows.Forms.Label
-    Friend WithEvents _versionLabel As System.Windows.Forms.Label
-    Friend WithEvents _startScanButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _markAllSelectedItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _unmarkAllSelectedItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _followReparseItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _contextMenuSeparator7 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _enterManuallyMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _contextMenuSeparator8 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _contextMenuSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MarkMasterFolderItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MarkMasterFolderSubsItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnmarkAllByTypeItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnmarkAllFolderItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnmarkAllFolderTreeItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnmarkMasterFolderItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnmarkMasterFolderSubsItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents VersionLabel As System.Windows.Forms.Label
+    Friend WithEvents StartScanButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MarkAllSelectedItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnmarkAllSelectedItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FollowReparseItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ManualEnterItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Separator9 As System.Windows.Forms.ToolStripSeparator
     Public WithEvents mExportMarked As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _viewGroupsButton As System.Windows.Forms.Button
-    Friend WithEvents _viewImageTagsButton As System.Windows.Forms.Button
-    Friend WithEvents _moreOptionsButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _contextMenuSeparator10 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _contextMenuSeparator11 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _readImageTagsItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _jumpNextMarkedItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _jumpPrevMarkedItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _contextMenuSeparator12 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _refreshFolderTreeButton As System.Windows.Forms.Button
-    Friend WithEvents _enterManualButton As System.Windows.Forms.Button
-    Friend WithEvents _progressBar As System.Windows.Forms.ToolStripProgressBar
-    Friend WithEvents _allGroupsSelectButton As System.Windows.Forms.Button
-    Friend WithEvents _label1 As System.Windows.Forms.Label
+    Friend WithEvents ViewGroupsButton As System.Windows.Forms.Button
+    Friend WithEvents ViewImageTagsButton As System.Windows.Forms.Button
+    Friend WithEvents MoreOptionsButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Separator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Separator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReadImageTagsItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JumpNextMarkedItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JumpPrevMarkedItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RefreshFolderTreeButton As System.Windows.Forms.Button
+    Friend WithEvents EnterManualButton As System.Windows.Forms.Button
+    Friend WithEvents ProgressBar As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents AllGroupsSelectButton As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
 
     Private Sub HandleFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -50,7 +50,7 @@ Partial Public Class DC_Main
             ' With no language file chosen, the config dialog is shown modally so the user can
             ' pick one before the settings are applied.
             If AppState.LanguageFilePath = "" Then       'if its empty, then show the config form to choose language, etc
-                Config_Main.ShowDialog()
+                My.Forms.LanguageForm.ShowDialog()
             Else
                 AppState.LoadLanguage(AppState.LanguageFilePath)
             End If
@@ -82,12 +82,13 @@ Partial Public Class DC_Main
             MoreOptsSet()
             ResetButtons()                          'resets the buttons to start value, enabled etc
             InitListColumns()
+            RefreshFolderTree()
             UpdateFuzzyChk()                        'Sets our fuzzy checkbox state
             UpdateFilterEnabledState()
 
             'Now To set some of the buttons, and menu item images, to the same as other Icons
             HelpMenuItem.Image = ExitMenuItem.Image
-            RemoveToolButton.Image = RemoveBtn.Image
+            ContextDeleteItem.Image = RemoveBtn.Image
             SortMenuItem.Image = SecondToolButton.Image
             _markAllSelectedItem.Image = FilterMenuItem.Image
             _unmarkAllSelectedItem.Image = WebsiteMenuItem.Image
@@ -103,8 +104,8 @@ Partial Public Class DC_Main
             mAbout.Image = FirstToolButton.Image
             ShowLogMenuItem.Image = _moreOptionsButton.Image
             _refreshFolderTreeButton.Image = ExitMenuItem.Image
-            _enterManuallyMenuItem.Image = _enterManualButton.Image
-            SMtext.Text = String.Empty
+            ManualEnterItem.Image = _enterManualButton.Image
+            StatusTextLabel.Text = String.Empty
             StatusCountLabel.Text = String.Empty
 
         Catch ex As Exception       'Did an error occur
@@ -126,7 +127,7 @@ Partial Public Class DC_Main
         End If
 
         If My.Settings.ShowSplash = True Then
-            Splash_Main.ShowDialog(Me)      'Shows a splash , after our form loads, and is visible
+            My.Forms.AboutForm.ShowDialog(Me)      'Shows a splash , after our form loads, and is visible
         End If
     End Sub
 

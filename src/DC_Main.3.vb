@@ -23,9 +23,9 @@ Partial Public Class DC_Main
         ThirdToolButton.Text = AppState.GetTranslation(105, String.Empty, String.Empty, String.Empty)
         FourthToolButton.Text = AppState.GetTranslation(102, String.Empty, String.Empty, String.Empty)
         ScanToolButton.Text = AppState.GetTranslation(106, String.Empty, String.Empty, String.Empty)
-        mFreqscan.Text = AppState.GetTranslation(109, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
+        MoreOptionsButton.Text = AppState.GetTranslation(109, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
         ScanButton.Text = AppState.GetTranslation(238, String.Empty, String.Empty, String.Empty)
-        SameSizeGrp.Text = AppState.GetTranslation(202, String.Empty, String.Empty, String.Empty)
+        Label1.Text = AppState.GetTranslation(202, String.Empty, String.Empty, String.Empty)
         ProgressLabel.Text = AppState.GetTranslation(239, String.Empty, String.Empty, String.Empty)
         StartButton.Text = AppState.GetTranslation(240, String.Empty, String.Empty, String.Empty)
         ViewGroupsButton.Text = AppState.GetTranslation(242, String.Empty, String.Empty, String.Empty)
@@ -36,10 +36,10 @@ Partial Public Class DC_Main
         CompareGroup.Text = AppState.GetTranslation(111, String.Empty, String.Empty, String.Empty)
         FileSizeGroup.Text = AppState.GetTranslation(112, String.Empty, String.Empty, String.Empty)
         DateRangeGroup.Text = AppState.GetTranslation(217, String.Empty, String.Empty, String.Empty)
-        SimilarNameGrp.Text = AppState.GetTranslation(218, String.Empty, String.Empty, String.Empty)
+        DateOptionsGroup.Text = AppState.GetTranslation(218, String.Empty, String.Empty, String.Empty)
         FFSelButton.Text = AppState.GetTranslation(6, String.Empty, String.Empty, String.Empty)
         StatusInfoLabel.Text = AppState.GetTranslation(279, String.Empty, String.Empty, String.Empty)
-        SelectAudioLbl.Text = AppState.GetTranslation(280, String.Empty, String.Empty, String.Empty)
+        ScanLabel.Text = AppState.GetTranslation(280, String.Empty, String.Empty, String.Empty)
         SameCRC.Text = AppState.GetTranslation(113, String.Empty, String.Empty, String.Empty)
         SameDate.Text = AppState.GetTranslation(116, String.Empty, String.Empty, String.Empty)
         SameCrDateChk.Text = AppState.GetTranslation(110, String.Empty, String.Empty, String.Empty)
@@ -97,7 +97,7 @@ Partial Public Class DC_Main
         'Update ListView Menu
         ManualEnterItem.Text = AppState.GetTranslation(127, String.Empty, String.Empty, String.Empty)
         ContextSelectItem.Text = AppState.GetTranslation(126, String.Empty, String.Empty, String.Empty)
-        popTitle.Text = AppState.GetTranslation(125, String.Empty, String.Empty, String.Empty)
+        ContextOpenItem.Text = AppState.GetTranslation(125, String.Empty, String.Empty, String.Empty)
         SelectAllMenuItem.Text = AppState.GetTranslation(93, String.Empty, String.Empty, String.Empty)
         ClearSelectionMenuItem.Text = AppState.GetTranslation(99, String.Empty, String.Empty, String.Empty)
 
@@ -130,7 +130,7 @@ Partial Public Class DC_Main
         ExportMenuItem.Text = AppState.GetTranslation(100, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
         ImportMenuItem.Text = AppState.GetTranslation(94, String.Empty, String.Empty, String.Empty)
         DeleteMenuItem.Text = AppState.GetTranslation(261, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
-        avLabel.Text = AppState.GetTranslation(275, String.Empty, String.Empty, String.Empty)
+        InfoLabel.Text = AppState.GetTranslation(275, String.Empty, String.Empty, String.Empty)
 
         HintToolTip.SetToolTip(AddBtn, AppState.GetTranslation(107, String.Empty, String.Empty, String.Empty))
         HintToolTip.SetToolTip(RemoveBtn, AppState.GetTranslation(108, String.Empty, String.Empty, String.Empty))
@@ -180,7 +180,7 @@ Partial Public Class DC_Main
             mExport.Enabled = True
             mExportMarked.Enabled = True
             ExitMenuItem.Enabled = True
-            avLabel.Enabled = True
+            InfoLabel.Enabled = True
         Else
             SecondToolButton.Enabled = False
             FourthToolButton.Enabled = False
@@ -194,7 +194,7 @@ Partial Public Class DC_Main
             ViewGroupsButton.Enabled = False
             ViewImageTagsButton.Enabled = False
 
-            avLabel.Enabled = False
+            InfoLabel.Enabled = False
 
         End If
 
@@ -298,14 +298,14 @@ Partial Public Class DC_Main
         FileListView.ResumeLayout()
     End Sub
 
-    Private Sub OnViewAllClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnViewAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles StartButton.Click
         ViewAll()
     End Sub
 
     ''' <summary>
     ''' Hides columns 1 to 8, 15 and 16, and shows 9 to 14.
     ''' </summary>
-    Private Sub OnViewModeTwoClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnViewModeTwoClick(ByVal sender As Object, ByVal e As EventArgs) Handles CancelButton.Click
         SetViewButtonsEnabled(2)
         FileListView.SuspendLayout()
         SetColumnVisible(1, False)
@@ -330,7 +330,7 @@ Partial Public Class DC_Main
     ''' <summary>
     ''' Shows only columns 1, 7 and 8 besides column 0.
     ''' </summary>
-    Private Sub OnViewModeThreeClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnViewModeThreeClick(ByVal sender As Object, ByVal e As EventArgs) Handles ViewGroupsButton.Click
         SetViewButtonsEnabled(3)
         FileListView.SuspendLayout()
         SetColumnVisible(1, True)
@@ -355,7 +355,7 @@ Partial Public Class DC_Main
     ''' <summary>
     ''' Shows only columns 1, 15 and 16 besides column 0.
     ''' </summary>
-    Private Sub OnViewModeFourClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnViewModeFourClick(ByVal sender As Object, ByVal e As EventArgs) Handles ViewImageTagsButton.Click
         SetViewButtonsEnabled(4)
         FileListView.SuspendLayout()
         SetColumnVisible(1, True)
@@ -409,18 +409,18 @@ Partial Public Class DC_Main
     ''' </summary>
     Private Sub TogglePreview()
         Try
-            If Not My.Forms.PreviewForm.Visible Then
-                My.Forms.PreviewForm.Show(Me)
+            If Not My.Forms.MainForm.Visible Then
+                My.Forms.MainForm.Show(Me)
                 If FileListView.SelectedIndices.Count = 1 Then
                     Dim filePath As String = Path.Combine(FileListView.FocusedItem.SubItems(1).Text, FileListView.FocusedItem.Text)
                     If AppState.IsMediaFile(filePath) Then
-                        My.Forms.PreviewForm.ShowFile(filePath)
+                        My.Forms.MainForm.ShowImage(filePath)
                     Else
-                        My.Forms.PreviewForm.ClearPreview()
+                        My.Forms.MainForm.ClearImage()
                     End If
                 End If
             Else
-                My.Forms.PreviewForm.Hide()
+                My.Forms.MainForm.Hide()
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -451,20 +451,20 @@ Partial Public Class DC_Main
         FooterPictureBox.Enabled = ShowHiddenMenuItem.Checked
     End Sub
 
-    Private Sub OnSizeFilterChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnSizeFilterChanged(ByVal sender As Object, ByVal e As EventArgs) Handles UseDateCheck.CheckedChanged
         UpdateFilterEnabledState()
     End Sub
 
-    Private Sub OnDateFilterChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnDateFilterChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ContentModeRadio.CheckedChanged, NameModeRadio.CheckedChanged, ExactModeRadio.CheckedChanged
         UpdateFilterEnabledState()
     End Sub
 
-    Private Sub OnMp3FilterChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnMp3FilterChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ShowHiddenMenuItem.CheckedChanged
         UpdateFilterEnabledState()
     End Sub
 
-    Private Sub OnScanFormClick(ByVal sender As Object, ByVal e As EventArgs)
-        My.Forms.ScanForm.ShowDialog()
+    Private Sub OnScanFormClick(ByVal sender As Object, ByVal e As EventArgs) Handles ScanOptionsMenuItem.Click
+        My.Forms.DC_ScanForm.ShowDialog()
     End Sub
 
     ''' <summary>
@@ -513,8 +513,8 @@ Partial Public Class DC_Main
             End If
             ' The scan form must be set up before it is shown. The scan runs inside the modal
             ' dialog, so everything below reads the list as the scan left it.
-            My.Forms.ScanForm.SetUpScanForm()
-            My.Forms.ScanForm.ShowDialog()
+            My.Forms.DC_ScanForm.SetUpScanForm()
+            My.Forms.DC_ScanForm.ShowDialog()
             StatusLabel.Text = AppState.GetTranslation(5, String.Empty, String.Empty, String.Empty)
             ' Filter text is added to the combo history only when the scan produced results.
             If FileListView.Items.Count > 0 Then
@@ -555,7 +555,7 @@ Partial Public Class DC_Main
     Private Sub OnLanguageClick(ByVal sender As Object, ByVal e As EventArgs) Handles mSelLang.Click
         My.Forms.LanguageForm.ShowDialog(Me)
         Apply_Lang()
-        My.Forms.PreviewForm.ApplyLanguage()
+        My.Forms.MainForm.ApplyLocalizedText()
     End Sub
 
     Private Sub OnSetupClick(ByVal sender As Object, ByVal e As EventArgs) Handles mAbout.Click
@@ -589,7 +589,7 @@ Partial Public Class DC_Main
         AppState.IgnoreHardLinks = mIgHardLink.Checked
     End Sub
 
-    Private Sub OnNameOptionToggled(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnNameOptionToggled(ByVal sender As Object, ByVal e As EventArgs) Handles FollowReparseItem.Click
         AppState.IgnoreReparsePoints = FollowReparseItem.Checked
     End Sub
 
@@ -613,18 +613,18 @@ Partial Public Class DC_Main
     ''' mIgHardLink can be used only while ShowSizesMenuItem is checked. Unchecking
     ''' ShowSizesMenuItem also clears mIgHardLink.
     ''' </summary>
-    Private Sub OnFuzzyCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnFuzzyCheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ShowSizesMenuItem.CheckedChanged
         mIgHardLink.Enabled = ShowSizesMenuItem.Checked
         If Not ShowSizesMenuItem.Checked Then
             mIgHardLink.Checked = False
         End If
     End Sub
 
-    Private Sub OnHiddenFilesToggled(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnHiddenFilesToggled(ByVal sender As Object, ByVal e As EventArgs) Handles AboutMenuItem.Click
         AppState.RemoveOrphans = AboutMenuItem.Checked
     End Sub
 
-    Private Sub OnQuickScanClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnQuickScanClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExitMenuItem.Click
         ListViewHelpers.RemoveMissingItems(True)
     End Sub
 
@@ -632,19 +632,19 @@ Partial Public Class DC_Main
     ''' RescanMenuItem and ReportSaveMenuItem are set as an exclusive pair, and either choice turns
     ''' ReportMenuItem on.
     ''' </summary>
-    Private Sub OnKeepNewerClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnKeepNewerClick(ByVal sender As Object, ByVal e As EventArgs) Handles RescanMenuItem.Click
         RescanMenuItem.Checked = True
         ReportSaveMenuItem.Checked = False
         ReportMenuItem.Checked = True
     End Sub
 
-    Private Sub OnKeepOlderClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnKeepOlderClick(ByVal sender As Object, ByVal e As EventArgs) Handles ReportSaveMenuItem.Click
         RescanMenuItem.Checked = False
         ReportSaveMenuItem.Checked = True
         ReportMenuItem.Checked = True
     End Sub
 
-    Private Sub OnFuzzyToggled(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnFuzzyToggled(ByVal sender As Object, ByVal e As EventArgs) Handles ReportMenuItem.CheckedChanged
         UpdateFuzzyChk()
     End Sub
 
@@ -676,7 +676,7 @@ Partial Public Class DC_Main
     ''' UseShellExecute lets the shell open FileName with Arguments. Any failure shows a fixed
     ''' message rather than the exception text.
     ''' </summary>
-    Private Sub OpenHomepage(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OpenHomepage(ByVal sender As Object, ByVal e As EventArgs) Handles LogoPictureBox.Click
         Dim startInfo As ProcessStartInfo
         Try
             startInfo = New ProcessStartInfo
@@ -701,27 +701,27 @@ Partial Public Class DC_Main
         End Using
     End Sub
 
-    Private Sub OnOptionsMenuClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnOptionsMenuClick(ByVal sender As Object, ByVal e As EventArgs) Handles ShowLogMenuItem.Click
         ShowOptions()
     End Sub
 
-    Private Sub OnToolsClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnToolsClick(ByVal sender As Object, ByVal e As EventArgs) Handles FirstToolButton.Click
         My.Forms.AboutForm.ShowDialog()
     End Sub
 
-    Private Sub OnStartScanClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnStartScanClick(ByVal sender As Object, ByVal e As EventArgs) Handles StartScanButton.Click
         StartDuplicateScan()
     End Sub
 
     ''' <summary>
     ''' Menu options are re-read after the settings dialog so the menus match the new settings.
     ''' </summary>
-    Private Sub OnScanSettingsClick(ByVal sender As Object, ByVal e As EventArgs)
-        My.Forms.ScanSettingsForm.ShowDialog(Me)
+    Private Sub OnScanSettingsClick(ByVal sender As Object, ByVal e As EventArgs) Handles ThirdToolButton.Click
+        My.Forms.DuplicateActionForm.ShowDialog(Me)
         SetMenuOpts()
     End Sub
 
-    Private Sub OnPreviewToggleClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnPreviewToggleClick(ByVal sender As Object, ByVal e As EventArgs) Handles FourthToolButton.Click
         TogglePreview()
     End Sub
 
@@ -729,20 +729,20 @@ Partial Public Class DC_Main
     ''' The results are refreshed before the window is shown. If the window is already visible it is
     ''' only brought to the front.
     ''' </summary>
-    Private Sub OnResultsWindowClick(ByVal sender As Object, ByVal e As EventArgs)
-        My.Forms.ResultsForm.RefreshResults()
-        If My.Forms.ResultsForm.Visible Then
-            My.Forms.ResultsForm.Activate()
+    Private Sub OnResultsWindowClick(ByVal sender As Object, ByVal e As EventArgs) Handles SecondToolButton.Click
+        My.Forms.SelectionDialog.UpdateControlStates()
+        If My.Forms.SelectionDialog.Visible Then
+            My.Forms.SelectionDialog.Activate()
         Else
-            My.Forms.ResultsForm.Show(Me)
+            My.Forms.SelectionDialog.Show(Me)
         End If
     End Sub
 
-    Private Sub OnOptionsButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnOptionsButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles MoreOptionsButton.Click
         ShowOptions()
     End Sub
 
-    Private Sub OnCloseClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnCloseClick(ByVal sender As Object, ByVal e As EventArgs) Handles ScanToolButton.Click
         Close()
     End Sub
 
@@ -756,7 +756,7 @@ Partial Public Class DC_Main
     ''' Hidden columns cannot be dragged open. Forcing NewWidth to 0 and cancelling keeps the width
     ''' at 0, so the width saved by SetColumnVisible stays the one restored later.
     ''' </summary>
-    Private Sub OnColumnWidthChanging(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnWidthChangingEventArgs)
+    Private Sub OnColumnWidthChanging(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnWidthChangingEventArgs) Handles FileListView.ColumnWidthChanging
         If ColHidden(e.ColumnIndex) Then
             e.NewWidth = 0
             e.Cancel = True

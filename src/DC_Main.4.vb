@@ -178,13 +178,13 @@ Partial Public Class DC_Main
         MarkDuplicatePaths()
     End Sub
 
-    Private Sub OnDropDownClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripDropDownClosedEventArgs)
+    Private Sub OnDropDownClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripDropDownClosedEventArgs) Handles ListContextMenu.Closed
         FileListView.Refresh()
     End Sub
 
     '---------------------------------------------------------------------------
 
-    Private Sub OnOpenFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnOpenFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllMenuItem.Click
         OpenSelectedFile()
     End Sub
 
@@ -205,7 +205,7 @@ Partial Public Class DC_Main
         End If
     End Sub
 
-    Private Sub OnShowInExplorerClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnShowInExplorerClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearSelectionMenuItem.Click
         Dim filename As String
         Dim notePadInfo As ProcessStartInfo
 
@@ -226,7 +226,7 @@ Partial Public Class DC_Main
         End Try
     End Sub
 
-    Private Sub OnFilePropertiesClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnFilePropertiesClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportMenuItem.Click
         Dim filename As String
         Dim ptr As IntPtr
 
@@ -234,7 +234,7 @@ Partial Public Class DC_Main
             filename = System.IO.Path.Combine(FileListView.FocusedItem.SubItems(1).Text, FileListView.FocusedItem.Text)
             If filename <> vbNullString Then
                 ptr = New IntPtr(Handle.ToInt32)
-                ShellExecutor.OpenFileWithShell(filename, ptr)
+                ShellFileHelper.OpenFileWithShell(filename, ptr)
             End If
         Catch ex As Exception
             MsgBox(ResourceStrings2.GetString(1441348968))
@@ -243,7 +243,7 @@ Partial Public Class DC_Main
 
     '----------------------
 
-    Private Sub OnCheckSelectedClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCheckSelectedClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkAllSelectedItem.Click
         ' The flag is cleared during the bulk change and set again before a single
         ' UpdateCheckedCount call.
         AllowListChkUpdate = False
@@ -254,7 +254,7 @@ Partial Public Class DC_Main
         UpdateCheckedCount(False)
     End Sub
 
-    Private Sub OnUncheckSelectedClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnUncheckSelectedClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllSelectedItem.Click
         AllowListChkUpdate = False
         For Each listItem As ListViewItem In FileListView.SelectedItems
             listItem.Checked = False
@@ -263,14 +263,14 @@ Partial Public Class DC_Main
         UpdateCheckedCount(False)
     End Sub
 
-    Private Sub OnToggleFocusedClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnToggleFocusedClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InvertSelectionMenuItem.Click
         AllowListChkUpdate = False
         FileListView.FocusedItem.Checked = Not FileListView.FocusedItem.Checked
         AllowListChkUpdate = True
         UpdateCheckedCount(False)
     End Sub
 
-    Private Sub OnUncheckAllClick2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnUncheckAllClick2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LanguageMenuItem.Click
         AllowListChkUpdate = False
         For Each listItem As ListViewItem In FileListView.CheckedItems
             listItem.Checked = False
@@ -279,7 +279,7 @@ Partial Public Class DC_Main
         UpdateCheckedCount(False)
     End Sub
 
-    Private Sub OnInvertAllClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnInvertAllClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFolderMenuItem.Click
         AllowListChkUpdate = False
         With FileListView
             For i As Integer = 0 To .Items.Count - 1
@@ -290,77 +290,77 @@ Partial Public Class DC_Main
         UpdateCheckedCount(False)
     End Sub
 
-    Private Sub OnRenameClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRenameClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportMenuItem.Click
         If FileListView.FocusedItem IsNot Nothing Then
             FileListView.LabelEdit = True
             FileListView.FocusedItem.BeginEdit()
         End If
     End Sub
 
-    Private Sub OnScanAllClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnScanAllClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpMenuItem.Click
         ListViewHelpers.RemoveMissingItems(True)
     End Sub
 
-    Private Sub OnToggleWindowClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnToggleWindowClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SortMenuItem.Click
         ' Cleanup runs before showing. Show(Me) makes the dialog owned by this form, and an
         ' already visible dialog is only brought to front.
-        AppHost.Forms.FindDialog.Cleanup()
-        If AppHost.Forms.FindDialog.Visible Then
-            AppHost.Forms.FindDialog.Activate()
+        My.Forms.SelectionDialog.UpdateControlStates()
+        If My.Forms.SelectionDialog.Visible Then
+            My.Forms.SelectionDialog.Activate()
         Else
-            AppHost.Forms.FindDialog.Show(Me)
+            My.Forms.SelectionDialog.Show(Me)
         End If
     End Sub
 
-    Private Sub OnScanClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnScanClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsMenuItem.Click
         ListViewHelpers.RemoveSelectedItems()
     End Sub
 
-    Private Sub OnClearClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnClearClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportLoadMenuItem.Click
         ListViewHelpers.RemoveCheckedItems()
     End Sub
 
-    Private Sub OnScanFlatClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnScanFlatClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RecentFoldersMenuItem.Click
         ListViewHelpers.CheckItemsByName(False, True)
     End Sub
 
-    Private Sub OnScanRecursiveFlatClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnScanRecursiveFlatClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsMenuItem.Click
         ListViewHelpers.CheckItemsByName(True, True)
     End Sub
 
-    Private Sub OnClearRecursiveClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnClearRecursiveClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateMenuItem.Click
         ListViewHelpers.CheckItemsByExtension(True)
     End Sub
 
-    Private Sub OnClearFlatClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnClearFlatClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllByTypeItem.Click
         ListViewHelpers.CheckItemsByExtension(False)
     End Sub
 
-    Private Sub OnScanNoSubfoldersClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnScanNoSubfoldersClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllFolderItem.Click
         ListViewHelpers.CheckItemsByName(False, False)
     End Sub
 
-    Private Sub OnScanSubfoldersOnlyClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnScanSubfoldersOnlyClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllFolderTreeItem.Click
         ListViewHelpers.CheckItemsByName(True, False)
     End Sub
 
-    Private Sub OnScanFocusedFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnScanFocusedFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkMasterFolderItem.Click
         ListViewHelpers.CheckItemsByPath(FileListView.FocusedItem.SubItems(1).Text, False, True, False)
     End Sub
 
-    Private Sub OnScanFocusedFolderRecursiveClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnScanFocusedFolderRecursiveClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkMasterFolderSubsItem.Click
         ListViewHelpers.CheckItemsByPath(FileListView.FocusedItem.SubItems(1).Text, True, True, False)
     End Sub
 
-    Private Sub OnCompareFocusedFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCompareFocusedFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkMasterFolderItem.Click
         ListViewHelpers.CheckItemsByPath(FileListView.FocusedItem.SubItems(1).Text, False, False, False)
     End Sub
 
-    Private Sub OnCompareFocusedFolderRecursiveClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCompareFocusedFolderRecursiveClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkMasterFolderSubsItem.Click
         ListViewHelpers.CheckItemsByPath(FileListView.FocusedItem.SubItems(1).Text, True, False, False)
     End Sub
 
-    Private Sub OnMarkFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnMarkFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMenuItem.Click
         If FileListView.SelectedIndices.Count > 0 Then
             Dim filename As String = System.IO.Path.Combine(FileListView.FocusedItem.SubItems(1).Text, FileListView.FocusedItem.Text)
             If filename = vbNullString Then Exit Sub
@@ -371,11 +371,11 @@ Partial Public Class DC_Main
         End If
     End Sub
 
-    Private Sub OnSelectNextCheckedClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSelectNextCheckedClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JumpNextMarkedItem.Click
         SelectCheckedItem(True)
     End Sub
 
-    Private Sub OnSelectPreviousCheckedClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSelectPreviousCheckedClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JumpPrevMarkedItem.Click
         SelectCheckedItem(False)
     End Sub
 
@@ -434,7 +434,7 @@ Partial Public Class DC_Main
     End Sub
 
     Private Sub OnOptionsClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        AppHost.Forms.OptionsForm.ShowDialog(Me)
+        My.Forms.Options.ShowDialog(Me)
     End Sub
 
     ''' <summary>
@@ -446,6 +446,89 @@ Partial Public Class DC_Main
         Else
             SameSize.Enabled = True
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Recounts the checked rows into ListCheckedCount and the status bar. With refreshSelectionDialog,
+    ''' an open selection dialog shows the new counts too.
+    ''' </summary>
+    Public Sub UpdateCheckedCount(ByVal refreshSelectionDialog As Boolean)
+        Dim checkedSize As Double = 0
+        For Each listItem As ListViewItem In FileListView.CheckedItems
+            checkedSize += Val(listItem.SubItems(2).Tag)
+        Next
+        ListCheckedCount = FileListView.CheckedItems.Count
+        StatusCountLabel.Text = AppState.GetTranslation(154, CStr(ListCheckedCount), AppState.FormatFileSize(checkedSize), String.Empty)
+        If refreshSelectionDialog AndAlso My.Forms.SelectionDialog.Visible Then My.Forms.SelectionDialog.UpdateControlStates()
+    End Sub
+
+    ''' <summary>Ignoring hard links is offered only while hard links are counted.</summary>
+    Public Sub MoreOptsSet()
+        mIgHardLink.Enabled = ShowSizesMenuItem.Checked
+    End Sub
+
+    Private Sub PathListButtonState()
+        RemoveBtn.Enabled = PathListView.SelectedItems.Count > 0
+    End Sub
+
+    Public Function GetSaveFileDialog() As SaveFileDialog
+        Return SaveFileDialog
+    End Function
+
+    Public Function GetOpenFileDialog() As OpenFileDialog
+        Return OpenFileDialog
+    End Function
+
+    Public Function GetProgressBar() As ToolStripProgressBar
+        Return ProgressBar
+    End Function
+
+    Private Sub OnAddPathClick(ByVal sender As Object, ByVal e As EventArgs) Handles AddBtn.Click, ContextOpenItem.Click
+        AddPath()
+    End Sub
+
+    Private Sub OnBrowsePathClick(ByVal sender As Object, ByVal e As EventArgs) Handles SelFolderBtn.Click, ContextSelectItem.Click
+        If FolderDialog.ShowDialog(Me) = DialogResult.OK Then AddPath(FolderDialog.SelectedPath)
+    End Sub
+
+    Private Sub OnRemovePathClick(ByVal sender As Object, ByVal e As EventArgs) Handles RemoveBtn.Click, ContextDeleteItem.Click
+        For Each listItem As ListViewItem In PathListView.SelectedItems
+            PathListView.Items.Remove(listItem)
+        Next
+        PathListButtonState()
+    End Sub
+
+    Private Sub OnPathSelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles PathListView.SelectedIndexChanged
+        PathListButtonState()
+    End Sub
+
+    ''' <summary>
+    ''' Fills FolderTree with the machine's drives; a folder's subfolders are listed when it is
+    ''' expanded. Each node's Tag is its full path, which AddPath reads.
+    ''' </summary>
+    Private Sub RefreshFolderTree() Handles RefreshFolderTreeButton.Click
+        FolderTree.Nodes.Clear()
+        For Each drive As String In Directory.GetLogicalDrives()
+            AddFolderNode(FolderTree.Nodes, drive)
+        Next
+    End Sub
+
+    Private Sub AddFolderNode(ByVal nodes As TreeNodeCollection, ByVal folderPath As String)
+        Dim name As String = Path.GetFileName(folderPath.TrimEnd(Path.DirectorySeparatorChar))
+        Dim node As TreeNode = nodes.Add(If(name = String.Empty, folderPath, name))
+        node.Tag = folderPath
+        node.Nodes.Add(String.Empty)
+    End Sub
+
+    Private Sub OnFolderTreeExpand(ByVal sender As Object, ByVal e As TreeViewCancelEventArgs) Handles FolderTree.BeforeExpand
+        e.Node.Nodes.Clear()
+        Try
+            For Each folder As String In Directory.GetDirectories(CStr(e.Node.Tag))
+                AddFolderNode(e.Node.Nodes, folder)
+            Next
+        Catch ex As Exception
+            ' A folder that can't be read shows no subfolders.
+        End Try
     End Sub
 
 End Class

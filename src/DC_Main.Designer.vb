@@ -634,6 +634,7 @@ Partial Class DC_Main
         Me.PathListView.FullRowSelect = True
         Me.PathListView.HideSelection = False
         Me.PathListView.Location = New System.Drawing.Point(37, 32)
+        Me.PathListView.ContextMenuStrip = Me.ListContextMenu
         Me.PathListView.Name = "PathListView"
         Me.PathListView.Size = New System.Drawing.Size(389, 185)
         Me.PathListView.SmallImageList = Me.ThumbnailImages
@@ -1229,6 +1230,7 @@ Partial Class DC_Main
         Me.FileListView.UseCompatibleStateImageBehavior = False
         Me.FileListView.View = System.Windows.Forms.View.Details
         Me.FileListView.Visible = False
+        Me.FileListView.ContextMenuStrip = Me.TreeContextMenu
         '
         'Label1
         '

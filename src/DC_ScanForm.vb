@@ -22,8 +22,8 @@ Public Class DC_ScanForm
 
     Private Sub DC_ScanForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        Me.Icon = DC_MainForm.Icon
-        Me.ScanIcon.Image = DC_MainForm.Form_Icon.Image
+        Me.Icon = DC_Main.Icon
+        Me.ScanIcon.Image = DC_Main.LogoPictureBox.Image
         ' Cancel is enabled only once a scan actually starts.
         Button2.Enabled = False
 
@@ -784,17 +784,17 @@ Public Class DC_ScanForm
                     Dim MyDuplicatesArr() As ListViewItem = DirectCast(DC_DupesLst.ToArray(GetType(ListViewItem)), ListViewItem())
                     ' AllowListChkUpdate stays false while the whole array is added in one
                     ' AddRange call, and is set back to true afterwards.
-                    DC_MainForm.AllowListChkUpdate = False
-                    DC_MainForm.SuspendLayout()
-                    DC_MainForm.ResultsListView.Items.AddRange(MyDuplicatesArr)
-                    DC_MainForm.ResumeLayout()
+                    DC_Main.AllowListChkUpdate = False
+                    DC_Main.SuspendLayout()
+                    DC_Main.FileListView.Items.AddRange(MyDuplicatesArr)
+                    DC_Main.ResumeLayout()
                 End If
                 Me.Text = AppState.GetTranslation(131, String.Empty, String.Empty, String.Empty)
-                DC_MainForm.ToolStripStatusLabel1.Text = AppState.GetTranslation(131, String.Empty, String.Empty, String.Empty)
-                DC_MainForm.ResultsListView.Visible = True
-                DC_MainForm.SelectCheckedItemsToolStripMenuItem.Enabled = True
+                DC_Main.StatusLabel.Text = AppState.GetTranslation(131, String.Empty, String.Empty, String.Empty)
+                DC_Main.FileListView.Visible = True
+                DC_Main.SecondToolButton.Enabled = True
 
-                DC_MainForm.AllowListChkUpdate = True
+                DC_Main.AllowListChkUpdate = True
 
                 iconDupes.Visible = True
                 iconTime.Visible = True
@@ -809,16 +809,16 @@ Public Class DC_ScanForm
                 ProgLbl1.Text = AppState.GetTranslation(131, String.Empty, String.Empty, String.Empty)
                 ProgLbl2.Text = AppState.GetTranslation(128, CStr(ScanResultMe.Index) & "/" & CStr(ScanResultMe.F_Count), String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & ScanResultMe.TotalSizeStr & ResourceStrings2.GetString(1441345697)
                 ProgLbl3.Text = AppState.GetTranslation(129, CStr(AppState.PendingCount), String.Empty, String.Empty)
-                ProgLbl4.Text = AppState.GetTranslation(130, CStr(DC_MainForm.ResultsListView.Items.Count), String.Empty, String.Empty) & vbNewLine & AppState.FormatFileSize(ScanResultMe.TotalSize) & ResourceStrings2.GetString(1441345697)
+                ProgLbl4.Text = AppState.GetTranslation(130, CStr(DC_Main.FileListView.Items.Count), String.Empty, String.Empty) & vbNewLine & AppState.FormatFileSize(ScanResultMe.TotalSize) & ResourceStrings2.GetString(1441345697)
                 If AppState.PendingCount > 0 Then
                     InfoLbl.Text = AppState.GetTranslation(132, String.Empty, String.Empty, String.Empty)
                 Else
                     InfoLbl.Text = AppState.GetTranslation(134, String.Empty, String.Empty, String.Empty)
                 End If
-                DC_MainForm.ListCheckedCountToolStripMenuItem.Text = AppState.GetTranslation(49, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & CStr(DC_MainForm.ResultsListView.Items.Count) & ResourceStrings2.GetString(1441345697)
+                DC_Main.MainTabs.TabPages(1).Text = AppState.GetTranslation(49, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & CStr(DC_Main.FileListView.Items.Count) & ResourceStrings2.GetString(1441345697)
                 ' Column 7 holds the group number, so sorting on it keeps each group's files
                 ' together.
-                ListViewSortHelper.SortListViewColumn(DC_MainForm.ResultsListView, 7, True, True)
+                ListViewSortHelper.SortListViewColumn(DC_Main.FileListView, 7, True, True)
             Catch ex As Exception
                 MsgBox(ResourceStrings2.GetString(1441347952) & ex.Message)
             End Try
@@ -833,7 +833,7 @@ Public Class DC_ScanForm
     Public Sub SetUpScanForm()
 
         Button2.Text = String.Empty
-        Me.Text = DC_MainForm.Text
+        Me.Text = DC_Main.Text
 
         ProgLbl1.Text = String.Empty
         ProgLbl2.Text = String.Empty
@@ -853,8 +853,8 @@ Public Class DC_ScanForm
         ScanFinIcon.Visible = False
         OpenForm = True
 
-        DC_MainForm.ResultsListView.Items.Clear()
-        DC_MainForm.ListCheckedCount = 0
+        DC_Main.FileListView.Items.Clear()
+        DC_Main.ListCheckedCount = 0
     End Sub
     ''' <summary>
     ''' Every early exit calls _GoScan_Finished so the buttons and the main window are restored.
@@ -873,21 +873,21 @@ Public Class DC_ScanForm
             Button2.Enabled = True
             CloseBtn.Enabled = False
 
-            ModuleBW1.DupCheck_IncludeSub = DC_MainForm.mScanSubChk.Checked
-            ModuleBW1.DupCheck_ID3 = DC_MainForm.mCheckMusicTagsChk.Checked
-            ModuleBW1.DupCheck_EXIF = DC_MainForm.ScanMediaTagsChk.Checked
-            ModuleBW1.DupCheck_IPTC = DC_MainForm.ScanMediaAttrChk.Checked
+            ModuleBW1.DupCheck_IncludeSub = DC_Main.mScanSubChk.Checked
+            ModuleBW1.DupCheck_ID3 = DC_Main.ShowHiddenMenuItem.Checked
+            ModuleBW1.DupCheck_EXIF = DC_Main.ShowSizesMenuItem.Checked
+            ModuleBW1.DupCheck_IPTC = DC_Main.ReadImageTagsItem.Checked
             ModuleBW1.DupCheck_ExifIPTCMode = 0
-            If DC_MainForm.ScanHighResCountChk.Checked And DC_MainForm.SelHighResVal.Checked Then ModuleBW1.DupCheck_ExifIPTCMode = 1
-            If DC_MainForm.ScanHighResCountChk.Checked And DC_MainForm.SelHighResName.Checked Then ModuleBW1.DupCheck_ExifIPTCMode = 2
+            If DC_Main.ReportMenuItem.Checked And DC_Main.RescanMenuItem.Checked Then ModuleBW1.DupCheck_ExifIPTCMode = 1
+            If DC_Main.ReportMenuItem.Checked And DC_Main.ReportSaveMenuItem.Checked Then ModuleBW1.DupCheck_ExifIPTCMode = 2
             ModuleBW1.CheckCount = 0
 
             AppState.IsBusy = False
-            If DC_MainForm.SameCRC.Checked Then
+            If DC_Main.SameCRC.Checked Then
                 AppState.IsBusy = True
                 ModuleBW1.CheckSameCrc = True
                 ModuleBW1.CheckCount += 1
-                DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_MainForm.SameCRC.Text
+                DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameCRC.Text
                 Select Case AppState.HashType
                     Case 0
                         DupFoundCheckBoxes = DupFoundCheckBoxes & ResourceStrings2.GetString(1441349556)
@@ -903,41 +903,41 @@ Public Class DC_ScanForm
             ' Size is not counted separately when hashing, because hash comparison already
             ' requires equal size; otherwise a pair would be credited twice. Tag criteria are
             ' likewise only added when hashing is off.
-            If DC_MainForm.SameSize.Checked And Not DC_MainForm.SameCRC.Checked Then
+            If DC_Main.SameSize.Checked And Not DC_Main.SameCRC.Checked Then
                 ModuleBW1.CheckSameSize = True
                 ModuleBW1.CheckCount += 1
-                DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_MainForm.SameSize.Text & ")"
+                DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameSize.Text & ")"
             End If
-            If DC_MainForm.SameDate.Checked Then
+            If DC_Main.SameDate.Checked Then
                 ModuleBW1.CheckSameDate = True
                 ModuleBW1.CheckCount += 1
-                DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_MainForm.SameDate.Text & ")"
+                DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameDate.Text & ")"
             End If
-            If DC_MainForm.SameCrDateChk.Checked Then
+            If DC_Main.SameCrDateChk.Checked Then
                 ModuleBW1.CheckSameCrDate = True
                 ModuleBW1.CheckCount += 1
-                DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_MainForm.SameCrDateChk.Text & ")"
+                DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameCrDateChk.Text & ")"
             End If
-            If DC_MainForm.SameName.Checked Then
+            If DC_Main.SameName.Checked Then
                 ModuleBW1.CheckSameName = True
                 ModuleBW1.CheckCount += 1
-                DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_MainForm.SameName.Text & ")"
+                DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameName.Text & ")"
             End If
             If ModuleBW1.DupCheck_ID3 Then
-                If DC_MainForm.SameArtistMP3.Checked And Not DC_MainForm.SameCRC.Checked Then
+                If DC_Main.SameArtistMP3.Checked And Not DC_Main.SameCRC.Checked Then
                     ModuleBW1.CheckSameMp3Artist = True
                     ModuleBW1.CheckCount += 1
-                    DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_MainForm.SameArtistMP3.Text & ")"
+                    DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameArtistMP3.Text & ")"
                 End If
-                If DC_MainForm.SameTitleMP3.Checked And Not DC_MainForm.SameCRC.Checked Then
+                If DC_Main.SameTitleMP3.Checked And Not DC_Main.SameCRC.Checked Then
                     ModuleBW1.CheckSameMp3Title = True
                     ModuleBW1.CheckCount += 1
-                    DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_MainForm.SameTitleMP3.Text & ")"
+                    DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameTitleMP3.Text & ")"
                 End If
-                If DC_MainForm.SameAlbumMP3.Checked And Not DC_MainForm.SameCRC.Checked Then
+                If DC_Main.SameAlbumMP3.Checked And Not DC_Main.SameCRC.Checked Then
                     ModuleBW1.CheckSameMp3Albm = True
                     ModuleBW1.CheckCount += 1
-                    DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_MainForm.SameAlbumMP3.Text & ")"
+                    DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameAlbumMP3.Text & ")"
                 End If
             End If
 
@@ -948,8 +948,8 @@ Public Class DC_ScanForm
 
             ' Patterns are separated by semicolons and trimmed, so "*.jpg; *.png" gives "*.jpg"
             ' and "*.png".
-            ModuleBW1.ScanFiltersLst = Split(DC_MainForm.FileFilter.Text, ";")
-            ModuleBW1.ExcludeFiltersLst = Split(DC_MainForm.ExcludeFilter.Text, ";")
+            ModuleBW1.ScanFiltersLst = Split(DC_Main.FileFilter.Text, ";")
+            ModuleBW1.ExcludeFiltersLst = Split(DC_Main.ExcludeFilter.Text, ";")
 
             ModuleBW1.ScanFiltersCnt = ModuleBW1.ScanFiltersLst.Length
             ModuleBW1.ExcludeFiltersCnt = ModuleBW1.ExcludeFiltersLst.Length
@@ -969,7 +969,7 @@ Public Class DC_ScanForm
             ReDim ModuleBW1.ScanFolderLst(0)
             ' Items carrying that tag are scan roots; all others become lowercase exclusions
             ' stored from index 1.
-            For Each Curr_FolderLst As ListViewItem In DC_MainForm.PathListView.Items
+            For Each Curr_FolderLst As ListViewItem In DC_Main.PathListView.Items
                 If Curr_FolderLst.Tag = ResourceStrings2.GetString(1441345614) Then
                     CurrentFolderListIndex += 1
                     ReDim Preserve DC_ScanLst(CurrentFolderListIndex)
@@ -1006,12 +1006,12 @@ Public Class DC_ScanForm
             ReDim DC_FileLst(0)
             ReDim DC_SubScanLst(0)
 
-            DC_MainForm.FilterByFileSizeComboBox.SelectedIndex = 1
-            If Not DC_MainForm.FIleSizeZeroKBMin.Checked Then
+            DC_Main.MainTabs.SelectedIndex = 1
+            If Not DC_Main.UseDateCheck.Checked Then
                 ' Input is in KB, and Val gives 0 for non-numeric text, so "500" becomes 512000
                 ' bytes. A maximum below the minimum means no upper limit.
-                ModuleBW1.MinFileSize = Val(DC_MainForm.MinFileSizeTxt.Text) * 1024
-                ModuleBW1.MaxFileSize = Val(DC_MainForm.MaxFileSizeTxt.Text) * 1024
+                ModuleBW1.MinFileSize = Val(DC_Main.MinFileSizeTxt.Text) * 1024
+                ModuleBW1.MaxFileSize = Val(DC_Main.MaxFileSizeTxt.Text) * 1024
                 If ModuleBW1.MaxFileSize < ModuleBW1.MinFileSize Then
                     ModuleBW1.MaxFileSize = -1
                 End If
@@ -1021,19 +1021,19 @@ Public Class DC_ScanForm
             End If
 
             ModuleBW1.DateType = 0
-            If DC_MainForm.FilterLastWriteBtn.Checked Then
+            If DC_Main.NameModeRadio.Checked Then
                 ModuleBW1.DateType = 1
             End If
             ' Checked last, so it wins if both buttons are checked.
-            If DC_MainForm.FilterCreateBtn.Checked Then
+            If DC_Main.ExactModeRadio.Checked Then
                 ModuleBW1.DateType = 2
             End If
-            ModuleBW1.StartDate = DC_MainForm.FilterStartDate.Value
-            ModuleBW1.EndDate = DC_MainForm.FilterEndDate.Value
+            ModuleBW1.StartDate = DC_Main.MinDatePicker.Value
+            ModuleBW1.EndDate = DC_Main.MaxDatePicker.Value
 
-            DC_MainForm.StartUp1_PNL_Preview.Visible = False
+            DC_Main.Label1.Visible = False
             ' The main window is hidden during the scan and shown again by _GoScan_Finished.
-            DC_MainForm.Visible = False
+            DC_Main.Visible = False
             iconDrive.Visible = True
             InfoLbl.Text = AppState.GetTranslation(229, String.Empty, String.Empty, String.Empty) & ":" & vbNewLine & DupFoundCheckBoxes
             ProgressBar1.Visible = True
@@ -1064,8 +1064,8 @@ Public Class DC_ScanForm
         End Try
         CloseBtn.Enabled = True
         Button2.Enabled = False
-        DC_MainForm.Visible = True
-        DC_MainForm.Refresh()
+        DC_Main.Visible = True
+        DC_Main.Refresh()
     End Sub
     Private Sub DC_CancelScan(sender As Object, e As EventArgs) Handles Button2.Click
         If MsgBox(AppState.GetTranslation(179, String.Empty, String.Empty, String.Empty), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -1074,7 +1074,7 @@ Public Class DC_ScanForm
     End Sub
     Private Sub CloseBtn_Click(sender As Object, e As EventArgs) Handles CloseBtn.Click
         Me.Close()
-        DC_MainForm.ResultsListView.Refresh()
+        DC_Main.FileListView.Refresh()
     End Sub
 
     Private Sub StatsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles StatsBtn.Click

@@ -32,7 +32,7 @@ Friend NotInheritable Class DuplicateActionForm
     Private Sub DuplicateActionForm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         '//Set the visual display settings here...
-        FolderButton.Image = AppHost.Instance.MainForm.SelFolderBtn.Image
+        FolderButton.Image = My.Forms.DC_Main.SelFolderBtn.Image
 
         '//Enable or disable the action buttons... 
         Call ManageButtons()
@@ -135,12 +135,12 @@ Friend NotInheritable Class DuplicateActionForm
     '//Enable or disable the action buttons... 
     Private Sub ManageButtons()
 
-        Dim Selllevel As Integer = AppHost.Instance.MainForm.FileListView.CheckedIndices.Count
+        Dim Selllevel As Integer = My.Forms.DC_Main.FileListView.CheckedIndices.Count
         Dim SellSize As Double = 0
 
-        For Each i As Integer In AppHost.Instance.MainForm.FileListView.CheckedIndices
+        For Each i As Integer In My.Forms.DC_Main.FileListView.CheckedIndices
             ' The byte size is read from the tag of column 2 and summed for the selection label.
-            SellSize += Val(AppHost.Instance.MainForm.FileListView.Items(i).SubItems(2).Tag)
+            SellSize += Val(My.Forms.DC_Main.FileListView.Items(i).SubItems(2).Tag)
         Next
 
         If Selllevel = 0 Then
@@ -181,10 +181,10 @@ Friend NotInheritable Class DuplicateActionForm
 
         Me.Cursor = Cursors.WaitCursor
 
-        itemcount = AppHost.Instance.MainForm.FileListView.Items.Count
+        itemcount = My.Forms.DC_Main.FileListView.Items.Count
 
         ' With nothing checked no action runs.
-        If AppHost.Instance.MainForm.FileListView.CheckedIndices.Count = 0 Then
+        If My.Forms.DC_Main.FileListView.CheckedIndices.Count = 0 Then
             Me.Cursor = Cursors.Default
             Return False
         End If
@@ -193,7 +193,7 @@ Friend NotInheritable Class DuplicateActionForm
         For i = 0 To itemcount - 1
 
             '//Get the group iD
-            Duplicate_Group = CInt(AppHost.Instance.MainForm.FileListView.Items(i).SubItems(7).Text)
+            Duplicate_Group = CInt(My.Forms.DC_Main.FileListView.Items(i).SubItems(7).Text)
             '//Increment the counter for the total similar for this entry
             Total_Similar_In_List(Duplicate_Group) = Total_Similar_In_List(Duplicate_Group) + 1
 
@@ -204,10 +204,10 @@ Friend NotInheritable Class DuplicateActionForm
         '//Add up all the files that could have a possible problem
         For i = 0 To itemcount - 1
 
-            Duplicate_Group = CInt(AppHost.Instance.MainForm.FileListView.Items(i).SubItems(7).Text)
+            Duplicate_Group = CInt(My.Forms.DC_Main.FileListView.Items(i).SubItems(7).Text)
 
             '//If it is checked, then increment it...
-            If AppHost.Instance.MainForm.FileListView.Items(i).Checked Then
+            If My.Forms.DC_Main.FileListView.Items(i).Checked Then
                 Ckd_Similar_In_List(Duplicate_Group) = Ckd_Similar_In_List(Duplicate_Group) + 1
                 '//Check if every file in the group has been selected...
                 If Ckd_Similar_In_List(Duplicate_Group) = Total_Similar_In_List(Duplicate_Group) Then
@@ -265,12 +265,12 @@ Friend NotInheritable Class DuplicateActionForm
 
         If ManageListView(False) Then
 
-            ListLevels = AppHost.Instance.MainForm.FileListView.CheckedIndices.Count
+            ListLevels = My.Forms.DC_Main.FileListView.CheckedIndices.Count
             If MsgBox(AppState.GetTranslation(23, CStr(ListLevels), String.Empty, String.Empty), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, AppState.GetTranslation(13, String.Empty, String.Empty, String.Empty)) = MsgBoxResult.Yes Then
                 Call StoreList(True)
 
                 '//Change captions
-                AppHost.Instance.MainForm.StatusLabel.Text = AppState.GetTranslation(24, String.Empty, String.Empty, String.Empty)
+                My.Forms.DC_Main.StatusLabel.Text = AppState.GetTranslation(24, String.Empty, String.Empty, String.Empty)
                 SelectionLabel.Text = AppState.GetTranslation(24, String.Empty, String.Empty, String.Empty)
                 ProgressBar.Value = 0
                 ProgressBar.Maximum = ListLevels
@@ -303,13 +303,13 @@ Friend NotInheritable Class DuplicateActionForm
 
         If ManageListView(True) Then
 
-            ListLevels = AppHost.Instance.MainForm.FileListView.CheckedIndices.Count
+            ListLevels = My.Forms.DC_Main.FileListView.CheckedIndices.Count
             If MsgBox(AppState.GetTranslation(34, CStr(ListLevels), String.Empty, String.Empty), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, AppState.GetTranslation(17, String.Empty, String.Empty, String.Empty)) = MsgBoxResult.Yes Then
                 ' The whole list is stored because the link targets are unchecked rows.
                 Call StoreList(False)
 
                 '//Change captions
-                AppHost.Instance.MainForm.StatusLabel.Text = AppState.GetTranslation(41, String.Empty, String.Empty, String.Empty)
+                My.Forms.DC_Main.StatusLabel.Text = AppState.GetTranslation(41, String.Empty, String.Empty, String.Empty)
                 SelectionLabel.Text = AppState.GetTranslation(41, String.Empty, String.Empty, String.Empty)
                 ProgressBar.Value = 0
                 ProgressBar.Maximum = ListLevels
@@ -334,7 +334,7 @@ Friend NotInheritable Class DuplicateActionForm
 
         If ManageListView(False) Then
 
-            ListLevels = AppHost.Instance.MainForm.FileListView.CheckedIndices.Count
+            ListLevels = My.Forms.DC_Main.FileListView.CheckedIndices.Count
             RenPre = RenamePrefixBox.Text
             RenSuf = RenameSuffixBox.Text
             ' With no prefix and no suffix the new name would equal the old one, so nothing runs.
@@ -342,7 +342,7 @@ Friend NotInheritable Class DuplicateActionForm
             If MsgBox(AppState.GetTranslation(191, CStr(ListLevels), String.Empty, String.Empty), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, AppState.GetTranslation(194, String.Empty, String.Empty, String.Empty)) = MsgBoxResult.Yes Then
                 Call StoreList(True)
 
-                AppHost.Instance.MainForm.StatusLabel.Text = AppState.GetTranslation(36, String.Empty, String.Empty, String.Empty)
+                My.Forms.DC_Main.StatusLabel.Text = AppState.GetTranslation(36, String.Empty, String.Empty, String.Empty)
                 SelectionLabel.Text = AppState.GetTranslation(36, String.Empty, String.Empty, String.Empty)
                 ProgressBar.Value = 0
                 ProgressBar.Maximum = ListLevels
@@ -392,7 +392,7 @@ Friend NotInheritable Class DuplicateActionForm
 
         If ManageListView(False) Then
 
-            ListLevels = AppHost.Instance.MainForm.FileListView.CheckedIndices.Count
+            ListLevels = My.Forms.DC_Main.FileListView.CheckedIndices.Count
 
             Dim ConfirmMessage As String
             If Move Then
@@ -406,7 +406,7 @@ Friend NotInheritable Class DuplicateActionForm
                 Call StoreList(True)
 
                 '//Change captions...
-                AppHost.Instance.MainForm.StatusLabel.Text = AppState.GetTranslation(36, String.Empty, String.Empty, String.Empty)
+                My.Forms.DC_Main.StatusLabel.Text = AppState.GetTranslation(36, String.Empty, String.Empty, String.Empty)
                 SelectionLabel.Text = AppState.GetTranslation(36, String.Empty, String.Empty, String.Empty)
                 ProgressBar.Value = 0
                 ProgressBar.Maximum = ListLevels
@@ -475,19 +475,19 @@ Friend NotInheritable Class DuplicateActionForm
             ' list rows in ascending order, so each stored row stays valid as the loop moves down.
             For i = OldIndex.Length - 1 To 0 Step -1
                 If MoveItem = ResourceStrings2.GetString(1441342363) Then
-                    AppHost.Instance.MainForm.FileListView.Items(ScanFileLevel(i)).Text = OldIndex(i)
+                    My.Forms.DC_Main.FileListView.Items(ScanFileLevel(i)).Text = OldIndex(i)
                 ElseIf MoveItem = ResourceStrings2.GetString(1441342336) Then
                     ' Hard-link mode stored the whole list, so i is the list row; the other modes
                     ' map through ScanFileLevel.
                     If OldIndex(i) = String.Empty Then
                         ' Keep the main form's checked counter in step with the rows being
                         ' removed.
-                        If AppHost.Instance.MainForm.FileListView.Items(i).Checked = True Then AppHost.Instance.MainForm.ListCheckedCount -= 1
-                        AppHost.Instance.MainForm.FileListView.Items.RemoveAt(i)
+                        If My.Forms.DC_Main.FileListView.Items(i).Checked = True Then My.Forms.DC_Main.ListCheckedCount -= 1
+                        My.Forms.DC_Main.FileListView.Items.RemoveAt(i)
                     End If
                 ElseIf OldIndex(i) = String.Empty Then
-                    If AppHost.Instance.MainForm.FileListView.Items(ScanFileLevel(i)).Checked = True Then AppHost.Instance.MainForm.ListCheckedCount -= 1
-                    AppHost.Instance.MainForm.FileListView.Items.RemoveAt(ScanFileLevel(i))
+                    If My.Forms.DC_Main.FileListView.Items(ScanFileLevel(i)).Checked = True Then My.Forms.DC_Main.ListCheckedCount -= 1
+                    My.Forms.DC_Main.FileListView.Items.RemoveAt(ScanFileLevel(i))
                 End If
             Next
 
@@ -502,7 +502,7 @@ Friend NotInheritable Class DuplicateActionForm
         End If
 
         ' The results tab shows the row count left after removals.
-        AppHost.Instance.MainForm.MainTabs.TabPages(1).Text = AppState.GetTranslation(25, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & CStr(AppHost.Instance.MainForm.FileListView.Items.Count) & ResourceStrings2.GetString(1441345697)
+        My.Forms.DC_Main.MainTabs.TabPages(1).Text = AppState.GetTranslation(25, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & CStr(My.Forms.DC_Main.FileListView.Items.Count) & ResourceStrings2.GetString(1441345697)
 
         MoveMessage = String.Empty
         If Skipped > 0 Then
@@ -539,9 +539,9 @@ Friend NotInheritable Class DuplicateActionForm
 
         If Messagelist <> String.Empty Then
             '//Display any failed messages
-            AppHost.Instance.ErrorList.AddText(Messagelist)
-            If Not AppHost.Instance.ErrorList.Visible Then
-                AppHost.Instance.ErrorList.Show(AppHost.Instance.MainForm)
+            My.Forms.ErrorList.AddText(Messagelist)
+            If Not My.Forms.ErrorList.Visible Then
+                My.Forms.ErrorList.Show(My.Forms.DC_Main)
             End If
         End If
 
@@ -549,12 +549,12 @@ Friend NotInheritable Class DuplicateActionForm
         If DeleteFail > 0 Then MoveMessage = MoveMessage & ResourceStrings2.GetString(1441345606) & AppState.GetTranslation(30, CStr(DeleteFail), String.Empty, String.Empty)
 
         '//Enable the buttons...
-        AppHost.Instance.MainForm.ResetButtons()
-        AppHost.Instance.MainForm.StatusLabel.Text = AppState.GetTranslation(5, String.Empty, String.Empty, String.Empty)
+        My.Forms.DC_Main.ResetButtons()
+        My.Forms.DC_Main.StatusLabel.Text = AppState.GetTranslation(5, String.Empty, String.Empty, String.Empty)
 
         ' Copy and rename leave every row in the list, so the checked count does not change.
         If Not (MoveItem = ResourceStrings2.GetString(1441342019) Or MoveItem = ResourceStrings2.GetString(1441342363)) Then
-            AppHost.Instance.MainForm.UpdateCheckedCount(False)
+            My.Forms.DC_Main.UpdateCheckedCount(False)
         End If
 
         Select Case MoveItem
@@ -575,7 +575,7 @@ Friend NotInheritable Class DuplicateActionForm
 
         '//If in move or copy mode, ask to view the directory...
         If Success > 0 And (MoveItem = ResourceStrings2.GetString(1441342030) Or MoveItem = ResourceStrings2.GetString(1441342019)) Then
-            AppHost.Instance.MainForm.ResetButtons()
+            My.Forms.DC_Main.ResetButtons()
             '//Ask if you want to go to the directory...
             MoveMessage = String.Empty
             MoveMessage &= AppState.GetTranslation(38, CStr(Success), String.Empty, String.Empty)
@@ -607,8 +607,8 @@ Friend NotInheritable Class DuplicateActionForm
             ReDim ScanFileLevel(ListLevels - 1)
             Dim ii As Integer = 0
 
-            For Each i As Integer In AppHost.Instance.MainForm.FileListView.CheckedIndices
-                With AppHost.Instance.MainForm.FileListView.Items(i)
+            For Each i As Integer In My.Forms.DC_Main.FileListView.CheckedIndices
+                With My.Forms.DC_Main.FileListView.Items(i)
                     ' Column 1 holds the folder and the item text the file name; the actions join
                     ' them with Path.Combine.
                     OldFullPath(ii) = .SubItems(1).Text
@@ -620,7 +620,7 @@ Friend NotInheritable Class DuplicateActionForm
 
         Else
 
-            Dim ListCount As Integer = AppHost.Instance.MainForm.FileListView.Items.Count - 1
+            Dim ListCount As Integer = My.Forms.DC_Main.FileListView.Items.Count - 1
 
             ReDim OldIndex(ListCount)
             ReDim OldFullPath(ListCount)
@@ -628,7 +628,7 @@ Friend NotInheritable Class DuplicateActionForm
             ReDim ByteLevel(ListCount)
 
             For ij As Integer = 0 To ListCount
-                With AppHost.Instance.MainForm.FileListView.Items(ij)
+                With My.Forms.DC_Main.FileListView.Items(ij)
                     OldFullPath(ij) = .SubItems(1).Text
                     OldIndex(ij) = .Text
                     ListChecked(ij) = .Checked

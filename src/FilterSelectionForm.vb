@@ -6,11 +6,11 @@ Friend Class FilterSelectionForm
             Dim ListItemIndex As Integer = -1
             ' An empty filter selects the first entry unless a later entry's pattern also matches.
             ' When several patterns match, the last one wins.
-            If sMain.FileFilter.Text = String.Empty Then ListItemIndex = 0
+            If DC_Main.FileFilter.Text = String.Empty Then ListItemIndex = 0
 
             For i As Integer = 0 To AppState.FileTypeNames.Length - 1
                 FilterList.Items.Insert(i, AppState.FileTypeNames(i))
-                If AppState.FileTypeFilters(i) = (sMain.FileFilter.Text) Then ListItemIndex = i
+                If AppState.FileTypeFilters(i) = (DC_Main.FileFilter.Text) Then ListItemIndex = i
             Next i
 
             ' The current pattern has no saved name, so an extra entry is added after the named
@@ -41,7 +41,7 @@ Friend Class FilterSelectionForm
         ' The extra unnamed entry sits past the named range, so choosing it keeps the main form's
         ' filter unchanged.
         If FilterList.SelectedIndex > -1 And FilterList.SelectedIndex < AppState.FileTypeNames.Length Then
-            sMain.FileFilter.Text = AppState.FileTypeFilters(FilterList.SelectedIndex)
+            DC_Main.FileFilter.Text = AppState.FileTypeFilters(FilterList.SelectedIndex)
         End If
         Me.Close()
     End Sub
@@ -84,7 +84,7 @@ Friend Class FilterSelectionForm
                 FilterList.Items.RemoveAt(FilterList.Items.Count - 1)
             End If
             AppState.FileTypeNames(ListItemIndex) = InputstringtoAdd
-            AppState.FileTypeFilters(ListItemIndex) = sMain.FileFilter.Text
+            AppState.FileTypeFilters(ListItemIndex) = DC_Main.FileFilter.Text
             FilterList.SelectedIndex = ListItemIndex
             SaveButton.Enabled = False
         Catch ex As Exception
@@ -97,7 +97,7 @@ Friend Class FilterSelectionForm
             SelectedTypeLabel.Text = AppState.FileTypeFilters(FilterList.SelectedIndex)
         Else
             ' The extra unnamed entry shows the main form's current pattern.
-            SelectedTypeLabel.Text = sMain.FileFilter.Text
+            SelectedTypeLabel.Text = DC_Main.FileFilter.Text
         End If
     End Sub
 

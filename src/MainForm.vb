@@ -60,7 +60,7 @@ Partial Friend Class MainForm
         Try
             If FileName <> LastFile Then
                 Me.Cursor = Cursors.WaitCursor
-                Form10.Cursor = Cursors.WaitCursor 'paranoid
+                DC_Main.Cursor = Cursors.WaitCursor 'paranoid
                 ' Clearing and refreshing first stops the previous picture from lingering while a
                 ' large file loads.
                 ImageBox.Image = Nothing
@@ -84,7 +84,7 @@ Partial Friend Class MainForm
                     ImageBox.SizeMode = PictureBoxSizeMode.CenterImage
                 End If
                 Me.Cursor = Cursors.Arrow
-                Form10.Cursor = Cursors.Arrow 'paranoid
+                DC_Main.Cursor = Cursors.Arrow 'paranoid
                 Me.Text = AppState.GetTranslation(102, String.Empty, String.Empty, String.Empty) & "(" & ImageBox.Image.Width & " x " & ImageBox.Image.Height
                 ' Set only after a successful load. After an error the same name is tried again on
                 ' the next call.
@@ -95,7 +95,7 @@ Partial Friend Class MainForm
             End If
         Catch oopsA As Exception
             Me.Cursor = Cursors.Default
-            Form10.Cursor = Cursors.Default
+            DC_Main.Cursor = Cursors.Default
             StatusLabel.Text = "Error.. " & oopsA.Message
             ImageBox.Image = Nothing
         End Try

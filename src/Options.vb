@@ -87,7 +87,7 @@ Public Class Options
 
         ' Only colour picks set _optchange, so a font change alone never recolours the list.
         ' AndAlso skips reading the list view when no colour changed.
-        If _optchange AndAlso AppHost.DupeCleanerForm.CurrentScan.FilesListView.Items.Count > 0 Then
+        If _optchange AndAlso My.Forms.DC_Main.FileListView.Items.Count > 0 Then
             ListViewHelpers.ColorAlternateRows()
         End If
     End Sub

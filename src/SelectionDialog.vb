@@ -4,7 +4,7 @@ Imports System.Text
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' Checks or unchecks rows of frmMain.lvwCheck. Each rule works on every row, or only on the
+''' Checks or unchecks rows of DC_Main.FileListView. Each rule works on every row, or only on the
 ''' selected rows when SelectedRowsOnlyCheckBox is enabled and checked.
 ''' </summary>
 Friend NotInheritable Class SelectionDialog
@@ -22,18 +22,18 @@ Friend NotInheritable Class SelectionDialog
   ''' Skipped while a bulk check update holds AllowListChkUpdate False.
   ''' </summary>
   Private Sub SelectionDialog_Activated(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles MyBase.Activated
-    If frmMain.AllowListChkUpdate Then
+    If DC_Main.AllowListChkUpdate Then
       UpdateControlStates()
     End If
   End Sub
 
   Private Sub SelectionDialog_Load(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles MyBase.Load
     If doinit Then
-      SelectFolderButton.Image = frmMain.SelFolderBtn.Image
+      SelectFolderButton.Image = DC_Main.SelFolderBtn.Image
 
-      'Add the column names from frmMain.lvwCheck to the column combo box item list (this cannot be done from design view)
+      'Add the column names from DC_Main.FileListView to the column combo box item list (this cannot be done from design view)
       Dim currentColumn As ColumnHeader
-      For Each currentColumn In frmMain.lvwCheck.Columns
+      For Each currentColumn In DC_Main.FileListView.Columns
         ' Inserting at the column's own index keeps each combo position equal to its column index.
         ' SelByPattern uses ColumnComboBox.SelectedIndex directly as the SubItems index.
         ColumnComboBox.Items.Insert(currentColumn.Index, currentColumn.Text)
@@ -43,8 +43,8 @@ Friend NotInheritable Class SelectionDialog
       doinit = False
 
       'Set button images to reduce memory hits
-      UncheckButton.Image = frmMain.MarkAllButOneBtn.Image
-      InvertSelectionButton.Image = frmMain.UnMarkElementBtn.Image
+      UncheckButton.Image = DC_Main.LanguageMenuItem.Image
+      InvertSelectionButton.Image = DC_Main.OpenFolderMenuItem.Image
     End If
   End Sub
 
@@ -68,9 +68,9 @@ Friend NotInheritable Class SelectionDialog
       SelectBitRateButton.Enabled = True
       SelectTimeButton.Enabled = True
     End If
-    If frmMain.lvwCheck.SelectedIndices.Count > 0 Then
+    If DC_Main.FileListView.SelectedIndices.Count > 0 Then
       SelectedRowsOnlyCheckBox.Enabled = True
-      SelectedRowsOnlyCheckBox.Text = AppState.GetTranslation(264, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & CStr(frmMain.lvwCheck.SelectedIndices.Count) & ResourceStrings2.GetString(1441345697)
+      SelectedRowsOnlyCheckBox.Text = AppState.GetTranslation(264, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & CStr(DC_Main.FileListView.SelectedIndices.Count) & ResourceStrings2.GetString(1441345697)
     Else
       SelectedRowsOnlyCheckBox.Enabled = False
       SelectedRowsOnlyCheckBox.Text = AppState.GetTranslation(264, String.Empty, String.Empty, String.Empty)
@@ -139,7 +139,7 @@ Friend NotInheritable Class SelectionDialog
   ''' </summary>
   Private Sub FriendlyUpdateCheckCount()
     HasMediaInfo = False
-    Dim WorkingListView As ListView = frmMain.lvwCheck
+    Dim WorkingListView As ListView = DC_Main.FileListView
     Dim i As Integer
     Dim CheckedCount As Integer = 0
     Dim TotalSize As Double = 0
@@ -162,7 +162,7 @@ Friend NotInheritable Class SelectionDialog
       TitleLabel.Text = AppState.GetTranslation(154, CStr(CheckedCount), AppState.FormatFileSize(TotalSize), String.Empty)
       UncheckButton.Enabled = True
     End If
-    frmMain.UpdateCheckedCount(False)
+    DC_Main.UpdateCheckedCount(False)
   End Sub
 
   Private Sub ShowNothingChecked()
@@ -174,12 +174,12 @@ Friend NotInheritable Class SelectionDialog
     ' UpdateControlStates disables it when nothing is selected. Otherwise every index is listed: 3
     ' rows give {0, 1, 2}, and no rows give an empty array, so no loop runs.
     If Me.SelectedRowsOnlyCheckBox.Enabled And Me.SelectedRowsOnlyCheckBox.Checked Then
-      ReDim SelectedIndicesList(frmMain.lvwCheck.SelectedIndices.Count - 1)
-      frmMain.lvwCheck.SelectedIndices.CopyTo(SelectedIndicesList, 0)
+      ReDim SelectedIndicesList(DC_Main.FileListView.SelectedIndices.Count - 1)
+      DC_Main.FileListView.SelectedIndices.CopyTo(SelectedIndicesList, 0)
     Else
-      ReDim SelectedIndicesList(frmMain.lvwCheck.Items.Count - 1)
+      ReDim SelectedIndicesList(DC_Main.FileListView.Items.Count - 1)
       Dim i As Integer = 0
-      Do While i <= frmMain.lvwCheck.Items.Count - 1
+      Do While i <= DC_Main.FileListView.Items.Count - 1
         SelectedIndicesList(i) = i
         i = i + 1
       Loop
@@ -236,12 +236,12 @@ Friend NotInheritable Class SelectionDialog
   ''' row is exempt.
   ''' </summary>
   Private Sub SelectDups(ByVal DoSel As Boolean, ByVal LeaveOldChecked As Boolean)
-    Dim WorkingListView As ListView = frmMain.lvwCheck
+    Dim WorkingListView As ListView = DC_Main.FileListView
 
     WorkingListView.SuspendLayout()
     ' Held False while rows are checked in bulk and set back True at the end.
     ' FriendlyUpdateCheckCount follows, so the counts reflect the final state.
-    frmMain.AllowListChkUpdate = False
+    DC_Main.AllowListChkUpdate = False
     'Obtain the list of items to be processed
     Dim ItemsToSelect(0) As Integer
     GetSelectedIndices(ItemsToSelect)
@@ -273,7 +273,7 @@ Friend NotInheritable Class SelectionDialog
 
     WorkingListView.ResumeLayout()
 
-    frmMain.AllowListChkUpdate = True
+    DC_Main.AllowListChkUpdate = True
 
     FriendlyUpdateCheckCount()
   End Sub
@@ -304,8 +304,8 @@ Friend NotInheritable Class SelectionDialog
     Dim ItemsToSelect(0) As Integer
     GetSelectedIndices(ItemsToSelect)
 
-    WorkingListView = frmMain.lvwCheck
-    frmMain.AllowListChkUpdate = False
+    WorkingListView = DC_Main.FileListView
+    DC_Main.AllowListChkUpdate = False
     Dim CheckedIndex As Integer
     Dim CurrentLoc As Double
     'Loop through the list of items to be selected and determine the extreme value per file
@@ -357,7 +357,7 @@ Friend NotInheritable Class SelectionDialog
     Next CheckedIndex
     WorkingListView.Refresh()
 
-    frmMain.AllowListChkUpdate = True
+    DC_Main.AllowListChkUpdate = True
 
     FriendlyUpdateCheckCount()
   End Sub
@@ -375,8 +375,8 @@ Friend NotInheritable Class SelectionDialog
     'Obtain the list of items to be processed
     GetSelectedIndices(ItemsToSelect)
 
-    WorkingListView = frmMain.lvwCheck
-    frmMain.AllowListChkUpdate = False
+    WorkingListView = DC_Main.FileListView
+    DC_Main.AllowListChkUpdate = False
     Dim CheckedIndex As Integer
     Dim CurrentLoc As Date
     'Loop through the list of items to be selected and determine the most recent date per file
@@ -419,7 +419,7 @@ Friend NotInheritable Class SelectionDialog
     Next CheckedIndex
     WorkingListView.Refresh()
 
-    frmMain.AllowListChkUpdate = True
+    DC_Main.AllowListChkUpdate = True
 
     FriendlyUpdateCheckCount()
   End Sub
@@ -436,8 +436,8 @@ Friend NotInheritable Class SelectionDialog
     Dim ItemsToSelect(0) As Integer
     GetSelectedIndices(ItemsToSelect)
 
-    WorkingListView = frmMain.lvwCheck
-    frmMain.AllowListChkUpdate = False
+    WorkingListView = DC_Main.FileListView
+    DC_Main.AllowListChkUpdate = False
     'Loop through the list of items to be selected and record the extreme name length per file
     Dim CheckedIndex As Integer
     Dim CurrentLen As Integer
@@ -474,7 +474,7 @@ Friend NotInheritable Class SelectionDialog
     Next CheckedIndex
     WorkingListView.Refresh()
 
-    frmMain.AllowListChkUpdate = True
+    DC_Main.AllowListChkUpdate = True
 
     FriendlyUpdateCheckCount()
   End Sub
@@ -496,9 +496,9 @@ Friend NotInheritable Class SelectionDialog
   End Sub
 
   Private Sub CopyPathButton_Click(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles CopyPathButton.Click
-    If frmMain.lvwCheck.SelectedIndices.Count > 0 Then
+    If DC_Main.FileListView.SelectedIndices.Count > 0 Then
       ' The first selected row's column 1 text becomes the path.
-      Dim CurrentMasterPath As String = frmMain.lvwCheck.SelectedItems(0).SubItems(1).Text
+      Dim CurrentMasterPath As String = DC_Main.FileListView.SelectedItems(0).SubItems(1).Text
       Me.MasterPathComboBox.Text = CurrentMasterPath
     End If
   End Sub
@@ -509,7 +509,7 @@ Friend NotInheritable Class SelectionDialog
     If MainTabControl.SelectedIndex = 3 Then
       Me.SelectedRowsOnlyCheckBox.Enabled = False
     ElseIf Me.SelectedRowsOnlyCheckBox.Enabled = False Then
-      If frmMain.lvwCheck.SelectedIndices.Count > 0 Then
+      If DC_Main.FileListView.SelectedIndices.Count > 0 Then
         Me.SelectedRowsOnlyCheckBox.Enabled = True
       End If
     End If
@@ -532,26 +532,26 @@ Friend NotInheritable Class SelectionDialog
 
   Private Sub UncheckButton_Click(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles UncheckButton.Click
     Dim i As Integer
-    frmMain.AllowListChkUpdate = False
+    DC_Main.AllowListChkUpdate = False
     Dim TargetIndices(0) As Integer
     GetSelectedIndices(TargetIndices)
     For Each i In TargetIndices
-      frmMain.lvwCheck.Items(i).Checked = False
+      DC_Main.FileListView.Items(i).Checked = False
     Next i
     FriendlyUpdateCheckCount()
-    frmMain.AllowListChkUpdate = True
+    DC_Main.AllowListChkUpdate = True
   End Sub
 
   Private Sub InvertSelectionButton_Click(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles InvertSelectionButton.Click
     Dim i As Integer
-    frmMain.AllowListChkUpdate = False
+    DC_Main.AllowListChkUpdate = False
     Dim TargetIndices(0) As Integer
     GetSelectedIndices(TargetIndices)
     For Each i In TargetIndices
-      frmMain.lvwCheck.Items(i).Checked = Not frmMain.lvwCheck.Items(i).Checked
+      DC_Main.FileListView.Items(i).Checked = Not DC_Main.FileListView.Items(i).Checked
     Next i
     FriendlyUpdateCheckCount()
-    frmMain.AllowListChkUpdate = True
+    DC_Main.AllowListChkUpdate = True
   End Sub
 
   Private Sub RegExCheckBox_CheckedChanged(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles RegExCheckBox.CheckedChanged
@@ -580,9 +580,9 @@ Friend NotInheritable Class SelectionDialog
   ''' </summary>
   Private Sub SelByPattern(ByVal DoSel As Boolean)
     Dim SelectedColumnIndex As Integer
-    Dim WorkingListView As ListView = frmMain.lvwCheck
+    Dim WorkingListView As ListView = DC_Main.FileListView
 
-    frmMain.AllowListChkUpdate = False
+    DC_Main.AllowListChkUpdate = False
 
     'Obtain the list of items to be processed
     Dim ItemsToSelect(0) As Integer
@@ -606,7 +606,7 @@ Friend NotInheritable Class SelectionDialog
         MatchExpr = New Regex(SearchPattern, RegexOptions.Compiled)
       Catch ex As Exception
         MsgBox(ex.Message)
-        frmMain.AllowListChkUpdate = True
+        DC_Main.AllowListChkUpdate = True
         Exit Sub
       End Try
     End If
@@ -638,7 +638,7 @@ Friend NotInheritable Class SelectionDialog
 
     WorkingListView.Refresh()
 
-    frmMain.AllowListChkUpdate = True
+    DC_Main.AllowListChkUpdate = True
 
     FriendlyUpdateCheckCount()
 

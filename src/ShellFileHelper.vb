@@ -271,4 +271,16 @@ Partial Public NotInheritable Class ShellFileHelper
         Return DeletePath(SourceFile, FileOperationFlags.FOF_SILENT Or FileOperationFlags.FOF_NOCONFIRMATION Or FileOperationFlags.FOF_NOERRORUI)
     End Function
 
+    ''' <summary>
+    ''' Opens the shell's properties dialog for the file, owned by the given window.
+    ''' </summary>
+    Public Shared Sub OpenFileWithShell(ByVal FilePath As String, ByVal OwnerHandle As IntPtr)
+        Dim startInfo As New ProcessStartInfo(FilePath)
+        startInfo.Verb = "properties"
+        startInfo.UseShellExecute = True
+        startInfo.ErrorDialog = True
+        startInfo.ErrorDialogParentHandle = OwnerHandle
+        Process.Start(startInfo)
+    End Sub
+
 End Class

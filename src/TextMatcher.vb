@@ -21,7 +21,7 @@ Module TextMatcher
       Dim st As PhoneticEncoder.PhoneticCode = Nothing
 
       If SearchMode = 2 Then
-         st = PhoneticEncoder.GetStringandPhoneticNames(str)
+         st = PhoneticEncoder.Encode(str)
       End If
 
 
@@ -44,12 +44,12 @@ Module TextMatcher
                      i += 1
                   End If
                Case 2
-                  w = PhoneticEncoder.GetStringandPhoneticNames(tmp)
+                  w = PhoneticEncoder.Encode(tmp)
                   ' It counts as a hit when either code of the term equals either code of the
                   ' word.
-                  If st.ln = w.ln Or st.ln = w.fn Then
+                  If st.Primary = w.Primary Or st.Primary = w.Alternate Then
                      i += 1
-                  ElseIf st.fn = w.ln Or st.fn = w.fn Then
+                  ElseIf st.Alternate = w.Primary Or st.Alternate = w.Alternate Then
                      i += 1
                   End If
 
@@ -76,7 +76,7 @@ Module TextMatcher
       Dim st As PhoneticEncoder.PhoneticCode = Nothing
 
       If SearchMode = 2 Then
-         st = PhoneticEncoder.GetStringandPhoneticNames(str)
+         st = PhoneticEncoder.Encode(str)
       End If
 
 
@@ -97,10 +97,10 @@ Module TextMatcher
                Case 1
                   d = LevenshteinDistance(tmp, str)
                Case 2
-                  w = PhoneticEncoder.GetStringandPhoneticNames(tmp)
-                  If st.ln = w.ln Or st.ln = w.fn Then
+                  w = PhoneticEncoder.Encode(tmp)
+                  If st.Primary = w.Primary Or st.Primary = w.Alternate Then
                      d = 0
-                  ElseIf st.fn = w.ln Or st.fn = w.fn Then
+                  ElseIf st.Alternate = w.Primary Or st.Alternate = w.Alternate Then
                      d = 0
                   Else
                      d = 99

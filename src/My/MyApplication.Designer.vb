@@ -11,7 +11,7 @@ Namespace My
       End Sub
 
       Protected Overrides Sub OnCreateMainForm()
-         Me.MainForm = My.Forms.MainForm
+         Me.MainForm = My.Forms.DC_Main
       End Sub
    End Class
 
