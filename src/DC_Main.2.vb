@@ -121,7 +121,7 @@ Partial Public Class DC_Main
     Private Sub HandleStartup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' This runs on Shown, after Load, so a language file that gave no text at index 1 closes
         ' the window the same way as a startup error.
-        If AppState.Translations(1) = "" Then
+        If AppState.Translations Is Nothing OrElse AppState.Translations.Length < 2 OrElse AppState.Translations(1) = "" Then
             AppState.IsInitialized = True
             Me.Close()
         End If

@@ -24,7 +24,9 @@ Public Class LanguageForm
 
     Private Sub OnLoad(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         LanguageList.Items.Clear()
-        LanguageList.Items.AddRange(AppState.LanguageNames)
+        For Each name As String In AppState.LanguageNames
+            LanguageList.Items.Add(If(name, String.Empty))
+        Next
         LanguageList.SelectedIndex = Math.Max(0, Array.IndexOf(AppState.LanguageNames, AppState.Language))
     End Sub
 
