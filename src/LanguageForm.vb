@@ -22,7 +22,7 @@ Public Class LanguageForm
         Controls.Add(OkButton)
     End Sub
 
-    Private Sub OnLoad(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         LanguageList.Items.Clear()
         For Each name As String In AppState.LanguageNames
             LanguageList.Items.Add(If(name, String.Empty))
