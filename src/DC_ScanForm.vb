@@ -243,8 +243,8 @@ Public Class DC_ScanForm
                                     ' FILETIME arrives as two 32-bit halves and is combined into
                                     ' one 64-bit count of 100 ns ticks; high 1, low 0 gives
                                     ' 4294967296 ticks. FromFileTime returns local time.
-                                    CurrLastWriteTime = DateTime.FromFileTime((CLng(DirectoryList.LastWriteTime.dwHighDateTime) << 32) + DirectoryList.LastWriteTime.dwLowDateTime)
-                                    CurrCreateTime = DateTime.FromFileTime((CLng(DirectoryList.CreationTime.dwHighDateTime) << 32) + DirectoryList.CreationTime.dwLowDateTime)
+                                    CurrLastWriteTime = DateTime.FromFileTime((CLng(DirectoryList.LastWriteTime.dwHighDateTime) << 32) + (CLng(DirectoryList.LastWriteTime.dwLowDateTime) And &HFFFFFFFFL))
+                                    CurrCreateTime = DateTime.FromFileTime((CLng(DirectoryList.CreationTime.dwHighDateTime) << 32) + (CLng(DirectoryList.CreationTime.dwLowDateTime) And &HFFFFFFFFL))
                                     ' Sizes are in bytes. A MaxFileSize of -1 means no upper
                                     ' limit, and empty files are dropped when IgnoreZeroSize is
                                     ' set.

@@ -1,0 +1,121 @@
+''' <summary>The main window's jobs, through its controls as the program joins them.</summary>
+Public Class MainWindowTests
+    <Fact>
+    Public Sub EveryFormLoadsItsResources()
+        Dim main As DC_Main = ShowMainWindow()
+        Assert.Equal(13, main.ThumbnailImages.Images.Count)
+        For Each formType As Type In {GetType(AboutForm), GetType(DC_ScanForm), GetType(DuplicateActionForm), GetType(FilterSelectionForm),
+                                      GetType(MainForm), GetType(Options), GetType(SelectionDialog), GetType(LanguageForm), GetType(ErrorList)}
+            Using created As Form = CType(Activator.CreateInstance(formType), Form)
+                Assert.NotNull(created)
+            End Using
+        Next
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub SettingsWrittenByOneRunAreReadByTheNext()
+        Dim folder As String = NewFolder()
+        Dim main As DC_Main = ShowMainWindow()
+        main.PathListView.Items.Clear()
+        main.AddPathLine(folder, True)
+        main.mScanSubChk.Checked = False
+        main.UseDateCheck.Checked = False
+        main.MinFileSizeTxt.Text = "5"
+        main.FileFilter.Text = "*.jpg"
+        main.SameName.Checked = True
+        main.NameModeRadio.Checked = True
+        AppState.SaveSettingsFromForm()
+        Global.DuplicateCleaner.My.MySettings.Default.Save()
+        CloseMainWindow()
+        Global.DuplicateCleaner.My.MySettings.Default.Reload()
+        Try
+            main = ShowMainWindow()
+            Assert.Equal(folder, main.PathListView.Items(0).Text)
+            Assert.False(main.mScanSubChk.Checked)
+            Assert.False(main.UseDateCheck.Checked)
+            Assert.Equal("5", main.MinFileSizeTxt.Text)
+            Assert.Equal("*.jpg", main.FileFilter.Text)
+            Assert.True(main.SameName.Checked)
+            Assert.True(main.NameModeRadio.Checked)
+        Finally
+            Global.DuplicateCleaner.My.MySettings.Default.Reset()
+            CloseMainWindow()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PathButtonsAddAndRemovePaths()
+        Dim folder As String = NewFolder()
+        Dim main As DC_Main = ShowMainWindow()
+        main.PathListView.Items.Clear()
+        Dim node As TreeNode = main.FolderTree.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = "/")
+        For Each part As String In folder.Trim("/"c).Split("/"c)
+            node.Expand()
+            node = node.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = part)
+        Next
+        Assert.Equal(folder, CStr(node.Tag))
+        main.FolderTree.SelectedNode = node
+        main.AddBtn.PerformClick()
+        Assert.Equal(1, main.PathListView.Items.Count)
+        Assert.StartsWith(folder, main.PathListView.Items(0).Text)
+        main.AddPathLine("/other", False)
+        main.PathListView.Items(0).Selected = True
+        Assert.True(main.RemoveBtn.Enabled)
+        main.RemoveBtn.PerformClick()
+        Assert.Equal({"/other"}, main.PathListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+        Assert.False(main.RemoveBtn.Enabled)
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub ViewButtonsHideTheirColumns()
+        Dim main As DC_Main = ShowMainWindow()
+        AddResultRow(main, "a.txt", "/x/", 1)
+        main.ViewAll()
+        main.CancelButton.PerformClick()
+        Assert.Equal(0, main.FileListView.Columns(1).Width)
+        Assert.NotEqual(0, main.FileListView.Columns(9).Width)
+        Assert.False(main.CancelButton.Enabled)
+        main.ViewImageTagsButton.PerformClick()
+        Assert.NotEqual(0, main.FileListView.Columns(1).Width)
+        Assert.Equal(0, main.FileListView.Columns(9).Width)
+        main.StartButton.PerformClick()
+        Assert.NotEqual(0, main.FileListView.Columns(9).Width)
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub ContextMenuMarksByExtensionAndCountsCheckedRows()
+        Dim main As DC_Main = ShowMainWindow()
+        Assert.Same(main.TreeContextMenu, main.FileListView.ContextMenuStrip)
+        AddResultRow(main, "a.txt", "/x/", 1)
+        AddResultRow(main, "b.txt", "/y/", 1)
+        AddResultRow(main, "c.jpg", "/x/", 2)
+        main.FileListView.Items(0).Selected = True
+        main.FileListView.FocusedItem = main.FileListView.Items(0)
+        main.UpdateMenuItem.PerformClick()
+        Assert.Equal({True, True, False}, main.FileListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Checked).ToArray())
+        Assert.Equal(2, main.ListCheckedCount)
+        main.UnmarkAllFolderItem.PerformClick()
+        Assert.Equal({False, True, False}, main.FileListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Checked).ToArray())
+        Assert.Equal(1, main.ListCheckedCount)
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub ToolbarOpensTheSelectionWindowOnlyWithResults()
+        Dim main As DC_Main = ShowMainWindow()
+        main.ResetButtons()
+        Assert.False(main.SecondToolButton.Enabled)
+        AddResultRow(main, "a.txt", "/x/", 1)
+        main.ResetButtons()
+        main.SecondToolButton.PerformClick()
+        Pump(100)
+        Dim forms = Global.DuplicateCleaner.My.MyProject.Forms
+        Assert.True(forms.SelectionDialog.Visible)
+        forms.SelectionDialog.Close()
+        forms.SelectionDialog = Nothing
+        CloseMainWindow()
+    End Sub
+End Class

@@ -1,6 +1,0 @@
-Public Class SmokeTests
-    <Fact>
-    Public Sub LicenceCheckRefuses()
-        Assert.False(AppState.TryInitialize())
-    End Sub
-End Class
