@@ -59,5 +59,4 @@ Partial Public Class DC_Main
     Friend WithEvents OptionsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UpdateMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WebsiteMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents LicenseMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

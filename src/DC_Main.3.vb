@@ -106,7 +106,7 @@ Partial Public Class DC_Main
 
         RecentFoldersMenuItem.Text = AppState.GetTranslation(251, String.Empty, String.Empty, String.Empty)
         OptionsMenuItem.Text = AppState.GetTranslation(252, String.Empty, String.Empty, String.Empty)
-        LicenseMenuItem.Text = AppState.GetTranslation(253, String.Empty, String.Empty, String.Empty)
+        MarkMasterFolderItem.Text = AppState.GetTranslation(253, String.Empty, String.Empty, String.Empty)
         MarkMasterFolderSubsItem.Text = AppState.GetTranslation(254, String.Empty, String.Empty, String.Empty)
         WebsiteMenuItem.Text = AppState.GetTranslation(250, String.Empty, String.Empty, String.Empty)
         UnmarkAllByTypeItem.Text = AppState.GetTranslation(247, String.Empty, String.Empty, String.Empty)

@@ -70,6 +70,9 @@ Friend Module TestHelpers
         Dim row As New ListViewItem(cells)
         row.SubItems(2).Tag = "1024"
         main.FileListView.Items.Add(row)
+        main.MainTabs.SelectedIndex = 1
+        main.FileListView.Visible = True
+        Pump(50)
     End Sub
 
     ''' <summary>Runs the duplicate scan window on the main window's paths and waits for its end.</summary>
