@@ -9,6 +9,9 @@ Public Class MatchingTests
         main.UseDateCheck.Checked = True
         main.ContentModeRadio.Checked = True
         main.FileListView.Items.Clear()
+        ' Under Mono there is no Windows or Program Files folder to protect (InitializePaths fails).
+        AppState.ProtectWindows = False
+        AppState.ProtectProgramFiles = False
         Return main
     End Function
 

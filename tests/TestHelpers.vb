@@ -2,6 +2,8 @@
 
 ''' <summary>Temporary folders, and the main window shown as the program shows it.</summary>
 Friend Module TestHelpers
+    Private WithEvents dismisser As New Timer With {.Interval = 25}
+
     Friend Function NewFolder() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "dctest-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
@@ -24,13 +26,10 @@ Friend Module TestHelpers
         AppState.LanguageFilePath = String.Empty
         AppState.Translations = {String.Empty, "T"}
         AppState.IsInitialized = False
-        Dim dismisser As New Timer With {.Interval = 25}
-        AddHandler dismisser.Tick, AddressOf CloseModalDialogs
         dismisser.Start()
         Dim main As DC_Main = forms.DC_Main
         main.Show()
         Pump(300)
-        dismisser.Stop()
         Return main
     End Function
 
@@ -46,7 +45,7 @@ Friend Module TestHelpers
         End If
     End Sub
 
-    Private Sub CloseModalDialogs(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CloseModalDialogs(ByVal sender As Object, ByVal e As EventArgs) Handles dismisser.Tick
         For Each openForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If openForm.Modal Then openForm.Close()
         Next
