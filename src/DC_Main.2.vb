@@ -124,6 +124,7 @@ Partial Public Class DC_Main
         If AppState.Translations Is Nothing OrElse AppState.Translations.Length < 2 OrElse AppState.Translations(1) = "" Then
             AppState.IsInitialized = True
             Me.Close()
+            Exit Sub
         End If
 
         If My.Settings.ShowSplash = True Then

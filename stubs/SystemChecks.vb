@@ -30,7 +30,7 @@ Friend Module SystemChecks
                 lastTitle = tagFile.Tag.Title
                 lastArtist = tagFile.Tag.FirstPerformer
                 lastAlbum = tagFile.Tag.Album
-                lastSizeKB = tagFile.Length \ 1024
+                lastSizeKB = New IO.FileInfo(path).Length \ 1024
                 If tagFile.Properties IsNot Nothing Then
                     lastBitrate = tagFile.Properties.AudioBitrate
                     lastDuration = CSng(tagFile.Properties.Duration.TotalSeconds)

@@ -1,17 +1,18 @@
 ''' <summary>The scan's comparisons (by content, by sound-alike names) and the phonetic text search.</summary>
 Public Class MatchingTests
-    Private Function ScanFolder(ByVal folder As String) As DC_Main
+    ''' <summary>A main window with the settings' defaults, set to scan the given folders by content.</summary>
+    Private Function ScanFolder(ByVal ParamArray folders As String()) As DC_Main
+        UseDefaultSettings()
         Dim main As DC_Main = ShowMainWindow()
         main.PathListView.Items.Clear()
-        main.AddPathLine(folder, True)
+        For Each folder As String In folders
+            main.AddPathLine(folder, True)
+        Next
         main.FileFilter.Text = "*.*"
         main.ExcludeFilter.Text = String.Empty
         main.UseDateCheck.Checked = True
         main.ContentModeRadio.Checked = True
         main.FileListView.Items.Clear()
-        ' Under Mono there is no Windows or Program Files folder to protect (InitializePaths fails).
-        AppState.ProtectWindows = False
-        AppState.ProtectProgramFiles = False
         Return main
     End Function
 
@@ -20,19 +21,19 @@ Public Class MatchingTests
     End Function
 
     <Fact>
-    Public Sub ScanByContentGroupsOnlyEqualFiles()
-        Dim folder As String = NewFolder()
-        WriteFile(Path.Combine(folder, "a.txt"), "hello world")
-        WriteFile(Path.Combine(folder, "sub", "b.txt"), "hello world")
-        WriteFile(Path.Combine(folder, "c.txt"), "hello WORLD")
-        WriteFile(Path.Combine(folder, "d.txt"), "unique")
-        Dim main As DC_Main = ScanFolder(folder)
+    Public Sub DefaultScanByContentGroupsOnlyEqualFiles()
+        Dim first As String = NewFolder()
+        Dim second As String = NewFolder()
+        WriteFile(Path.Combine(first, "a.txt"), "hello world")
+        WriteFile(Path.Combine(second, "sub", "b.txt"), "hello world")
+        WriteFile(Path.Combine(second, "c.txt"), "hello worle")
+        WriteFile(Path.Combine(first, "d.txt"), "unique")
+        Dim main As DC_Main = ScanFolder(first, second)
         main.mScanSubChk.Checked = True
         main.SameCRC.Checked = True
         main.SameName.Checked = False
         main.SameDate.Checked = False
         main.SameCrDateChk.Checked = False
-        AppState.HashType = 0
         RunScan(main)
         Assert.Equal({"a.txt", "b.txt"}, RowNames(main))
         Assert.Equal(main.FileListView.Items(0).SubItems(7).Text, main.FileListView.Items(1).SubItems(7).Text)

@@ -15,6 +15,14 @@ Friend Module TestHelpers
         File.WriteAllText(filePath, content)
     End Sub
 
+    ''' <summary>Gives every setting its default, as in a new user folder (Mono's Reset keeps values read from the file).</summary>
+    Friend Sub UseDefaultSettings()
+        Dim settings = Global.DuplicateCleaner.My.MySettings.Default
+        For Each setting As Configuration.SettingsProperty In settings.Properties
+            settings(setting.Name) = New Configuration.SettingsPropertyValue(setting) With {.SerializedValue = setting.DefaultValue}.PropertyValue
+        Next
+    End Sub
+
     ''' <summary>
     ''' Shows a fresh main window through My.Forms. The modal dialogs of its start (the language
     ''' dialog, message boxes) are closed unanswered as they open. No language file can be read

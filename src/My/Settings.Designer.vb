@@ -92,7 +92,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSetting(), Global.System.Configuration.DefaultSettingValue("True")>
+        <Global.System.Configuration.UserScopedSetting(), Global.System.Configuration.DefaultSettingValue("False")>
         Public Property ProtectWin() As Boolean
             Get
                 Return CType(Me("ProtectWin"), Boolean)
@@ -112,7 +112,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSetting(), Global.System.Configuration.DefaultSettingValue("True")>
+        <Global.System.Configuration.UserScopedSetting(), Global.System.Configuration.DefaultSettingValue("False")>
         Public Property ProtectPF() As Boolean
             Get
                 Return CType(Me("ProtectPF"), Boolean)
@@ -162,7 +162,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSetting(), Global.System.Configuration.DefaultSettingValue("1")>
+        <Global.System.Configuration.UserScopedSetting(), Global.System.Configuration.DefaultSettingValue("0")>
         Public Property HashType() As Integer
             Get
                 Return CType(Me("HashType"), Integer)
