@@ -764,6 +764,20 @@ Partial Public Class DC_Main
 
     End Sub
 
+    ''' <summary>A header click sorts by that column; clicking it again flips the order.</summary>
+    Private Sub OnColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles FileListView.ColumnClick
+        ListViewSortHelper.SortListViewColumn(FileListView, e.Column, False, False)
+    End Sub
+
+    ''' <summary>
+    ''' The row's font follows its check mark. The count is updated per row only while
+    ''' AllowListChkUpdate is True; bulk changes recount once afterwards.
+    ''' </summary>
+    Private Sub OnItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles FileListView.ItemChecked
+        e.Item.Font = If(e.Item.Checked, AppState.CheckedListFont, AppState.ListFont)
+        If AllowListChkUpdate Then UpdateCheckedCount(True)
+    End Sub
+
 
 #End Region
 

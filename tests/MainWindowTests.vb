@@ -104,6 +104,38 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub HeaderClickSortsAndASecondClickReverses()
+        Dim main As DC_Main = ShowMainWindow()
+        AddResultRow(main, "b.txt", "/x/", 1, "300")
+        AddResultRow(main, "a.txt", "/x/", 1, "100")
+        AddResultRow(main, "c.txt", "/y/", 2, "200")
+        Dim onColumnClick = GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim names = Function() main.FileListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
+        onColumnClick.Invoke(main.FileListView, {New ColumnClickEventArgs(2)})
+        Assert.Equal({"a.txt", "c.txt", "b.txt"}, names())
+        onColumnClick.Invoke(main.FileListView, {New ColumnClickEventArgs(2)})
+        Assert.Equal({"b.txt", "c.txt", "a.txt"}, names())
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub RowTickedByHandIsCountedAndTakesTheCheckedFont()
+        Dim main As DC_Main = ShowMainWindow()
+        AppState.ListFont = New Drawing.Font(Drawing.FontFamily.GenericSansSerif, 9)
+        AppState.CheckedListFont = New Drawing.Font(Drawing.FontFamily.GenericSerif, 11, Drawing.FontStyle.Bold)
+        AddResultRow(main, "a.txt", "/x/", 1)
+        AddResultRow(main, "b.txt", "/y/", 1)
+        Dim row As ListViewItem = main.FileListView.Items(1)
+        row.Checked = True
+        Assert.Equal(1, main.ListCheckedCount)
+        Assert.Equal(AppState.CheckedListFont, row.Font)
+        row.Checked = False
+        Assert.Equal(0, main.ListCheckedCount)
+        Assert.Equal(AppState.ListFont, row.Font)
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
     Public Sub ToolbarOpensTheSelectionWindowOnlyWithResults()
         Dim main As DC_Main = ShowMainWindow()
         main.ResetButtons()

@@ -68,14 +68,14 @@ Friend Module TestHelpers
     End Sub
 
     ''' <summary>Adds result rows as the scan does: name, folder, size (Tag), ..., group in column 7.</summary>
-    Friend Sub AddResultRow(ByVal main As DC_Main, ByVal name As String, ByVal folder As String, ByVal group As Integer)
+    Friend Sub AddResultRow(ByVal main As DC_Main, ByVal name As String, ByVal folder As String, ByVal group As Integer, Optional ByVal size As String = "1024")
         Dim cells(16) As String
         cells(0) = name : cells(1) = folder : cells(2) = "1 KB" : cells(7) = CStr(group)
         For i As Integer = 0 To 16
             If cells(i) Is Nothing Then cells(i) = String.Empty
         Next
         Dim row As New ListViewItem(cells)
-        row.SubItems(2).Tag = "1024"
+        row.SubItems(2).Tag = size
         main.FileListView.Items.Add(row)
         main.MainTabs.SelectedIndex = 1
         main.FileListView.Visible = True
