@@ -1,4 +1,4 @@
-''' <summary>The program's own file code (FileSystemNative, HardLinkUtils, ShellFileHelper) on real files.</summary>
+''' <summary>The program's own file code (FileSystemNative, HardLinkUtils, ShellFileHelper) and the action window on real files.</summary>
 Public Class FileOperationTests
     <Fact>
     Public Sub LicenceCheckRefuses()
@@ -47,5 +47,60 @@ Public Class FileOperationTests
         Dim failure As Integer = ShellFileHelper.DeleteSilently(Path.Combine(folder, "missing"))
         Assert.NotEqual(0, failure)
         Assert.DoesNotContain("Format Message failed", ShellFileHelper.GetErrorText(failure))
+    End Sub
+
+    <Fact>
+    Public Sub ActionWindowDeletesAndCopiesCheckedFilesAndListsFailures()
+        Dim folder As String = NewFolder()
+        Dim target As String = NewFolder()
+        For Each name As String In {"a1.txt", "a2.txt", "a3.txt"}
+            WriteFile(Path.Combine(folder, name), "aaa")
+        Next
+        For Each name As String In {"b1.txt", "b2.txt", "b3.txt"}
+            WriteFile(Path.Combine(folder, name), "bb")
+        Next
+        Dim main As DC_Main = ScanFolder(folder)
+        main.SameCRC.Checked = True
+        RunScan(main)
+        Dim row = Function(name As String) main.FileListView.Items.Cast(Of ListViewItem)().First(Function(item) item.Text = name)
+        row("a2.txt").Checked = True
+        row("a3.txt").Checked = True
+        Dim forms = Global.DuplicateCleaner.My.MyProject.Forms
+        Dim action As DuplicateActionForm = forms.DuplicateActionForm
+        action.Show(main)
+        Dim confirmations As Integer
+        AnswerDialog = Function(dialog)
+                           confirmations -= 1
+                           If confirmations >= 0 Then CType(dialog.AcceptButton, Button).PerformClick()
+                           Return confirmations >= 0
+                       End Function
+
+        action.DeleteRecycleCheck.Checked = False
+        confirmations = 1
+        action.DeleteButton.PerformClick()
+        WaitWhile(Function() action.Worker.IsBusy)
+        Assert.Equal({"a1.txt"}, Directory.GetFiles(folder, "a*").Select(Function(file) Path.GetFileName(file)))
+        Assert.Equal({"a1.txt", "b1.txt", "b2.txt", "b3.txt"}, RowNames(main))
+
+        row("b1.txt").Checked = True
+        action.MoveFolderText.Text = target
+        confirmations = 1
+        action.CopyButton.PerformClick()
+        WaitWhile(Function() action.Worker.IsBusy)
+        Assert.Equal("bb", File.ReadAllText(Path.Combine(target, "b1.txt")))
+        Assert.True(File.Exists(Path.Combine(folder, "b1.txt")))
+        Assert.Equal({"a1.txt", "b1.txt", "b2.txt", "b3.txt"}, RowNames(main))
+
+        row("b1.txt").Checked = False
+        row("b2.txt").Checked = True
+        File.Delete(Path.Combine(folder, "b2.txt"))
+        confirmations = 1
+        action.CopyButton.PerformClick()
+        WaitWhile(Function() action.Worker.IsBusy)
+        Assert.True(forms.ErrorList.Visible)
+        Assert.Contains("b2.txt", forms.ErrorList.MessageText.Text)
+        action.Close()
+        forms.DuplicateActionForm = Nothing
+        CloseMainWindow()
     End Sub
 End Class

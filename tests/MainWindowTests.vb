@@ -136,6 +136,89 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub OptionsOkCarriesTheChangesAndCancelDropsThem()
+        Dim main As DC_Main = ShowMainWindow()
+        AnswerDialog = Function(dialog)
+                           Dim options As Options = CType(dialog, Options)
+                           options.LRBackBtn1.BackColor = Drawing.Color.Red
+                           options.HashTypeCombo.SelectedIndex = 2
+                           options.OKBtn.PerformClick()
+                           Return True
+                       End Function
+        main.ShowLogMenuItem.PerformClick()
+        Assert.Equal(Drawing.Color.Red, AppState.PrimaryListColor)
+        Assert.Equal(2, AppState.HashType)
+        AnswerDialog = Function(dialog)
+                           Dim options As Options = CType(dialog, Options)
+                           options.LRBackBtn1.BackColor = Drawing.Color.Blue
+                           options.HashTypeCombo.SelectedIndex = 3
+                           options.Cancel.PerformClick()
+                           Return True
+                       End Function
+        main.MoreOptionsButton.PerformClick()
+        Assert.Equal(Drawing.Color.Red, AppState.PrimaryListColor)
+        Assert.Equal(2, AppState.HashType)
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub LanguageDialogListsTheLanguagesAndLoadsTheChosenOne()
+        Dim main As DC_Main = ShowMainWindow()
+        Dim files As String() = {Path.Combine(NewFolder(), "one.lng"), Path.Combine(NewFolder(), "two.lng")}
+        For Each languageFile As String In files
+            WriteFile(languageFile, "hidden format")
+        Next
+        AppState.LanguageNames = {"one", "two"}
+        AppState.LanguageFilePaths = files
+        main.UseDateCheck.Text = "before"
+        Dim listed As String() = Nothing
+        AnswerDialog = Function(dialog)
+                           Dim languages As LanguageForm = TryCast(dialog, LanguageForm)
+                           If languages Is Nothing Then Return False
+                           listed = languages.LanguageList.Items.Cast(Of String)().ToArray()
+                           languages.LanguageList.SelectedIndex = 1
+                           languages.OkButton.PerformClick()
+                           Return True
+                       End Function
+        main.mSelLang.PerformClick()
+        Assert.Equal({"one", "two"}, listed)
+        Assert.Equal(files(1), AppState.LanguageFilePath)
+        Assert.NotEqual("before", main.UseDateCheck.Text)
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub AboutOpensFromMenuAndToolbarAndOkClosesIt()
+        Dim main As DC_Main = ShowMainWindow()
+        Dim opened As New List(Of String)
+        AnswerDialog = Function(dialog)
+                           opened.Add(dialog.GetType().Name)
+                           If opened.Count > 2 OrElse TypeOf dialog IsNot AboutForm Then Return False
+                           CType(dialog, AboutForm).CmdOK.PerformClick()
+                           Return True
+                       End Function
+        main.mAbout.PerformClick()
+        main.FirstToolButton.PerformClick()
+        Assert.Equal({"AboutForm", "AboutForm"}, opened)
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub PreviewButtonShowsThePreviewAndASecondPressHidesIt()
+        Dim main As DC_Main = ShowMainWindow()
+        Dim forms = Global.DuplicateCleaner.My.MyProject.Forms
+        AddResultRow(main, "a.txt", "/x/", 1)
+        main.ResetButtons()
+        main.FourthToolButton.PerformClick()
+        Assert.True(forms.MainForm.Visible)
+        main.FourthToolButton.PerformClick()
+        Assert.False(forms.MainForm.Visible)
+        main.mPreview.PerformClick()
+        Assert.True(forms.MainForm.Visible)
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
     Public Sub ToolbarOpensTheSelectionWindowOnlyWithResults()
         Dim main As DC_Main = ShowMainWindow()
         main.ResetButtons()

@@ -1,25 +1,5 @@
-''' <summary>The scan's comparisons (by content, by sound-alike names) and the phonetic text search.</summary>
+''' <summary>The scan's comparisons and filters, the selection assistant on its results, and the phonetic text search.</summary>
 Public Class MatchingTests
-    ''' <summary>A main window with the settings' defaults, set to scan the given folders by content.</summary>
-    Private Function ScanFolder(ByVal ParamArray folders As String()) As DC_Main
-        UseDefaultSettings()
-        Dim main As DC_Main = ShowMainWindow()
-        main.PathListView.Items.Clear()
-        For Each folder As String In folders
-            main.AddPathLine(folder, True)
-        Next
-        main.FileFilter.Text = "*.*"
-        main.ExcludeFilter.Text = String.Empty
-        main.UseDateCheck.Checked = True
-        main.ContentModeRadio.Checked = True
-        main.FileListView.Items.Clear()
-        Return main
-    End Function
-
-    Private Function RowNames(ByVal main As DC_Main) As List(Of String)
-        Return main.FileListView.Items.Cast(Of ListViewItem)().Select(Function(row) row.Text).OrderBy(Function(name) name).ToList()
-    End Function
-
     <Fact>
     Public Sub DefaultScanByContentGroupsOnlyEqualFiles()
         Dim first As String = NewFolder()
@@ -55,6 +35,97 @@ Public Class MatchingTests
         main.ReportSaveMenuItem.Checked = False
         RunScan(main)
         Assert.Equal({"smith.txt", "smyth.txt"}, RowNames(main))
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub IncludeExcludeSizeAndDateFiltersChangeWhatTheScanGroups()
+        Dim folder As String = NewFolder()
+        For Each name As String In {"small1.txt", "small2.txt", "data1.log", "data2.log"}
+            WriteFile(Path.Combine(folder, name), "same")
+        Next
+        For Each name As String In {"small1.txt", "small2.txt"}
+            File.SetLastWriteTime(Path.Combine(folder, name), New DateTime(2001, 1, 1))
+        Next
+        For Each name As String In {"big1.txt", "big2.txt"}
+            WriteFile(Path.Combine(folder, name), New String("b"c, 3000))
+        Next
+        Dim main As DC_Main = ScanFolder(folder)
+        main.FileFilter.Text = "*.txt"
+        RunScan(main)
+        Assert.Equal({"big1.txt", "big2.txt", "small1.txt", "small2.txt"}, RowNames(main))
+        main.FileFilter.Text = "*.*"
+        main.ExcludeFilter.Text = "small*"
+        RunScan(main)
+        Assert.Equal({"big1.txt", "big2.txt", "data1.log", "data2.log"}, RowNames(main))
+        main.ExcludeFilter.Text = String.Empty
+        main.UseDateCheck.Checked = False
+        main.MinFileSizeTxt.Text = "0"
+        main.MaxFileSizeTxt.Text = "1"
+        RunScan(main)
+        Assert.Equal({"data1.log", "data2.log", "small1.txt", "small2.txt"}, RowNames(main))
+        main.UseDateCheck.Checked = True
+        main.ExactModeRadio.Checked = True
+        main.MinDatePicker.Value = New DateTime(2010, 1, 1)
+        main.MaxDatePicker.Value = DateTime.Now.AddDays(1)
+        RunScan(main)
+        Assert.Equal({"big1.txt", "big2.txt", "data1.log", "data2.log"}, RowNames(main))
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub FileTypeWindowPutsASavedTypeBackIntoTheFilter()
+        Dim main As DC_Main = ShowMainWindow()
+        main.FileFilter.Text = "*.abc;*.xyz"
+        AnswerDialog = Function(dialog)
+                           Dim types As FilterSelectionForm = TryCast(dialog, FilterSelectionForm)
+                           If types Is Nothing Then ' the input box asking for the new type's name
+                               dialog.Controls.OfType(Of TextBox)().First().Text = "Mine"
+                               CType(dialog.AcceptButton, Button).PerformClick()
+                           Else
+                               types.SaveButton.PerformClick()
+                               types.OkButton.PerformClick()
+                           End If
+                           Return True
+                       End Function
+        main.FFSelButton.PerformClick()
+        main.FileFilter.Text = "*.*"
+        AnswerDialog = Function(dialog)
+                           Dim types As FilterSelectionForm = CType(dialog, FilterSelectionForm)
+                           types.FilterList.SelectedIndex = types.FilterList.Items.IndexOf("Mine")
+                           types.OkButton.PerformClick()
+                           Return True
+                       End Function
+        main.FFSelButton.PerformClick()
+        Assert.Equal("*.abc;*.xyz", main.FileFilter.Text)
+        CloseMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub SelectionAssistantChecksAllButTheLargestInEachGroup()
+        Dim first As String = NewFolder()
+        Dim second As String = NewFolder()
+        WriteFile(Path.Combine(first, "x.txt"), "1")
+        WriteFile(Path.Combine(second, "x.txt"), "22")
+        WriteFile(Path.Combine(first, "y.txt"), "333")
+        WriteFile(Path.Combine(second, "y.txt"), "4444")
+        WriteFile(Path.Combine(second, "sub", "y.txt"), "55")
+        Dim main As DC_Main = ScanFolder(first, second)
+        main.mScanSubChk.Checked = True
+        main.SameCRC.Checked = False
+        main.SameSize.Checked = False
+        main.SameName.Checked = True
+        main.ReportMenuItem.Checked = False
+        RunScan(main)
+        main.SecondToolButton.PerformClick()
+        Dim selection As SelectionDialog = Global.DuplicateCleaner.My.MyProject.Forms.SelectionDialog
+        selection.SmallestValueOption.Checked = True
+        selection.GenerateSelectButton.PerformClick()
+        Dim checkedSizes = main.FileListView.CheckedItems.Cast(Of ListViewItem)().Select(Function(row) CStr(row.SubItems(2).Tag)).OrderBy(Function(size) size)
+        Assert.Equal({"1", "2", "3"}, checkedSizes)
+        Assert.Equal(3, main.ListCheckedCount)
+        selection.Close()
+        Global.DuplicateCleaner.My.MyProject.Forms.SelectionDialog = Nothing
         CloseMainWindow()
     End Sub
 

@@ -34,11 +34,32 @@ Friend Module TestHelpers
         AppState.LanguageFilePath = String.Empty
         AppState.Translations = {String.Empty, "T"}
         AppState.IsInitialized = False
+        AnswerDialog = Nothing
         dismisser.Start()
         Dim main As DC_Main = forms.DC_Main
         main.Show()
         Pump(300)
         Return main
+    End Function
+
+    ''' <summary>A main window with the settings' defaults, set to scan the given folders by content.</summary>
+    Friend Function ScanFolder(ByVal ParamArray folders As String()) As DC_Main
+        UseDefaultSettings()
+        Dim main As DC_Main = ShowMainWindow()
+        main.PathListView.Items.Clear()
+        For Each folder As String In folders
+            main.AddPathLine(folder, True)
+        Next
+        main.FileFilter.Text = "*.*"
+        main.ExcludeFilter.Text = String.Empty
+        main.UseDateCheck.Checked = True
+        main.ContentModeRadio.Checked = True
+        main.FileListView.Items.Clear()
+        Return main
+    End Function
+
+    Friend Function RowNames(ByVal main As DC_Main) As List(Of String)
+        Return main.FileListView.Items.Cast(Of ListViewItem)().Select(Function(row) row.Text).OrderBy(Function(name) name).ToList()
     End Function
 
     Friend Sub CloseMainWindow()
@@ -53,10 +74,34 @@ Friend Module TestHelpers
         End If
     End Sub
 
+    ''' <summary>Set by a test to answer the topmost modal dialog itself (True); one it leaves (False) is closed unanswered.</summary>
+    Friend AnswerDialog As Func(Of Form, Boolean)
+
+    Private answering As Form
+
+    ''' <summary>
+    ''' The answer runs outside the tick (Mono fires no tick while one runs), so a dialog that an
+    ''' answer opens in turn is answered too.
+    ''' </summary>
     Private Sub CloseModalDialogs(ByVal sender As Object, ByVal e As EventArgs) Handles dismisser.Tick
-        For Each openForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If openForm.Modal Then openForm.Close()
-        Next
+        Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(openForm) openForm.Modal)
+        If dialog Is Nothing OrElse dialog Is answering Then Return
+        If AnswerDialog Is Nothing Then
+            dialog.Close()
+            Return
+        End If
+        answering = dialog
+        dialog.BeginInvoke(Sub()
+                               If Not AnswerDialog(dialog) Then dialog.Close()
+                               answering = Nothing
+                           End Sub)
+    End Sub
+
+    Friend Sub WaitWhile(ByVal busy As Func(Of Boolean))
+        Dim until As DateTime = DateTime.Now.AddSeconds(30)
+        Do While busy() AndAlso DateTime.Now < until
+            Pump(20)
+        Loop
     End Sub
 
     Friend Sub Pump(ByVal milliseconds As Integer)
