@@ -133,12 +133,8 @@ Friend Module TestHelpers
         Dim scan As DC_ScanForm = forms.DC_ScanForm
         scan.SetUpScanForm()
         scan.Show()
-        Dim until As DateTime = DateTime.Now.AddSeconds(30)
         Pump(200)
-        Do While (scan.BW1.IsBusy OrElse Not scan.CloseBtn.Enabled) AndAlso DateTime.Now < until
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
+        WaitWhile(Function() scan.BW1.IsBusy OrElse Not scan.CloseBtn.Enabled)
         Pump(100)
         scan.Close()
         forms.DC_ScanForm = Nothing
