@@ -418,19 +418,19 @@ Partial Public Class DC_Main
     '---------------------------------------------------
 
     Private Sub OnNumericOnlyKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MinFileSizeTxt.KeyPress
-        ' Identical to the MaxFileSizeTxt handler; any key that is neither IsNumeric nor the
-        ' separator string is swallowed.
+        ' Identical to the MaxFileSizeTxt handler; any key that is neither IsNumeric, the
+        ' separator string nor Backspace is swallowed.
         Dim IsNumericValue As Boolean = IsNumeric(e.KeyChar)
         Dim IsdecimalSeparator As Boolean = e.KeyChar.ToString = ResourceStrings2.GetString(1441345917)
 
-        If Not IsNumericValue And Not IsdecimalSeparator Then e.Handled = True
+        If Not IsNumericValue And Not IsdecimalSeparator And e.KeyChar <> ControlChars.Back Then e.Handled = True
     End Sub
 
     Private Sub OnNumericOnlyKeyPressCopy(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MaxFileSizeTxt.KeyPress
         Dim IsNumericValue As Boolean = IsNumeric(e.KeyChar)
         Dim IsdecimalSeparator As Boolean = e.KeyChar.ToString = ResourceStrings2.GetString(1441345917)
 
-        If Not IsNumericValue And Not IsdecimalSeparator Then e.Handled = True
+        If Not IsNumericValue And Not IsdecimalSeparator And e.KeyChar <> ControlChars.Back Then e.Handled = True
     End Sub
 
     Private Sub OnOptionsClick(ByVal sender As Object, ByVal e As System.EventArgs)

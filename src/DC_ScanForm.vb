@@ -177,9 +177,10 @@ Public Class DC_ScanForm
                 CurrDir = "\\?\" & DC_ScanLst(CurrentFolder)
             End If
 
+            hFile = -1
             Try
                 ' A handle of -1 means the folder could not be listed. Any exception for a folder
-                ' is swallowed and the walk continues with the next one.
+                ' is swallowed, its search handle closed, and the walk continues with the next one.
                 hFile = CInt(FileSystemNative.FindFirstFileW(CurrDir & "*", DirectoryList))
 
                 If Not hFile = -1 Then
@@ -250,10 +251,10 @@ Public Class DC_ScanForm
                                     ' set.
                                     If FileSize >= args.MinFileSize And (FileSize <= args.MaxFileSize Or args.MaxFileSize = -1) And Not (FileSize = 0 And AppState.IgnoreZeroSize) Then
                                         ' And binds tighter than Or, so this reads: no date
-                                        ' filter, or type 1 with creation time in range, or type 2
-                                        ' with last-write time in range. Both ends of the range
+                                        ' filter, or type 1 with last-write time in range, or type 2
+                                        ' with creation time in range. Both ends of the range
                                         ' are inclusive.
-                                        If args.DateType = 0 Or args.DateType = 1 And (CurrCreateTime >= args.StartDate And CurrCreateTime <= args.EndDate) Or args.DateType = 2 And (CurrLastWriteTime >= args.StartDate And CurrLastWriteTime <= args.EndDate) Then
+                                        If args.DateType = 0 Or args.DateType = 1 And (CurrLastWriteTime >= args.StartDate And CurrLastWriteTime <= args.EndDate) Or args.DateType = 2 And (CurrCreateTime >= args.StartDate And CurrCreateTime <= args.EndDate) Then
                                             TotalSize += FileSize
                                             ' All parallel arrays are indexed by FoundCount and
                                             ' must grow together, 500 slots at a time. The tag
@@ -312,7 +313,7 @@ Public Class DC_ScanForm
                 End If
 
             Catch ex As Exception
-
+                If Not hFile = -1 Then FileSystemNative.FindClose(CType(hFile, IntPtr))
             End Try
             CurrentFolder += 1
         Loop Until CurrentFolder > LastFolderIndex
@@ -658,6 +659,7 @@ Public Class DC_ScanForm
                     ' artist/title/album, 12 length, 13 bitrate, 14 KB, 15 width, 16 height. Unset
                     ' slots stay Nothing.
                     ReDim ResultLst(16)
+                    Mp3Length = 0 : Mp3Bitrate = 0
                     ResultLst(0) = DC_FileLst(CurrIndex)
                     ResultLst(1) = DC_ScanLst(DC_SubScanLst(CurrIndex))
                     ResultLst(2) = AppState.FormatFileSize(CDbl(CStr(DupSize(CurrIndex))))

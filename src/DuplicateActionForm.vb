@@ -463,6 +463,7 @@ Friend NotInheritable Class DuplicateActionForm
         '//If there is an error, show it and quit...
         If Not e.Error Is Nothing Then
             MsgBox(ResourceStrings2.GetString(1441342036) & e.Error.Message)
+            Call ManageMovingVisual(True)
             Exit Sub
         End If
 
@@ -800,10 +801,6 @@ Friend NotInheritable Class DuplicateActionForm
         If MoveFiles Then
             '//Delete any folder that was affected
             DeleteFail = RemoveEmptyFolders(FilesColl)
-            If AppState.RemoveOrphans Then
-                ListViewHelpers.RemoveUniqueItems()
-            End If
-            ListViewHelpers.ColorAlternateRows()
         End If
 
     End Sub
@@ -918,13 +915,12 @@ Friend NotInheritable Class DuplicateActionForm
                                     Success = Success + 1
                                     OldIndex(i) = String.Empty
                                 Catch ex As Exception
-                                    ' Remove the temporary link so no extra file is left beside
-                                    ' the original.
-                                    ShellFileHelper.DeleteSilently(TempPath)
                                     ' A nonzero delete result means the original could not be
-                                    ' removed; otherwise the failure came from renaming the link
-                                    ' into place.
+                                    ' removed, and the temporary link is removed so no extra file
+                                    ' is left beside it; otherwise the failure came from renaming
+                                    ' the link into place, and the link, now the only copy, stays.
                                     If ReturnLevel <> 0 Then
+                                        ShellFileHelper.DeleteSilently(TempPath)
                                         Messagelist = Messagelist & ResourceStrings2.GetString(1441341956) & SplitLevel & ResourceStrings2.GetString(1441341971) & ShellFileHelper.GetErrorText(ReturnLevel) & ResourceStrings2.GetString(1441345606)
                                     Else
                                         Messagelist = Messagelist & ResourceStrings2.GetString(1441341956) & TempPath & ResourceStrings2.GetString(1441341971) & ex.Message & ResourceStrings2.GetString(1441345606)

@@ -259,18 +259,18 @@ Public NotInheritable Class ExifReader
     End Function
 
     ''' <summary>
-    ''' Converts an array of bytes holding an Int16 value to an Integer.
+    ''' Converts an array of bytes holding an unsigned 16-bit value to an Integer.
     ''' </summary>
     ''' <param name="ByteData">
     '''   The array of bytes to convert.
     ''' </param>
     ''' <returns>
-    '''   The Int16 value as an Integer.
+    '''   The unsigned 16-bit value as an Integer.
     ''' </returns>
     Private Function ConvertByteArrayToInt16(ByVal ByteData() As Byte) As Integer
         Try
             ' An array shorter than 2 bytes returns 0.
-            Return BitConverter.ToInt16(ByteData, 0)
+            Return BitConverter.ToUInt16(ByteData, 0)
         Catch ex As Exception
             Return 0
         End Try

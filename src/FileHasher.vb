@@ -35,11 +35,11 @@ Module FileHasher
 
                 Using hasher As New System.Security.Cryptography.SHA1Managed
 
-                    ' A positive byteCount hashes only the first byteCount bytes, so files that
-                    ' share that prefix give the same result.
+                    ' A positive byteCount hashes only the first byteCount bytes, or the whole of a
+                    ' shorter file, so files that share that prefix give the same result.
                     If byteCount > 0 Then
                         buffer = New Byte(byteCount - 1) {}
-                        stream.Read(buffer, 0, byteCount)
+                        byteCount = stream.Read(buffer, 0, byteCount)
                         hash = hasher.ComputeHash(buffer, 0, byteCount)
                     Else
                         hash = hasher.ComputeHash(stream)
@@ -78,7 +78,7 @@ Module FileHasher
 
                     If byteCount > 0 Then
                         buffer = New Byte(byteCount - 1) {}
-                        stream.Read(buffer, 0, byteCount)
+                        byteCount = stream.Read(buffer, 0, byteCount)
                         hash = hasher.ComputeHash(buffer, 0, byteCount)
                     Else
                         hash = hasher.ComputeHash(stream)
@@ -110,15 +110,17 @@ Module FileHasher
 
             Using stream As New System.IO.FileStream(filePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
 
-                Dim hasher As Security.Cryptography.MD5 = System.Security.Cryptography.MD5.Create
+                Using hasher As Security.Cryptography.MD5 = System.Security.Cryptography.MD5.Create
 
-                If byteCount > 0 Then
-                    buffer = New Byte(byteCount - 1) {}
-                    stream.Read(buffer, 0, byteCount)
-                    hash = hasher.ComputeHash(buffer, 0, byteCount)
-                Else
-                    hash = hasher.ComputeHash(stream)
-                End If
+                    If byteCount > 0 Then
+                        buffer = New Byte(byteCount - 1) {}
+                        byteCount = stream.Read(buffer, 0, byteCount)
+                        hash = hasher.ComputeHash(buffer, 0, byteCount)
+                    Else
+                        hash = hasher.ComputeHash(stream)
+                    End If
+
+                End Using
             End Using
 
             For index = 0 To (hash.Length - 1)

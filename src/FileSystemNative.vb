@@ -62,7 +62,7 @@ Friend Module FileSystemNative
 
 #Region "Public"
     Public Function IsDirectoryEmpty(sPath As String) As Boolean
-        Return PathIsDirectoryEmpty(sPath + "\*.*")
+        Return PathIsDirectoryEmpty(sPath)
     End Function
 
     Public Function AppendBackslash(ByRef path As String) As String
@@ -77,10 +77,10 @@ Friend Module FileSystemNative
             Dim cbSizeFileInfo As Integer = Len(info)
             ' SHGFI_TYPENAME asks for the type name only, so TypeName is the only field this
             ' function reads.
-            SHGetFileInfo(strPath, 0, info, cbSizeFileInfo, SHGFI_TYPENAME)
+            If SHGetFileInfo(strPath, 0, info, cbSizeFileInfo, SHGFI_TYPENAME) = IntPtr.Zero Then Return "Unknown"
             GetFileTypeName = info.TypeName
         Catch ex As Exception
-            ' Only managed exceptions reach here; the call's return value is not checked.
+            ' Managed exceptions reach here; a failed call returns the same text above.
             GetFileTypeName = "Unknown"
         End Try
     End Function

@@ -89,6 +89,7 @@ Partial Friend Module HardLinkUtils
                 ' renamed copy becomes an independent file.
                 System.IO.File.Delete(fileName)
                 System.IO.File.Move(tempName, fileName)
+                result = True
             End If
         Catch ex As Exception
             ' Errors are reported to the user rather than passed to the caller.

@@ -473,6 +473,7 @@ Friend Module ListViewHelpers
 				End With
 			End If
 		Catch Ex As Exception
+			If FPReader IsNot Nothing Then FPReader.Close()
 			MsgBox(AppState.GetTranslation(90, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345606) & Ex.Message, MsgBoxStyle.Exclamation)
 			DC_Main.Cursor = Cursors.Arrow 'set out of busy cursor
 			DC_Main.StatusLabel().Text = AppState.GetTranslation(5, String.Empty, String.Empty, String.Empty)

@@ -60,10 +60,10 @@ Public NotInheritable Class ListViewItemNumericComparer
             y1 = CType(Y, ListViewItem)
 
             If col = 0 Then
-                returnVal = System.Decimal.Compare(CDec(x1.Text), CDec(y1.Text))
+                returnVal = System.Decimal.Compare(CDec(Val(x1.Text)), CDec(Val(y1.Text)))
             Else
                 ' Val reads only the leading number and gives 0 when none is found, so "12 KB"
-                ' sorts as 12. Column 0 uses CDec directly and throws instead.
+                ' sorts as 12.
                 returnVal = System.Decimal.Compare(CDec(Val(x1.SubItems(col).Text)), CDec(Val(y1.SubItems(col).Text)))
             End If
 

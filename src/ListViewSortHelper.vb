@@ -40,11 +40,11 @@ Module ListViewSortHelper
 
         Select Case targetListView.Columns(columnIndex).Tag.ToString
             Case "Text"
-                targetListView.ListViewItemSorter = New ListViewItemNumericComparer(columnIndex, newSortOrder)
+                targetListView.ListViewItemSorter = New ListViewItemTextComparer(columnIndex, newSortOrder)
             Case "DateTime"
                 targetListView.ListViewItemSorter = New DateColumnComparer(columnIndex, newSortOrder)
             Case "Size"
-                targetListView.ListViewItemSorter = New ListViewItemTextComparer(columnIndex, newSortOrder)
+                targetListView.ListViewItemSorter = New ListViewItemNumericComparer(columnIndex, newSortOrder)
             Case ResourceStrings2.GetString(1441345944)
                 targetListView.ListViewItemSorter = New ListViewNumericSorter(columnIndex, newSortOrder)
         End Select

@@ -63,6 +63,7 @@ Partial Friend Class MainForm
                 DC_Main.Cursor = Cursors.WaitCursor 'paranoid
                 ' Clearing and refreshing first stops the previous picture from lingering while a
                 ' large file loads.
+                If ImageBox.Image IsNot Nothing Then ImageBox.Image.Dispose()
                 ImageBox.Image = Nothing
                 Me.Refresh()
                 StatusLabel.Text = FileName
@@ -85,9 +86,9 @@ Partial Friend Class MainForm
                 End If
                 Me.Cursor = Cursors.Arrow
                 DC_Main.Cursor = Cursors.Arrow 'paranoid
-                Me.Text = AppState.GetTranslation(102, String.Empty, String.Empty, String.Empty) & "(" & ImageBox.Image.Width & " x " & ImageBox.Image.Height
-                ' Set only after a successful load. After an error the same name is tried again on
-                ' the next call.
+                Me.Text = AppState.GetTranslation(102, String.Empty, String.Empty, String.Empty) & "(" & ImageBox.Image.Width & " x " & ImageBox.Image.Height & ")"
+                ' Set only after a successful load. After an error it is cleared, so any name,
+                ' the one shown before included, is loaded again on the next call.
                 LastFile = FileName
                 ' A hidden panel is not refreshed. ShowHideButton_Click fills it when the panel is
                 ' shown.
@@ -98,6 +99,7 @@ Partial Friend Class MainForm
             DC_Main.Cursor = Cursors.Default
             StatusLabel.Text = "Error.. " & oopsA.Message
             ImageBox.Image = Nothing
+            LastFile = String.Empty
         End Try
     End Sub
 
@@ -137,6 +139,7 @@ Partial Friend Class MainForm
     Public Sub ClearImage()
         ' Resetting LastFile lets ShowImage load the same file again afterwards.
         Try
+            If ImageBox.Image IsNot Nothing Then ImageBox.Image.Dispose()
             ImageBox.Image = Nothing
             ImagePanel.BackgroundImageLayout = ImageLayout.None
             ImagePanel.BackgroundImage = Nothing

@@ -148,6 +148,6 @@ Public Class Options
         If f.Italic Then
             txt &= "Italic "
         End If
-        Return f.Name & " " & f.Size & " " & f.Unit.ToString & txt & "with"
+        Return Trim(f.Name & " " & f.Size & " " & f.Unit.ToString & " " & txt)
     End Function
 End Class

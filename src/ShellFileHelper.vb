@@ -162,14 +162,14 @@ Partial Public NotInheritable Class ShellFileHelper
             If Is64Bit() = True Then
                 Dim shFileOp As ShellOperation = New ShellOperation
                 shFileOp.Operation = FileOperationType.FO_DELETE
-                shFileOp.Source = SourceFile + "\"
+                shFileOp.Source = SourceFile + vbNullChar
                 shFileOp.Flags = FileTransferFlags
                 Return SHFileOperation(shFileOp)
 
             Else
                 Dim shFileOp As ShellOperationPacked = New ShellOperationPacked
                 shFileOp.Operation = FileOperationType.FO_DELETE
-                shFileOp.Source = SourceFile + "\"
+                shFileOp.Source = SourceFile + vbNullChar
                 shFileOp.Flags = FileTransferFlags
                 Return SHFileOperation(shFileOp)
 
@@ -182,23 +182,24 @@ Partial Public NotInheritable Class ShellFileHelper
     End Function
 
     ''' <summary>
-    ''' Uses the same return convention as DeletePath, and a backslash is appended to both paths.
+    ''' Uses the same return convention as DeletePath, and both paths end in the double null the
+    ''' shell's path lists need.
     ''' </summary>
     Public Shared Function MovePath(ByVal SourceFile As String, ByVal DestinationFile As String, ByVal FileTransferFlags As FileOperationFlags) As Integer
         Try
             If Is64Bit() = True Then
                 Dim shFileOp As ShellOperation = New ShellOperation
                 shFileOp.Operation = FileOperationType.FO_MOVE
-                shFileOp.Source = SourceFile + "\"
-                shFileOp.Destination = DestinationFile + "\"
+                shFileOp.Source = SourceFile + vbNullChar
+                shFileOp.Destination = DestinationFile + vbNullChar
                 shFileOp.Flags = FileTransferFlags
                 Return SHFileOperation(shFileOp)
 
             Else
                 Dim shFileOp As ShellOperationPacked = New ShellOperationPacked
                 shFileOp.Operation = FileOperationType.FO_MOVE
-                shFileOp.Source = SourceFile + "\"
-                shFileOp.Destination = DestinationFile + "\"
+                shFileOp.Source = SourceFile + vbNullChar
+                shFileOp.Destination = DestinationFile + vbNullChar
                 shFileOp.Flags = FileTransferFlags
                 Return SHFileOperation(shFileOp)
 
@@ -211,23 +212,24 @@ Partial Public NotInheritable Class ShellFileHelper
     End Function
 
     ''' <summary>
-    ''' Uses the same return convention as DeletePath, and a backslash is appended to both paths.
+    ''' Uses the same return convention as DeletePath, and both paths end in the double null the
+    ''' shell's path lists need.
     ''' </summary>
     Public Shared Function CopyPath(ByVal SourceFile As String, ByVal DestinationFile As String, ByVal FileTransferFlags As FileOperationFlags) As Integer
         Try
             If Is64Bit() = True Then
                 Dim shFileOp As ShellOperation = New ShellOperation
                 shFileOp.Operation = FileOperationType.FO_COPY
-                shFileOp.Source = SourceFile + "\"
-                shFileOp.Destination = DestinationFile + "\"
+                shFileOp.Source = SourceFile + vbNullChar
+                shFileOp.Destination = DestinationFile + vbNullChar
                 shFileOp.Flags = FileTransferFlags
                 Return SHFileOperation(shFileOp)
 
             Else
                 Dim shFileOp As ShellOperationPacked = New ShellOperationPacked
                 shFileOp.Operation = FileOperationType.FO_COPY
-                shFileOp.Source = SourceFile + "\"
-                shFileOp.Destination = DestinationFile + "\"
+                shFileOp.Source = SourceFile + vbNullChar
+                shFileOp.Destination = DestinationFile + vbNullChar
                 shFileOp.Flags = FileTransferFlags
                 Return SHFileOperation(shFileOp)
 

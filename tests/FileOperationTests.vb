@@ -99,6 +99,27 @@ Public Class FileOperationTests
         WaitWhile(Function() action.Worker.IsBusy)
         Assert.True(forms.ErrorList.Visible)
         Assert.Contains("b2.txt", forms.ErrorList.MessageText.Text)
+
+        row("b2.txt").Checked = False
+        row("b3.txt").Checked = True
+        Dim blocked As String = NewFolder()
+        WriteFile(Path.Combine(blocked, folder.Split("/"c)(1)), "a file where the structure needs a folder")
+        action.RetainStructureCheck.Checked = True
+        action.MoveFolderText.Text = blocked
+        confirmations = 1
+        action.MoveButton.PerformClick()
+        WaitWhile(Function() action.Worker.IsBusy)
+        Assert.True(action.CloseButton.Visible)
+        Assert.True(File.Exists(Path.Combine(folder, "b3.txt")))
+
+        action.RetainStructureCheck.Checked = False
+        action.HideOrphanCheck.Checked = True
+        action.MoveFolderText.Text = target
+        confirmations = 1
+        action.MoveButton.PerformClick()
+        WaitWhile(Function() action.Worker.IsBusy)
+        Assert.Equal("bb", File.ReadAllText(Path.Combine(target, "b3.txt")))
+        Assert.Equal({"b1.txt", "b2.txt"}, RowNames(main))
         action.Close()
         forms.DuplicateActionForm = Nothing
         CloseMainWindow()

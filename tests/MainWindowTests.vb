@@ -115,6 +115,13 @@ Public Class MainWindowTests
         Assert.Equal({"a.txt", "c.txt", "b.txt"}, names())
         onColumnClick.Invoke(main.FileListView, {New ColumnClickEventArgs(2)})
         Assert.Equal({"b.txt", "c.txt", "a.txt"}, names())
+        main.FileListView.Columns(0).Tag = "Text"
+        onColumnClick.Invoke(main.FileListView, {New ColumnClickEventArgs(0)})
+        Assert.Equal({"a.txt", "b.txt", "c.txt"}, names())
+        AddResultRow(main, "d.txt", "/y/", 10)
+        main.FileListView.Columns(7).Tag = "Size"
+        onColumnClick.Invoke(main.FileListView, {New ColumnClickEventArgs(7)})
+        Assert.Equal({"1", "1", "2", "10"}, main.FileListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(7).Text).ToArray())
         CloseMainWindow()
     End Sub
 
@@ -215,6 +222,16 @@ Public Class MainWindowTests
         Assert.False(forms.MainForm.Visible)
         main.mPreview.PerformClick()
         Assert.True(forms.MainForm.Visible)
+        Dim folder As String = NewFolder()
+        Dim picture As String = Path.Combine(folder, "a.png")
+        Using image As New Drawing.Bitmap(4, 3)
+            image.Save(picture, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        WriteFile(Path.Combine(folder, "broken.png"), "not a picture")
+        For Each shown As String In {picture, Path.Combine(folder, "broken.png"), picture}
+            forms.MainForm.ShowImage(shown)
+        Next
+        Assert.Equal(4, forms.MainForm.ImageBox.Image.Width)
         CloseMainWindow()
     End Sub
 

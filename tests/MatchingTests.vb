@@ -45,7 +45,7 @@ Public Class MatchingTests
             WriteFile(Path.Combine(folder, name), "same")
         Next
         For Each name As String In {"small1.txt", "small2.txt"}
-            File.SetLastWriteTime(Path.Combine(folder, name), New DateTime(2001, 1, 1))
+            File.SetLastWriteTime(Path.Combine(folder, name), DateTime.Now.AddDays(10))
         Next
         For Each name As String In {"big1.txt", "big2.txt"}
             WriteFile(Path.Combine(folder, name), New String("b"c, 3000))
@@ -60,16 +60,25 @@ Public Class MatchingTests
         Assert.Equal({"big1.txt", "big2.txt", "data1.log", "data2.log"}, RowNames(main))
         main.ExcludeFilter.Text = String.Empty
         main.UseDateCheck.Checked = False
+        Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each key As Char In {ControlChars.Back, "x"c}
+            Dim press As New KeyPressEventArgs(key)
+            onKeyPress.Invoke(main.MinFileSizeTxt, {press})
+            Assert.Equal(key = "x"c, press.Handled)
+        Next
         main.MinFileSizeTxt.Text = "0"
         main.MaxFileSizeTxt.Text = "1"
         RunScan(main)
         Assert.Equal({"data1.log", "data2.log", "small1.txt", "small2.txt"}, RowNames(main))
         main.UseDateCheck.Checked = True
-        main.ExactModeRadio.Checked = True
+        main.NameModeRadio.Checked = True
         main.MinDatePicker.Value = New DateTime(2010, 1, 1)
         main.MaxDatePicker.Value = DateTime.Now.AddDays(1)
         RunScan(main)
         Assert.Equal({"big1.txt", "big2.txt", "data1.log", "data2.log"}, RowNames(main))
+        main.ExactModeRadio.Checked = True
+        RunScan(main)
+        Assert.Equal(6, RowNames(main).Count)
         CloseMainWindow()
     End Sub
 

@@ -124,14 +124,10 @@ static char *winpath(const char *in)
     return r;
 }
 
-/* As winpath, and without trailing slashes (the shell calls get "path\"). */
+/* As winpath: a trailing slash stays, so a file named "path\" is not found, as on Windows. */
 static char *shell_path(const char *in)
 {
-    char *r = winpath(in);
-    if (!r) return NULL;
-    size_t n = strlen(r);
-    while (n > 1 && r[n - 1] == '/') r[--n] = 0;
-    return r;
+    return winpath(in);
 }
 
 static const char *base_name(const char *p)
@@ -332,13 +328,11 @@ intptr_t SHGetFileInfo(char **path, int attributes, struct shell_file_info *sfi,
     return 1;
 }
 
-/* The program passes folder & "\*.*"; a trailing wildcard part is ignored. */
+/* A path that is not a folder (a wildcard pattern, say) gives 0, as on Windows. */
 int PathIsDirectoryEmpty(const char *path)
 {
     char *p = winpath(path);
     if (!p) return 0;
-    char *slash = strrchr(p, '/');
-    if (slash && strpbrk(slash + 1, "*?")) slash[slash == p ? 1 : 0] = 0;
     DIR *d = opendir(p);
     free(p);
     if (!d) return 0;
