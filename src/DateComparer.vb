@@ -1,9 +1,9 @@
 Partial Public NotInheritable Class DateComparer
     Implements IComparer
     Private columnIndex As Integer
-    Private order As SortDirection
+    Private order As SortOrder
 
-    Public Sub New(ByVal column As Integer, ByVal order As SortDirection)
+    Public Sub New(ByVal column As Integer, ByVal order As SortOrder)
         columnIndex = column
         Me.order = order
     End Sub
@@ -24,7 +24,7 @@ Partial Public NotInheritable Class DateComparer
             compareResult = DateTime.Compare(CDate(firstItem.SubItems(columnIndex).Text), CDate(secondItem.SubItems(columnIndex).Text))
         End If
 
-        If order = SortDirection.Descending Then
+        If order = SortOrder.Descending Then
             ' DateTime.Compare gives -1, 0 or 1, so negating it cannot overflow. A result of 1
             ' becomes -1, which reverses the order.
             compareResult = 0 - compareResult

@@ -50,8 +50,8 @@ Friend NotInheritable Class DuplicateActionForm
         MoveFolderText.Text = AppState.MoveFolderPath
 
         '//Set the rename prefix/suffix from the config settings...
-        RenamePrefixBox.Text = AppSettingsAccessor.GetSettings().Rename_Prefix
-        RenameSuffixBox.Text = AppSettingsAccessor.GetSettings().Rename_Suffix
+        RenamePrefixBox.Text = My.Settings.Rename_Prefix
+        RenameSuffixBox.Text = My.Settings.Rename_Suffix
 
         ' Still needed when the restored texts equal the current ones, since no TextChanged fires
         ' then.
@@ -128,8 +128,8 @@ Friend NotInheritable Class DuplicateActionForm
         AppState.DeleteToRecycleBin = DeleteRecycleCheck.Checked
         AppState.RemoveOrphans = HideOrphanCheck.Checked
         AppState.RemoveEmptyFolders = RemoveEmptyCheck.Checked
-        AppSettingsAccessor.GetSettings().Rename_Prefix = RenamePrefixBox.Text
-        AppSettingsAccessor.GetSettings().Rename_Suffix = RenameSuffixBox.Text
+        My.Settings.Rename_Prefix = RenamePrefixBox.Text
+        My.Settings.Rename_Suffix = RenameSuffixBox.Text
     End Sub
 
     '//Enable or disable the action buttons... 

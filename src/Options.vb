@@ -25,8 +25,8 @@ Public Class Options
     End Sub
 
     Private Sub Options_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        optShowSplashChk.Checked = AppSettingsAccessor.GetSettings().ShowSplash
-        optConfirmExit.Checked = AppSettingsAccessor.GetSettings().ConfirmExit
+        optShowSplashChk.Checked = My.Settings.ShowSplash
+        optConfirmExit.Checked = My.Settings.ConfirmExit
         LRBackBtn1.BackColor = AppState.PrimaryListColor
         LRBackBtn2.BackColor = AppState.SecondaryListColor
         ListFontLbl.Text = FontString(AppState.ListFont)
@@ -77,8 +77,8 @@ Public Class Options
     ''' dialog shows.
     ''' </summary>
     Private Sub SaveSettings()
-        AppSettingsAccessor.GetSettings().ShowSplash = optShowSplashChk.Checked
-        AppSettingsAccessor.GetSettings().ConfirmExit = optConfirmExit.Checked
+        My.Settings.ShowSplash = optShowSplashChk.Checked
+        My.Settings.ConfirmExit = optConfirmExit.Checked
         AppState.PrimaryListColor = LRBackBtn1.BackColor
         AppState.SecondaryListColor = LRBackBtn2.BackColor
         AppState.ListFont = int1
