@@ -269,7 +269,7 @@ Module AppState
             ProtectSystemDlls = My.Settings.ProtectDLL
             ProtectProgramFiles = My.Settings.ProtectPF
             IgnoreHardLinks = My.Settings.IgnoreHardLinks
-            My.Forms.DC_Main.ShowSizesMenuItem.Checked = My.Settings.CountHardLinks
+            My.Forms.DC_Main.CountHardLinksItem.Checked = My.Settings.CountHardLinks
             IgnoreSystemFiles = My.Settings.IgnoreSys
             IgnoreReparsePoints = My.Settings.IgnoreReparse
             HashType = My.Settings.HashType
@@ -284,14 +284,14 @@ Module AppState
             CheckedListFont = My.Settings.ListFontChecked
             ' FuzzyMatching 0 keeps only the file filter, 1 adds the name filter, and any other
             ' value selects similar names with the file filter turned off.
-            My.Forms.DC_Main.RescanMenuItem.Checked = True
+            My.Forms.DC_Main.PhoneticNamesItem.Checked = True
             If My.Settings.FuzzyMatching = 0 Then
             ElseIf My.Settings.FuzzyMatching = 1 Then
-                My.Forms.DC_Main.ReportMenuItem.Checked = True
+                My.Forms.DC_Main.FuzzyNamesItem.Checked = True
             Else
-                My.Forms.DC_Main.ReportMenuItem.Checked = True
-                My.Forms.DC_Main.ReportSaveMenuItem.Checked = True
-                My.Forms.DC_Main.RescanMenuItem.Checked = False
+                My.Forms.DC_Main.FuzzyNamesItem.Checked = True
+                My.Forms.DC_Main.EditDistanceItem.Checked = True
+                My.Forms.DC_Main.PhoneticNamesItem.Checked = False
             End If
             PrimaryListColor = My.Settings.ListColour1
             SecondaryListColor = My.Settings.ListColour2
@@ -352,21 +352,21 @@ Module AppState
                     My.Forms.SelectionDialog.PatternTextBox.Items.Add(anEntry)
                 End While
             End If
-            My.Forms.DC_Main.UseDateCheck.Checked = My.Settings.FileSizeAny
+            My.Forms.DC_Main.AnySizeCheck.Checked = My.Settings.FileSizeAny
             ' Val turns missing or non-numeric text into 0.
             My.Forms.DC_Main.MaxFileSizeTxt.Text = Val(My.Settings.FileSizeMax)
             My.Forms.DC_Main.MinFileSizeTxt.Text = Val(My.Settings.FileSizeMin)
             Select Case My.Settings.DateAny
                 Case 1
-                    My.Forms.DC_Main.NameModeRadio.Checked = True
+                    My.Forms.DC_Main.LastWriteDateRadio.Checked = True
                 Case 2
-                    My.Forms.DC_Main.ExactModeRadio.Checked = True
+                    My.Forms.DC_Main.CreationDateRadio.Checked = True
                 Case Else
-                    My.Forms.DC_Main.ContentModeRadio.Checked = True
+                    My.Forms.DC_Main.AnyDateRadio.Checked = True
             End Select
             My.Forms.DC_Main.MaxDatePicker.Value = My.Settings.DateMax
             My.Forms.DC_Main.MinDatePicker.Value = My.Settings.DateMin
-            My.Forms.DC_Main.ShowHiddenMenuItem.Checked = My.Settings.ReadTags
+            My.Forms.DC_Main.ReadMp3TagsItem.Checked = My.Settings.ReadTags
             My.Forms.DC_Main.SameAlbumMP3.Checked = My.Settings.Check_Album
             My.Forms.DC_Main.SameTitleMP3.Checked = My.Settings.Check_Title
             My.Forms.DC_Main.SameArtistMP3.Checked = My.Settings.Check_Artist
@@ -415,7 +415,7 @@ Module AppState
             My.Settings.IgnoreSys = IgnoreSystemFiles
             My.Settings.IgnoreReparse = IgnoreReparsePoints
             My.Settings.IgnoreHardLinks = IgnoreHardLinks
-            My.Settings.CountHardLinks = My.Forms.DC_Main.ShowSizesMenuItem.Checked
+            My.Settings.CountHardLinks = My.Forms.DC_Main.CountHardLinksItem.Checked
             My.Settings.RemoveEmptyFolders = RemoveEmptyFolders
             My.Settings.DelRecycle = DeleteToRecycleBin
             My.Settings.RemoveOrphans = RemoveOrphans
@@ -429,26 +429,26 @@ Module AppState
             ' This is the inverse of the mapping in LoadSettingsToForm. SimilarNames is tested
             ' last, so it wins over Filter_File. If the name filter is on but neither box is
             ' checked, the stored value is left as it was.
-            If My.Forms.DC_Main.ReportMenuItem.Checked = False Then
+            If My.Forms.DC_Main.FuzzyNamesItem.Checked = False Then
                 My.Settings.FuzzyMatching = 0
             Else
-                If My.Forms.DC_Main.RescanMenuItem.Checked = True Then
+                If My.Forms.DC_Main.PhoneticNamesItem.Checked = True Then
                     My.Settings.FuzzyMatching = 1
                 End If
-                If My.Forms.DC_Main.ReportSaveMenuItem.Checked = True Then
+                If My.Forms.DC_Main.EditDistanceItem.Checked = True Then
                     My.Settings.FuzzyMatching = 2
                 End If
             End If
 
-            My.Settings.FileSizeAny = My.Forms.DC_Main.UseDateCheck.Checked
+            My.Settings.FileSizeAny = My.Forms.DC_Main.AnySizeCheck.Checked
             My.Settings.FileSizeMax = Val(My.Forms.DC_Main.MaxFileSizeTxt.Text)
             My.Settings.FileSizeMin = Val(My.Forms.DC_Main.MinFileSizeTxt.Text)
-            If My.Forms.DC_Main.ContentModeRadio.Checked = True Then My.Settings.DateAny = 0
-            If My.Forms.DC_Main.NameModeRadio.Checked = True Then My.Settings.DateAny = 1
-            If My.Forms.DC_Main.ExactModeRadio.Checked = True Then My.Settings.DateAny = 2
+            If My.Forms.DC_Main.AnyDateRadio.Checked = True Then My.Settings.DateAny = 0
+            If My.Forms.DC_Main.LastWriteDateRadio.Checked = True Then My.Settings.DateAny = 1
+            If My.Forms.DC_Main.CreationDateRadio.Checked = True Then My.Settings.DateAny = 2
             My.Settings.DateMax = My.Forms.DC_Main.MaxDatePicker.Value
             My.Settings.DateMin = My.Forms.DC_Main.MinDatePicker.Value
-            My.Settings.ReadTags = My.Forms.DC_Main.ShowHiddenMenuItem.Checked
+            My.Settings.ReadTags = My.Forms.DC_Main.ReadMp3TagsItem.Checked
             My.Settings.Check_Album = My.Forms.DC_Main.SameAlbumMP3.Checked
             My.Settings.Check_Title = My.Forms.DC_Main.SameTitleMP3.Checked
             My.Settings.Check_Artist = My.Forms.DC_Main.SameArtistMP3.Checked

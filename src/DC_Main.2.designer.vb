@@ -28,20 +28,20 @@ Partial Class DC_Main
     Public WithEvents mAbout As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
     Friend WithEvents MainTabs As System.Windows.Forms.TabControl
-    Friend WithEvents MainTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents ResultsTabPage As System.Windows.Forms.TabPage
     Friend WithEvents ToolBar As System.Windows.Forms.ToolStrip
-    Friend WithEvents FirstToolButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents SecondToolButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ThirdToolButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents FourthToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents AboutToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SelectionToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ActionToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PreviewToolButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents FileListView As System.Windows.Forms.ListView
     Friend WithEvents StatusLabel As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents FolderDialog As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents ThumbnailImages As System.Windows.Forms.ImageList
     Friend WithEvents ListContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ContextDeleteItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ContextOpenItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ContextSelectItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextRemoveItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextAddItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextBrowseItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ScanButton As System.Windows.Forms.Button
     Friend WithEvents SettingsTabPage As System.Windows.Forms.TabPage
     Friend WithEvents DateOptionsGroup As System.Windows.Forms.GroupBox
@@ -49,13 +49,13 @@ Partial Class DC_Main
     Friend WithEvents MaxDatePicker As System.Windows.Forms.DateTimePicker
     Public WithEvents MaxDateLbl As System.Windows.Forms.Label
     Public WithEvents MinDateLbl As System.Windows.Forms.Label
-    Friend WithEvents DateRangeGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents UseDateCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents SizeRangeGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents AnySizeCheck As System.Windows.Forms.CheckBox
     Public WithEvents MinFileSizeTxt As System.Windows.Forms.TextBox
     Public WithEvents MaxLbl As System.Windows.Forms.Label
     Public WithEvents MaxFileSizeTxt As System.Windows.Forms.TextBox
     Public WithEvents MinLbl As System.Windows.Forms.Label
-    Friend WithEvents FileSizeGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents CompareGroup As System.Windows.Forms.GroupBox
     Public WithEvents SameAlbumMP3 As System.Windows.Forms.CheckBox
     Public WithEvents SameName As System.Windows.Forms.CheckBox
     Public WithEvents SameArtistMP3 As System.Windows.Forms.CheckBox
@@ -63,8 +63,8 @@ Partial Class DC_Main
     Public WithEvents SameCRC As System.Windows.Forms.CheckBox
     Public WithEvents SameDate As System.Windows.Forms.CheckBox
     Public WithEvents SameSize As System.Windows.Forms.CheckBox
-    Friend WithEvents CompareGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents ScanLabel As System.Windows.Forms.Label
-    Friend WithEvents StatusInfoLabel As System.Windows.Forms.Label
+    Friend WithEvents FilterGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents ExcludeLabel As System.Windows.Forms.Label
+    Friend WithEvents IncludeLabel As System.Windows.Forms.Label
     Public WithEvents ExcludeFilter As System.Windows.Forms.ComboBox
 End Class

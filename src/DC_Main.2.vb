@@ -15,7 +15,7 @@ Partial Public Class DC_Main
     Friend WithEvents StartScanButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents MarkAllSelectedItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UnmarkAllSelectedItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FollowReparseItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IgnoreReparseItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Separator7 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ManualEnterItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Separator8 As System.Windows.Forms.ToolStripSeparator
@@ -23,7 +23,7 @@ Partial Public Class DC_Main
     Public WithEvents mExportMarked As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewGroupsButton As System.Windows.Forms.Button
     Friend WithEvents ViewImageTagsButton As System.Windows.Forms.Button
-    Friend WithEvents MoreOptionsButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents OptionsToolButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents Separator10 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Separator11 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ReadImageTagsItem As System.Windows.Forms.ToolStripMenuItem
@@ -34,7 +34,7 @@ Partial Public Class DC_Main
     Friend WithEvents EnterManualButton As System.Windows.Forms.Button
     Friend WithEvents ProgressBar As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents AllGroupsSelectButton As System.Windows.Forms.Button
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ResultsHintLabel As System.Windows.Forms.Label
 
     Private Sub HandleFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -60,8 +60,8 @@ Partial Public Class DC_Main
             ' If this fails, the show-hidden option is unchecked and disabled so it cannot be
             ' turned on.
             If Not AppState.TryInitialize() Then
-                ShowHiddenMenuItem.Checked = False
-                ShowHiddenMenuItem.Enabled = False
+                ReadMp3TagsItem.Checked = False
+                ReadMp3TagsItem.Enabled = False
             End If
 
             AppState.InitializePaths()
@@ -75,8 +75,8 @@ Partial Public Class DC_Main
             End If
 
             Me.Text = My.Application.Info.Title & " , V:" & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor
-            _progressBar.Visible = False
-            _versionLabel.Text = "Ver: " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision
+            ProgressBar.Visible = False
+            VersionLabel.Text = "Ver: " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision
 
             SetMenuOpts()                           'Sets our menu states etc
             MoreOptsSet()
@@ -87,24 +87,24 @@ Partial Public Class DC_Main
             UpdateFilterEnabledState()
 
             'Now To set some of the buttons, and menu item images, to the same as other Icons
-            HelpMenuItem.Image = ExitMenuItem.Image
-            ContextDeleteItem.Image = RemoveBtn.Image
-            SortMenuItem.Image = SecondToolButton.Image
-            _markAllSelectedItem.Image = FilterMenuItem.Image
-            _unmarkAllSelectedItem.Image = WebsiteMenuItem.Image
-            _unmarkAllByTypeItem.Image = UpdateMenuItem.Image
-            _unmarkAllFolderItem.Image = RecentFoldersMenuItem.Image
-            _unmarkAllFolderTreeItem.Image = OptionsMenuItem.Image
-            _unmarkMasterFolderItem.Image = _markMasterFolderItem.Image
-            _unmarkMasterFolderSubsItem.Image = _markMasterFolderSubsItem.Image
-            LanguageMenuItem.Image = WebsiteMenuItem.Image
-            mPreview.Image = FourthToolButton.Image
+            RemoveMissingItem.Image = RemoveMissingMenuItem.Image
+            ContextRemoveItem.Image = RemoveBtn.Image
+            SelectionDialogItem.Image = SelectionToolButton.Image
+            MarkAllSelectedItem.Image = MarkMenuItem.Image
+            UnmarkAllSelectedItem.Image = UnmarkMenuItem.Image
+            UnmarkAllByTypeItem.Image = MarkAllByTypeItem.Image
+            UnmarkAllFolderItem.Image = MarkAllFolderItem.Image
+            UnmarkAllFolderTreeItem.Image = MarkAllFolderTreeItem.Image
+            UnmarkMasterFolderItem.Image = MarkMasterFolderItem.Image
+            UnmarkMasterFolderSubsItem.Image = MarkMasterFolderSubsItem.Image
+            UnmarkAllItem.Image = UnmarkMenuItem.Image
+            mPreview.Image = PreviewToolButton.Image
             mImport.Image = mExport.Image
             mExportMarked.Image = mExport.Image
-            mAbout.Image = FirstToolButton.Image
-            ShowLogMenuItem.Image = _moreOptionsButton.Image
-            _refreshFolderTreeButton.Image = ExitMenuItem.Image
-            ManualEnterItem.Image = _enterManualButton.Image
+            mAbout.Image = AboutToolButton.Image
+            OptionsDialogItem.Image = OptionsToolButton.Image
+            RefreshFolderTreeButton.Image = RemoveMissingMenuItem.Image
+            ManualEnterItem.Image = EnterManualButton.Image
             StatusTextLabel.Text = String.Empty
             StatusCountLabel.Text = String.Empty
 
@@ -144,8 +144,8 @@ Partial Public Class DC_Main
         mIgZero.Checked = AppState.IgnoreZeroSize
         mIgHardLink.Checked = AppState.IgnoreHardLinks
         mSysScan.Checked = AppState.IgnoreSystemFiles
-        _followReparseItem.Checked = AppState.IgnoreReparsePoints
-        AboutMenuItem.Checked = AppState.RemoveOrphans
+        IgnoreReparseItem.Checked = AppState.IgnoreReparsePoints
+        RemoveOrphansItem.Checked = AppState.RemoveOrphans
 
     End Sub
 
@@ -191,10 +191,10 @@ Partial Public Class DC_Main
         PathListView.Width = FolderGroupBox.Width - 60
         ' The filter box height must be set before the folder box, path list and tree copy or
         ' subtract from it.
-        FilterGroupBox.Height = Me.Height - 410
-        FolderGroupBox.Height = FilterGroupBox.Height
+        FolderTreeGroup.Height = Me.Height - 410
+        FolderGroupBox.Height = FolderTreeGroup.Height
         PathListView.Height = FolderGroupBox.Height - 50
-        FolderTree.Height = FilterGroupBox.Height - 50
+        FolderTree.Height = FolderTreeGroup.Height - 50
     End Sub
 
 

@@ -3,7 +3,7 @@ Partial Public Class DC_Main
 
     Public WithEvents FFSelButton As System.Windows.Forms.Button
     Public WithEvents FileFilter As System.Windows.Forms.ComboBox
-    Friend WithEvents FilterGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents FolderTreeGroup As System.Windows.Forms.GroupBox
     Friend WithEvents FolderTree As System.Windows.Forms.TreeView
     Friend WithEvents FolderGroupBox As System.Windows.Forms.GroupBox
     Public WithEvents SelFolderBtn As System.Windows.Forms.Button
@@ -13,50 +13,50 @@ Partial Public Class DC_Main
     Friend WithEvents HintToolTip As System.Windows.Forms.ToolTip
     Friend WithEvents InfoLabel As System.Windows.Forms.Label
     Friend WithEvents TreeContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents SelectAllMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ClearSelectionMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFolderItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FileMenuSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents InvertSelectionMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents OpenFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToggleMarkItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InvertMarksItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EditMenuSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ViewMenuSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolsMenuSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents DeleteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BreakHardLinkItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpMenuSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ExportMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ImportMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ShowHiddenMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ShowSizesMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ScanToolButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents SettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PropertiesItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RenameItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReadMp3TagsItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CountHardLinksItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveMissingItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RemoveSelectedItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveOrphansItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LogoPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents ExitSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents StartButton As System.Windows.Forms.Button
-    Friend WithEvents CancelButton As System.Windows.Forms.Button
-    Friend WithEvents ProgressLabel As System.Windows.Forms.Label
+    Friend WithEvents RemoveMissingMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewAllButton As System.Windows.Forms.Button
+    Friend WithEvents ViewMp3TagsButton As System.Windows.Forms.Button
+    Friend WithEvents ViewLabel As System.Windows.Forms.Label
     Friend WithEvents StatusTextLabel As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents StatusCountLabel As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents LanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SortMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ReportMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RescanMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ReportSaveMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ReportLoadMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnmarkAllItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectionDialogItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FuzzyNamesItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PhoneticNamesItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditDistanceItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveMarkedItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolbarSeparator As System.Windows.Forms.ToolStripSeparator
     Public WithEvents SameCrDateChk As System.Windows.Forms.CheckBox
-    Friend WithEvents ScanOptionsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ShowLogMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScanWindowItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsDialogItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HeaderPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents FooterPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents ExactModeRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents NameModeRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents ContentModeRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents FilterMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RecentFoldersMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents OptionsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UpdateMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents WebsiteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mp3PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents CreationDateRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents LastWriteDateRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents AnyDateRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents MarkMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MarkAllFolderItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MarkAllFolderTreeItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MarkAllByTypeItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnmarkMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -16,30 +16,30 @@ Partial Public Class DC_Main
 
         StatusLabel.Text = AppState.GetTranslation(5, String.Empty, String.Empty, String.Empty)
         SettingsTabPage.Text = AppState.GetTranslation(47, String.Empty, String.Empty, String.Empty)
-        MainTabPage.Text = AppState.GetTranslation(49, String.Empty, String.Empty, String.Empty)
+        ResultsTabPage.Text = AppState.GetTranslation(49, String.Empty, String.Empty, String.Empty)
         StartScanButton.Text = AppState.GetTranslation(103, String.Empty, String.Empty, String.Empty)
-        FirstToolButton.Text = AppState.GetTranslation(152, String.Empty, String.Empty, String.Empty)
-        SecondToolButton.Text = AppState.GetTranslation(101, String.Empty, String.Empty, String.Empty)
-        ThirdToolButton.Text = AppState.GetTranslation(105, String.Empty, String.Empty, String.Empty)
-        FourthToolButton.Text = AppState.GetTranslation(102, String.Empty, String.Empty, String.Empty)
-        ScanToolButton.Text = AppState.GetTranslation(106, String.Empty, String.Empty, String.Empty)
-        MoreOptionsButton.Text = AppState.GetTranslation(109, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
+        AboutToolButton.Text = AppState.GetTranslation(152, String.Empty, String.Empty, String.Empty)
+        SelectionToolButton.Text = AppState.GetTranslation(101, String.Empty, String.Empty, String.Empty)
+        ActionToolButton.Text = AppState.GetTranslation(105, String.Empty, String.Empty, String.Empty)
+        PreviewToolButton.Text = AppState.GetTranslation(102, String.Empty, String.Empty, String.Empty)
+        ExitToolButton.Text = AppState.GetTranslation(106, String.Empty, String.Empty, String.Empty)
+        OptionsToolButton.Text = AppState.GetTranslation(109, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
         ScanButton.Text = AppState.GetTranslation(238, String.Empty, String.Empty, String.Empty)
-        Label1.Text = AppState.GetTranslation(202, String.Empty, String.Empty, String.Empty)
-        ProgressLabel.Text = AppState.GetTranslation(239, String.Empty, String.Empty, String.Empty)
-        StartButton.Text = AppState.GetTranslation(240, String.Empty, String.Empty, String.Empty)
+        ResultsHintLabel.Text = AppState.GetTranslation(202, String.Empty, String.Empty, String.Empty)
+        ViewLabel.Text = AppState.GetTranslation(239, String.Empty, String.Empty, String.Empty)
+        ViewAllButton.Text = AppState.GetTranslation(240, String.Empty, String.Empty, String.Empty)
         ViewGroupsButton.Text = AppState.GetTranslation(242, String.Empty, String.Empty, String.Empty)
-        CancelButton.Text = AppState.GetTranslation(241, String.Empty, String.Empty, String.Empty)
+        ViewMp3TagsButton.Text = AppState.GetTranslation(241, String.Empty, String.Empty, String.Empty)
         ViewImageTagsButton.Text = AppState.GetTranslation(243, String.Empty, String.Empty, String.Empty)
-        FilterGroupBox.Text = AppState.GetTranslation(216, String.Empty, String.Empty, String.Empty)
+        FolderTreeGroup.Text = AppState.GetTranslation(216, String.Empty, String.Empty, String.Empty)
         FolderGroupBox.Text = AppState.GetTranslation(119, String.Empty, String.Empty, String.Empty)
-        CompareGroup.Text = AppState.GetTranslation(111, String.Empty, String.Empty, String.Empty)
-        FileSizeGroup.Text = AppState.GetTranslation(112, String.Empty, String.Empty, String.Empty)
-        DateRangeGroup.Text = AppState.GetTranslation(217, String.Empty, String.Empty, String.Empty)
+        FilterGroup.Text = AppState.GetTranslation(111, String.Empty, String.Empty, String.Empty)
+        CompareGroup.Text = AppState.GetTranslation(112, String.Empty, String.Empty, String.Empty)
+        SizeRangeGroup.Text = AppState.GetTranslation(217, String.Empty, String.Empty, String.Empty)
         DateOptionsGroup.Text = AppState.GetTranslation(218, String.Empty, String.Empty, String.Empty)
         FFSelButton.Text = AppState.GetTranslation(6, String.Empty, String.Empty, String.Empty)
-        StatusInfoLabel.Text = AppState.GetTranslation(279, String.Empty, String.Empty, String.Empty)
-        ScanLabel.Text = AppState.GetTranslation(280, String.Empty, String.Empty, String.Empty)
+        IncludeLabel.Text = AppState.GetTranslation(279, String.Empty, String.Empty, String.Empty)
+        ExcludeLabel.Text = AppState.GetTranslation(280, String.Empty, String.Empty, String.Empty)
         SameCRC.Text = AppState.GetTranslation(113, String.Empty, String.Empty, String.Empty)
         SameDate.Text = AppState.GetTranslation(116, String.Empty, String.Empty, String.Empty)
         SameCrDateChk.Text = AppState.GetTranslation(110, String.Empty, String.Empty, String.Empty)
@@ -50,10 +50,10 @@ Partial Public Class DC_Main
         SameArtistMP3.Text = AppState.GetTranslation(121, String.Empty, String.Empty, String.Empty)
         SameTitleMP3.Text = AppState.GetTranslation(122, String.Empty, String.Empty, String.Empty)
         SameAlbumMP3.Text = AppState.GetTranslation(123, String.Empty, String.Empty, String.Empty)
-        UseDateCheck.Text = AppState.GetTranslation(219, String.Empty, String.Empty, String.Empty)
-        ContentModeRadio.Text = AppState.GetTranslation(220, String.Empty, String.Empty, String.Empty)
-        NameModeRadio.Text = AppState.GetTranslation(221, String.Empty, String.Empty, String.Empty)
-        ExactModeRadio.Text = AppState.GetTranslation(222, String.Empty, String.Empty, String.Empty)
+        AnySizeCheck.Text = AppState.GetTranslation(219, String.Empty, String.Empty, String.Empty)
+        AnyDateRadio.Text = AppState.GetTranslation(220, String.Empty, String.Empty, String.Empty)
+        LastWriteDateRadio.Text = AppState.GetTranslation(221, String.Empty, String.Empty, String.Empty)
+        CreationDateRadio.Text = AppState.GetTranslation(222, String.Empty, String.Empty, String.Empty)
         MinDateLbl.Text = AppState.GetTranslation(223, String.Empty, String.Empty, String.Empty)
         MaxDateLbl.Text = AppState.GetTranslation(224, String.Empty, String.Empty, String.Empty)
 
@@ -65,17 +65,17 @@ Partial Public Class DC_Main
         mExit.Text = AppState.GetTranslation(106, String.Empty, String.Empty, String.Empty)
         mView.Text = AppState.GetTranslation(139, String.Empty, String.Empty, String.Empty)
         mPreview.Text = AppState.GetTranslation(102, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
-        ScanOptionsMenuItem.Text = AppState.GetTranslation(120, String.Empty, String.Empty, String.Empty)
-        ExitMenuItem.Text = AppState.GetTranslation(205, String.Empty, String.Empty, String.Empty)
-        FollowReparseItem.Text = AppState.GetTranslation(206, String.Empty, String.Empty, String.Empty)
-        ShowSizesMenuItem.Text = AppState.GetTranslation(207, String.Empty, String.Empty, String.Empty)
-        ReportMenuItem.Text = AppState.GetTranslation(208, String.Empty, String.Empty, String.Empty)
-        RescanMenuItem.Text = AppState.GetTranslation(209, String.Empty, String.Empty, String.Empty)
-        ReportSaveMenuItem.Text = AppState.GetTranslation(210, String.Empty, String.Empty, String.Empty)
+        ScanWindowItem.Text = AppState.GetTranslation(120, String.Empty, String.Empty, String.Empty)
+        RemoveMissingMenuItem.Text = AppState.GetTranslation(205, String.Empty, String.Empty, String.Empty)
+        IgnoreReparseItem.Text = AppState.GetTranslation(206, String.Empty, String.Empty, String.Empty)
+        CountHardLinksItem.Text = AppState.GetTranslation(207, String.Empty, String.Empty, String.Empty)
+        FuzzyNamesItem.Text = AppState.GetTranslation(208, String.Empty, String.Empty, String.Empty)
+        PhoneticNamesItem.Text = AppState.GetTranslation(209, String.Empty, String.Empty, String.Empty)
+        EditDistanceItem.Text = AppState.GetTranslation(210, String.Empty, String.Empty, String.Empty)
         ReadImageTagsItem.Text = AppState.GetTranslation(212, String.Empty, String.Empty, String.Empty)
-        ShowHiddenMenuItem.Text = AppState.GetTranslation(211, String.Empty, String.Empty, String.Empty)
-        AboutMenuItem.Text = AppState.GetTranslation(184, String.Empty, String.Empty, String.Empty)
-        ShowLogMenuItem.Text = AppState.GetTranslation(109, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
+        ReadMp3TagsItem.Text = AppState.GetTranslation(211, String.Empty, String.Empty, String.Empty)
+        RemoveOrphansItem.Text = AppState.GetTranslation(184, String.Empty, String.Empty, String.Empty)
+        OptionsDialogItem.Text = AppState.GetTranslation(109, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
         menuOptionsMenu.Text = AppState.GetTranslation(140, String.Empty, String.Empty, String.Empty)
         mScanSubChk.Text = AppState.GetTranslation(145, String.Empty, String.Empty, String.Empty)
         mSysScan.Text = AppState.GetTranslation(146, String.Empty, String.Empty, String.Empty)
@@ -96,19 +96,19 @@ Partial Public Class DC_Main
 
         'Update ListView Menu
         ManualEnterItem.Text = AppState.GetTranslation(127, String.Empty, String.Empty, String.Empty)
-        ContextSelectItem.Text = AppState.GetTranslation(126, String.Empty, String.Empty, String.Empty)
-        ContextOpenItem.Text = AppState.GetTranslation(125, String.Empty, String.Empty, String.Empty)
-        SelectAllMenuItem.Text = AppState.GetTranslation(93, String.Empty, String.Empty, String.Empty)
-        ClearSelectionMenuItem.Text = AppState.GetTranslation(99, String.Empty, String.Empty, String.Empty)
+        ContextBrowseItem.Text = AppState.GetTranslation(126, String.Empty, String.Empty, String.Empty)
+        ContextAddItem.Text = AppState.GetTranslation(125, String.Empty, String.Empty, String.Empty)
+        OpenFileItem.Text = AppState.GetTranslation(93, String.Empty, String.Empty, String.Empty)
+        OpenFolderItem.Text = AppState.GetTranslation(99, String.Empty, String.Empty, String.Empty)
 
-        FilterMenuItem.Text = AppState.GetTranslation(249, String.Empty, String.Empty, String.Empty)
-        UpdateMenuItem.Text = AppState.GetTranslation(246, String.Empty, String.Empty, String.Empty)
+        MarkMenuItem.Text = AppState.GetTranslation(249, String.Empty, String.Empty, String.Empty)
+        MarkAllByTypeItem.Text = AppState.GetTranslation(246, String.Empty, String.Empty, String.Empty)
 
-        RecentFoldersMenuItem.Text = AppState.GetTranslation(251, String.Empty, String.Empty, String.Empty)
-        OptionsMenuItem.Text = AppState.GetTranslation(252, String.Empty, String.Empty, String.Empty)
+        MarkAllFolderItem.Text = AppState.GetTranslation(251, String.Empty, String.Empty, String.Empty)
+        MarkAllFolderTreeItem.Text = AppState.GetTranslation(252, String.Empty, String.Empty, String.Empty)
         MarkMasterFolderItem.Text = AppState.GetTranslation(253, String.Empty, String.Empty, String.Empty)
         MarkMasterFolderSubsItem.Text = AppState.GetTranslation(254, String.Empty, String.Empty, String.Empty)
-        WebsiteMenuItem.Text = AppState.GetTranslation(250, String.Empty, String.Empty, String.Empty)
+        UnmarkMenuItem.Text = AppState.GetTranslation(250, String.Empty, String.Empty, String.Empty)
         UnmarkAllByTypeItem.Text = AppState.GetTranslation(247, String.Empty, String.Empty, String.Empty)
 
         UnmarkAllFolderItem.Text = AppState.GetTranslation(255, String.Empty, String.Empty, String.Empty)
@@ -116,20 +116,20 @@ Partial Public Class DC_Main
         UnmarkMasterFolderItem.Text = AppState.GetTranslation(257, String.Empty, String.Empty, String.Empty)
         UnmarkMasterFolderSubsItem.Text = AppState.GetTranslation(258, String.Empty, String.Empty, String.Empty)
 
-        OpenFolderMenuItem.Text = AppState.GetTranslation(98, String.Empty, String.Empty, String.Empty)
+        InvertMarksItem.Text = AppState.GetTranslation(98, String.Empty, String.Empty, String.Empty)
         MarkAllSelectedItem.Text = AppState.GetTranslation(96, String.Empty, String.Empty, String.Empty)
-        LanguageMenuItem.Text = AppState.GetTranslation(269, String.Empty, String.Empty, String.Empty)
+        UnmarkAllItem.Text = AppState.GetTranslation(269, String.Empty, String.Empty, String.Empty)
         UnmarkAllSelectedItem.Text = AppState.GetTranslation(97, String.Empty, String.Empty, String.Empty)
 
         JumpPrevMarkedItem.Text = AppState.GetTranslation(259, String.Empty, String.Empty, String.Empty)
         JumpNextMarkedItem.Text = AppState.GetTranslation(260, String.Empty, String.Empty, String.Empty)
-        SortMenuItem.Text = AppState.GetTranslation(101, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
-        ReportLoadMenuItem.Text = AppState.GetTranslation(263, String.Empty, String.Empty, String.Empty)
-        SettingsMenuItem.Text = AppState.GetTranslation(262, String.Empty, String.Empty, String.Empty)
-        HelpMenuItem.Text = AppState.GetTranslation(205, String.Empty, String.Empty, String.Empty)
-        ExportMenuItem.Text = AppState.GetTranslation(100, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
-        ImportMenuItem.Text = AppState.GetTranslation(94, String.Empty, String.Empty, String.Empty)
-        DeleteMenuItem.Text = AppState.GetTranslation(261, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
+        SelectionDialogItem.Text = AppState.GetTranslation(101, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
+        RemoveMarkedItem.Text = AppState.GetTranslation(263, String.Empty, String.Empty, String.Empty)
+        RemoveSelectedItem.Text = AppState.GetTranslation(262, String.Empty, String.Empty, String.Empty)
+        RemoveMissingItem.Text = AppState.GetTranslation(205, String.Empty, String.Empty, String.Empty)
+        PropertiesItem.Text = AppState.GetTranslation(100, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
+        RenameItem.Text = AppState.GetTranslation(94, String.Empty, String.Empty, String.Empty)
+        BreakHardLinkItem.Text = AppState.GetTranslation(261, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441346041)
         InfoLabel.Text = AppState.GetTranslation(275, String.Empty, String.Empty, String.Empty)
 
         HintToolTip.SetToolTip(AddBtn, AppState.GetTranslation(107, String.Empty, String.Empty, String.Empty))
@@ -154,10 +154,10 @@ Partial Public Class DC_Main
     ''' A form shown with ShowDialog is not disposed when it closes, so it is disposed here
     ''' explicitly.
     ''' </summary>
-    Private Sub ShowAboutBox(ByVal sender As Object, ByVal e As EventArgs) Handles FFSelButton.Click
-        Dim AForm As New FilterSelectionForm
-        AForm.ShowDialog()
-        AForm.Dispose()
+    Private Sub ShowFilterSelection(ByVal sender As Object, ByVal e As EventArgs) Handles FFSelButton.Click
+        Dim filterForm As New FilterSelectionForm
+        filterForm.ShowDialog()
+        filterForm.Dispose()
     End Sub
 
 #End Region
@@ -174,23 +174,23 @@ Partial Public Class DC_Main
     Public Sub ResetButtons()
 
         If FileListView.Items.Count > 0 Then
-            SecondToolButton.Enabled = True
-            FourthToolButton.Enabled = True
-            ThirdToolButton.Enabled = True
+            SelectionToolButton.Enabled = True
+            PreviewToolButton.Enabled = True
+            ActionToolButton.Enabled = True
             mExport.Enabled = True
             mExportMarked.Enabled = True
-            ExitMenuItem.Enabled = True
+            RemoveMissingMenuItem.Enabled = True
             InfoLabel.Enabled = True
         Else
-            SecondToolButton.Enabled = False
-            FourthToolButton.Enabled = False
-            ThirdToolButton.Enabled = False
+            SelectionToolButton.Enabled = False
+            PreviewToolButton.Enabled = False
+            ActionToolButton.Enabled = False
             mExport.Enabled = False
             mExportMarked.Enabled = False
-            ExitMenuItem.Enabled = False
+            RemoveMissingMenuItem.Enabled = False
 
-            StartButton.Enabled = False
-            CancelButton.Enabled = False
+            ViewAllButton.Enabled = False
+            ViewMp3TagsButton.Enabled = False
             ViewGroupsButton.Enabled = False
             ViewImageTagsButton.Enabled = False
 
@@ -266,8 +266,8 @@ Partial Public Class DC_Main
     ''' enabled. Any other value enables all four.
     ''' </summary>
     Private Sub SetViewButtonsEnabled(ByVal viewMode As Integer)
-        StartButton.Enabled = Not (viewMode = 1)
-        CancelButton.Enabled = Not (viewMode = 2)
+        ViewAllButton.Enabled = Not (viewMode = 1)
+        ViewMp3TagsButton.Enabled = Not (viewMode = 2)
         ViewGroupsButton.Enabled = Not (viewMode = 3)
         ViewImageTagsButton.Enabled = Not (viewMode = 4)
     End Sub
@@ -298,14 +298,14 @@ Partial Public Class DC_Main
         FileListView.ResumeLayout()
     End Sub
 
-    Private Sub OnViewAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles StartButton.Click
+    Private Sub OnViewAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles ViewAllButton.Click
         ViewAll()
     End Sub
 
     ''' <summary>
     ''' Hides columns 1 to 8, 15 and 16, and shows 9 to 14.
     ''' </summary>
-    Private Sub OnViewModeTwoClick(ByVal sender As Object, ByVal e As EventArgs) Handles CancelButton.Click
+    Private Sub OnViewModeTwoClick(ByVal sender As Object, ByVal e As EventArgs) Handles ViewMp3TagsButton.Click
         SetViewButtonsEnabled(2)
         FileListView.SuspendLayout()
         SetColumnVisible(1, False)
@@ -432,38 +432,38 @@ Partial Public Class DC_Main
     End Sub
 
     ''' <summary>
-    ''' The size boxes are disabled while UseDateCheck is checked. The date pickers are disabled
-    ''' while ContentModeRadio is checked. The MP3 tag options and FooterPictureBox follow
-    ''' ShowHiddenMenuItem, which matches the rule used in StartDuplicateScan.
+    ''' The size boxes are disabled while AnySizeCheck is checked. The date pickers are disabled
+    ''' while AnyDateRadio is checked. The MP3 tag options and Mp3PictureBox follow
+    ''' ReadMp3TagsItem, which matches the rule used in StartDuplicateScan.
     ''' </summary>
     Private Sub UpdateFilterEnabledState()
-        MinFileSizeTxt.Enabled = Not UseDateCheck.Checked
-        MaxFileSizeTxt.Enabled = Not UseDateCheck.Checked
-        MinLbl.Enabled = Not UseDateCheck.Checked
-        MaxLbl.Enabled = Not UseDateCheck.Checked
-        MaxDatePicker.Enabled = Not ContentModeRadio.Checked
-        MinDatePicker.Enabled = Not ContentModeRadio.Checked
-        MinDateLbl.Enabled = Not ContentModeRadio.Checked
-        MaxDateLbl.Enabled = Not ContentModeRadio.Checked
-        SameAlbumMP3.Enabled = ShowHiddenMenuItem.Checked
-        SameArtistMP3.Enabled = ShowHiddenMenuItem.Checked
-        SameTitleMP3.Enabled = ShowHiddenMenuItem.Checked
-        FooterPictureBox.Enabled = ShowHiddenMenuItem.Checked
+        MinFileSizeTxt.Enabled = Not AnySizeCheck.Checked
+        MaxFileSizeTxt.Enabled = Not AnySizeCheck.Checked
+        MinLbl.Enabled = Not AnySizeCheck.Checked
+        MaxLbl.Enabled = Not AnySizeCheck.Checked
+        MaxDatePicker.Enabled = Not AnyDateRadio.Checked
+        MinDatePicker.Enabled = Not AnyDateRadio.Checked
+        MinDateLbl.Enabled = Not AnyDateRadio.Checked
+        MaxDateLbl.Enabled = Not AnyDateRadio.Checked
+        SameAlbumMP3.Enabled = ReadMp3TagsItem.Checked
+        SameArtistMP3.Enabled = ReadMp3TagsItem.Checked
+        SameTitleMP3.Enabled = ReadMp3TagsItem.Checked
+        Mp3PictureBox.Enabled = ReadMp3TagsItem.Checked
     End Sub
 
-    Private Sub OnSizeFilterChanged(ByVal sender As Object, ByVal e As EventArgs) Handles UseDateCheck.CheckedChanged
+    Private Sub OnSizeFilterChanged(ByVal sender As Object, ByVal e As EventArgs) Handles AnySizeCheck.CheckedChanged
         UpdateFilterEnabledState()
     End Sub
 
-    Private Sub OnDateFilterChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ContentModeRadio.CheckedChanged, NameModeRadio.CheckedChanged, ExactModeRadio.CheckedChanged
+    Private Sub OnDateFilterChanged(ByVal sender As Object, ByVal e As EventArgs) Handles AnyDateRadio.CheckedChanged, LastWriteDateRadio.CheckedChanged, CreationDateRadio.CheckedChanged
         UpdateFilterEnabledState()
     End Sub
 
-    Private Sub OnMp3FilterChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ShowHiddenMenuItem.CheckedChanged
+    Private Sub OnMp3FilterChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ReadMp3TagsItem.CheckedChanged
         UpdateFilterEnabledState()
     End Sub
 
-    Private Sub OnScanFormClick(ByVal sender As Object, ByVal e As EventArgs) Handles ScanOptionsMenuItem.Click
+    Private Sub OnScanFormClick(ByVal sender As Object, ByVal e As EventArgs) Handles ScanWindowItem.Click
         My.Forms.DC_ScanForm.ShowDialog()
     End Sub
 
@@ -483,9 +483,9 @@ Partial Public Class DC_Main
                 Exit Sub
             End If
             ' In Visual Basic, And binds tighter than Or. So the three MP3 tag options, grouped by
-            ' the parentheses, count only when ShowHiddenMenuItem is checked. Any other single
+            ' the parentheses, count only when ReadMp3TagsItem is checked. Any other single
             ' comparison option is enough on its own.
-            If Not (SameCRC.Checked Or SameName.Checked Or SameSize.Checked Or (SameAlbumMP3.Checked Or SameArtistMP3.Checked Or SameTitleMP3.Checked) And ShowHiddenMenuItem.Checked Or SameCrDateChk.Checked Or SameDate.Checked) Then
+            If Not (SameCRC.Checked Or SameName.Checked Or SameSize.Checked Or (SameAlbumMP3.Checked Or SameArtistMP3.Checked Or SameTitleMP3.Checked) And ReadMp3TagsItem.Checked Or SameCrDateChk.Checked Or SameDate.Checked) Then
                 MsgBox(AppState.GetTranslation(177, String.Empty, String.Empty, String.Empty), MsgBoxStyle.Information)
                 Exit Sub
             End If
@@ -533,15 +533,15 @@ Partial Public Class DC_Main
         End Try
     End Sub
 
-    Private Sub OnFolderActionClick(ByVal sender As Object, ByVal e As EventArgs) Handles mImport.Click
+    Private Sub OnImportClick(ByVal sender As Object, ByVal e As EventArgs) Handles mImport.Click
         ListViewHelpers.ImportListFromCsv()
     End Sub
 
-    Private Sub OnUncheckAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles mExport.Click
+    Private Sub OnExportClick(ByVal sender As Object, ByVal e As EventArgs) Handles mExport.Click
         ListViewHelpers.ExportListToCsv(FileListView, False)
     End Sub
 
-    Private Sub OnCheckAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles mExportMarked.Click
+    Private Sub OnExportMarkedClick(ByVal sender As Object, ByVal e As EventArgs) Handles mExportMarked.Click
         ListViewHelpers.ExportListToCsv(FileListView, True)
     End Sub
 
@@ -558,7 +558,7 @@ Partial Public Class DC_Main
         My.Forms.MainForm.ApplyLocalizedText()
     End Sub
 
-    Private Sub OnSetupClick(ByVal sender As Object, ByVal e As EventArgs) Handles mAbout.Click
+    Private Sub OnAboutClick(ByVal sender As Object, ByVal e As EventArgs) Handles mAbout.Click
         My.Forms.AboutForm.ShowDialog(Me)
     End Sub
 
@@ -589,8 +589,8 @@ Partial Public Class DC_Main
         AppState.IgnoreHardLinks = mIgHardLink.Checked
     End Sub
 
-    Private Sub OnNameOptionToggled(ByVal sender As Object, ByVal e As EventArgs) Handles FollowReparseItem.Click
-        AppState.IgnoreReparsePoints = FollowReparseItem.Checked
+    Private Sub OnIgnoreReparseToggled(ByVal sender As Object, ByVal e As EventArgs) Handles IgnoreReparseItem.Click
+        AppState.IgnoreReparsePoints = IgnoreReparseItem.Checked
     End Sub
 
     Private Sub OnIgnoreZeroToggled(ByVal sender As Object, ByVal e As EventArgs) Handles mIgZero.Click
@@ -610,61 +610,61 @@ Partial Public Class DC_Main
     End Sub
 
     ''' <summary>
-    ''' mIgHardLink can be used only while ShowSizesMenuItem is checked. Unchecking
-    ''' ShowSizesMenuItem also clears mIgHardLink.
+    ''' mIgHardLink can be used only while CountHardLinksItem is checked. Unchecking
+    ''' CountHardLinksItem also clears mIgHardLink.
     ''' </summary>
-    Private Sub OnFuzzyCheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ShowSizesMenuItem.CheckedChanged
-        mIgHardLink.Enabled = ShowSizesMenuItem.Checked
-        If Not ShowSizesMenuItem.Checked Then
+    Private Sub OnCountHardLinksChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CountHardLinksItem.CheckedChanged
+        mIgHardLink.Enabled = CountHardLinksItem.Checked
+        If Not CountHardLinksItem.Checked Then
             mIgHardLink.Checked = False
         End If
     End Sub
 
-    Private Sub OnHiddenFilesToggled(ByVal sender As Object, ByVal e As EventArgs) Handles AboutMenuItem.Click
-        AppState.RemoveOrphans = AboutMenuItem.Checked
+    Private Sub OnRemoveOrphansToggled(ByVal sender As Object, ByVal e As EventArgs) Handles RemoveOrphansItem.Click
+        AppState.RemoveOrphans = RemoveOrphansItem.Checked
     End Sub
 
-    Private Sub OnQuickScanClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExitMenuItem.Click
+    Private Sub OnRemoveMissingMenuClick(ByVal sender As Object, ByVal e As EventArgs) Handles RemoveMissingMenuItem.Click
         ListViewHelpers.RemoveMissingItems(True)
     End Sub
 
     ''' <summary>
-    ''' RescanMenuItem and ReportSaveMenuItem are set as an exclusive pair, and either choice turns
-    ''' ReportMenuItem on.
+    ''' PhoneticNamesItem and EditDistanceItem are set as an exclusive pair, and either choice turns
+    ''' FuzzyNamesItem on.
     ''' </summary>
-    Private Sub OnKeepNewerClick(ByVal sender As Object, ByVal e As EventArgs) Handles RescanMenuItem.Click
-        RescanMenuItem.Checked = True
-        ReportSaveMenuItem.Checked = False
-        ReportMenuItem.Checked = True
+    Private Sub OnPhoneticNamesClick(ByVal sender As Object, ByVal e As EventArgs) Handles PhoneticNamesItem.Click
+        PhoneticNamesItem.Checked = True
+        EditDistanceItem.Checked = False
+        FuzzyNamesItem.Checked = True
     End Sub
 
-    Private Sub OnKeepOlderClick(ByVal sender As Object, ByVal e As EventArgs) Handles ReportSaveMenuItem.Click
-        RescanMenuItem.Checked = False
-        ReportSaveMenuItem.Checked = True
-        ReportMenuItem.Checked = True
+    Private Sub OnEditDistanceClick(ByVal sender As Object, ByVal e As EventArgs) Handles EditDistanceItem.Click
+        PhoneticNamesItem.Checked = False
+        EditDistanceItem.Checked = True
+        FuzzyNamesItem.Checked = True
     End Sub
 
-    Private Sub OnFuzzyToggled(ByVal sender As Object, ByVal e As EventArgs) Handles ReportMenuItem.CheckedChanged
+    Private Sub OnFuzzyToggled(ByVal sender As Object, ByVal e As EventArgs) Handles FuzzyNamesItem.CheckedChanged
         UpdateFuzzyChk()
     End Sub
 
     ''' <summary>
-    ''' While ReportMenuItem is checked, the two sub-options are enabled and a suffix is appended to
+    ''' While FuzzyNamesItem is checked, the two sub-options are enabled and a suffix is appended to
     ''' the name and MP3 captions. The captions are rebuilt from their translations on every call,
     ''' so repeated calls never stack the suffix.
     ''' </summary>
     Public Sub UpdateFuzzyChk()
-        If ReportMenuItem.Checked Then
-            RescanMenuItem.Enabled = True
-            ReportSaveMenuItem.Enabled = True
+        If FuzzyNamesItem.Checked Then
+            PhoneticNamesItem.Enabled = True
+            EditDistanceItem.Enabled = True
             Dim suffix As String = ResourceStrings2.GetString(1441345710) & AppState.GetTranslation(28, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345697)
             SameName.Text = AppState.GetTranslation(114, String.Empty, String.Empty, String.Empty) & suffix
             SameArtistMP3.Text = AppState.GetTranslation(121, String.Empty, String.Empty, String.Empty) & suffix
             SameTitleMP3.Text = AppState.GetTranslation(122, String.Empty, String.Empty, String.Empty) & suffix
             SameAlbumMP3.Text = AppState.GetTranslation(123, String.Empty, String.Empty, String.Empty) & suffix
         Else
-            RescanMenuItem.Enabled = False
-            ReportSaveMenuItem.Enabled = False
+            PhoneticNamesItem.Enabled = False
+            EditDistanceItem.Enabled = False
             SameName.Text = AppState.GetTranslation(114, String.Empty, String.Empty, String.Empty)
             SameArtistMP3.Text = AppState.GetTranslation(121, String.Empty, String.Empty, String.Empty)
             SameTitleMP3.Text = AppState.GetTranslation(122, String.Empty, String.Empty, String.Empty)
@@ -701,11 +701,11 @@ Partial Public Class DC_Main
         End Using
     End Sub
 
-    Private Sub OnOptionsMenuClick(ByVal sender As Object, ByVal e As EventArgs) Handles ShowLogMenuItem.Click
+    Private Sub OnOptionsMenuClick(ByVal sender As Object, ByVal e As EventArgs) Handles OptionsDialogItem.Click
         ShowOptions()
     End Sub
 
-    Private Sub OnToolsClick(ByVal sender As Object, ByVal e As EventArgs) Handles FirstToolButton.Click
+    Private Sub OnAboutButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles AboutToolButton.Click
         My.Forms.AboutForm.ShowDialog()
     End Sub
 
@@ -716,12 +716,12 @@ Partial Public Class DC_Main
     ''' <summary>
     ''' Menu options are re-read after the settings dialog so the menus match the new settings.
     ''' </summary>
-    Private Sub OnScanSettingsClick(ByVal sender As Object, ByVal e As EventArgs) Handles ThirdToolButton.Click
+    Private Sub OnActionWindowClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionToolButton.Click
         My.Forms.DuplicateActionForm.ShowDialog(Me)
         SetMenuOpts()
     End Sub
 
-    Private Sub OnPreviewToggleClick(ByVal sender As Object, ByVal e As EventArgs) Handles FourthToolButton.Click
+    Private Sub OnPreviewToggleClick(ByVal sender As Object, ByVal e As EventArgs) Handles PreviewToolButton.Click
         TogglePreview()
     End Sub
 
@@ -729,7 +729,7 @@ Partial Public Class DC_Main
     ''' The results are refreshed before the window is shown. If the window is already visible it is
     ''' only brought to the front.
     ''' </summary>
-    Private Sub OnResultsWindowClick(ByVal sender As Object, ByVal e As EventArgs) Handles SecondToolButton.Click
+    Private Sub OnResultsWindowClick(ByVal sender As Object, ByVal e As EventArgs) Handles SelectionToolButton.Click
         My.Forms.SelectionDialog.UpdateControlStates()
         If My.Forms.SelectionDialog.Visible Then
             My.Forms.SelectionDialog.Activate()
@@ -738,11 +738,11 @@ Partial Public Class DC_Main
         End If
     End Sub
 
-    Private Sub OnOptionsButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles MoreOptionsButton.Click
+    Private Sub OnOptionsButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles OptionsToolButton.Click
         ShowOptions()
     End Sub
 
-    Private Sub OnCloseClick(ByVal sender As Object, ByVal e As EventArgs) Handles ScanToolButton.Click
+    Private Sub OnCloseClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExitToolButton.Click
         Close()
     End Sub
 

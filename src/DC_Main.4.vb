@@ -77,11 +77,11 @@ Partial Public Class DC_Main
     ''' The image index, back color and tag set here must match the cases in RefreshPathStates,
     ''' which redraws rows from the tag alone.
     ''' </summary>
-    Public Sub AddPathLine(ByVal Filename As String, ByVal include As Boolean)
+    Public Sub AddPathLine(ByVal folderPath As String, ByVal include As Boolean)
         Dim li As ListViewItem
         Dim lia(1) As String
 
-        lia(0) = Filename
+        lia(0) = folderPath
         If include Then
             lia(1) = AppState.GetTranslation(279, String.Empty, String.Empty, String.Empty)
             li = New ListViewItem(lia)
@@ -174,7 +174,7 @@ Partial Public Class DC_Main
     ''' Overlap is re-evaluated whenever the subfolder option changes. When the option is off,
     ''' MarkDuplicatePaths only refreshes and updates the buttons.
     ''' </summary>
-    Private Sub OnMarkDuplicatesClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles mScanSubChk.CheckedChanged
+    Private Sub OnScanSubfoldersChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mScanSubChk.CheckedChanged
         MarkDuplicatePaths()
     End Sub
 
@@ -184,7 +184,7 @@ Partial Public Class DC_Main
 
     '---------------------------------------------------------------------------
 
-    Private Sub OnOpenFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllMenuItem.Click
+    Private Sub OnOpenFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFileItem.Click
         OpenSelectedFile()
     End Sub
 
@@ -205,28 +205,28 @@ Partial Public Class DC_Main
         End If
     End Sub
 
-    Private Sub OnShowInExplorerClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearSelectionMenuItem.Click
+    Private Sub OnShowInExplorerClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFolderItem.Click
         Dim filename As String
-        Dim notePadInfo As ProcessStartInfo
+        Dim startInfo As ProcessStartInfo
 
         Try
             filename = System.IO.Path.Combine(FileListView.FocusedItem.SubItems(1).Text, FileListView.FocusedItem.Text)
             If filename <> vbNullString Then
-                notePadInfo = New ProcessStartInfo()
-                With notePadInfo
+                startInfo = New ProcessStartInfo()
+                With startInfo
                     .FileName = ResourceStrings2.GetString(1441345721)
                     .UseShellExecute = True
                     .WindowStyle = ProcessWindowStyle.Normal
                     .Arguments = String.Format(ResourceStrings2.GetString(1441346195), filename)
                 End With
-                Process.Start(notePadInfo)
+                Process.Start(startInfo)
             End If
         Catch ex As Exception
             MsgBox(ResourceStrings2.GetString(1441346232), MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
-    Private Sub OnFilePropertiesClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportMenuItem.Click
+    Private Sub OnFilePropertiesClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PropertiesItem.Click
         Dim filename As String
         Dim ptr As IntPtr
 
@@ -263,14 +263,14 @@ Partial Public Class DC_Main
         UpdateCheckedCount(False)
     End Sub
 
-    Private Sub OnToggleFocusedClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InvertSelectionMenuItem.Click
+    Private Sub OnToggleFocusedClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToggleMarkItem.Click
         AllowListChkUpdate = False
         FileListView.FocusedItem.Checked = Not FileListView.FocusedItem.Checked
         AllowListChkUpdate = True
         UpdateCheckedCount(False)
     End Sub
 
-    Private Sub OnUncheckAllClick2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LanguageMenuItem.Click
+    Private Sub OnUncheckAllClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllItem.Click
         AllowListChkUpdate = False
         For Each listItem As ListViewItem In FileListView.CheckedItems
             listItem.Checked = False
@@ -279,7 +279,7 @@ Partial Public Class DC_Main
         UpdateCheckedCount(False)
     End Sub
 
-    Private Sub OnInvertAllClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFolderMenuItem.Click
+    Private Sub OnInvertAllClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InvertMarksItem.Click
         AllowListChkUpdate = False
         With FileListView
             For i As Integer = 0 To .Items.Count - 1
@@ -290,18 +290,18 @@ Partial Public Class DC_Main
         UpdateCheckedCount(False)
     End Sub
 
-    Private Sub OnRenameClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportMenuItem.Click
+    Private Sub OnRenameClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RenameItem.Click
         If FileListView.FocusedItem IsNot Nothing Then
             FileListView.LabelEdit = True
             FileListView.FocusedItem.BeginEdit()
         End If
     End Sub
 
-    Private Sub OnScanAllClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpMenuItem.Click
+    Private Sub OnRemoveMissingClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveMissingItem.Click
         ListViewHelpers.RemoveMissingItems(True)
     End Sub
 
-    Private Sub OnToggleWindowClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SortMenuItem.Click
+    Private Sub OnSelectionDialogClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectionDialogItem.Click
         ' Cleanup runs before showing. Show(Me) makes the dialog owned by this form, and an
         ' already visible dialog is only brought to front.
         My.Forms.SelectionDialog.UpdateControlStates()
@@ -312,55 +312,55 @@ Partial Public Class DC_Main
         End If
     End Sub
 
-    Private Sub OnScanClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsMenuItem.Click
+    Private Sub OnRemoveSelectedClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveSelectedItem.Click
         ListViewHelpers.RemoveSelectedItems()
     End Sub
 
-    Private Sub OnClearClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportLoadMenuItem.Click
+    Private Sub OnRemoveCheckedClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveMarkedItem.Click
         ListViewHelpers.RemoveCheckedItems()
     End Sub
 
-    Private Sub OnScanFlatClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RecentFoldersMenuItem.Click
+    Private Sub OnCheckFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkAllFolderItem.Click
         ListViewHelpers.CheckItemsByName(False, True)
     End Sub
 
-    Private Sub OnScanRecursiveFlatClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsMenuItem.Click
+    Private Sub OnCheckFolderTreeClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkAllFolderTreeItem.Click
         ListViewHelpers.CheckItemsByName(True, True)
     End Sub
 
-    Private Sub OnClearRecursiveClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateMenuItem.Click
+    Private Sub OnCheckByTypeClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkAllByTypeItem.Click
         ListViewHelpers.CheckItemsByExtension(True)
     End Sub
 
-    Private Sub OnClearFlatClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllByTypeItem.Click
+    Private Sub OnUncheckByTypeClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllByTypeItem.Click
         ListViewHelpers.CheckItemsByExtension(False)
     End Sub
 
-    Private Sub OnScanNoSubfoldersClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllFolderItem.Click
+    Private Sub OnUncheckFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllFolderItem.Click
         ListViewHelpers.CheckItemsByName(False, False)
     End Sub
 
-    Private Sub OnScanSubfoldersOnlyClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllFolderTreeItem.Click
+    Private Sub OnUncheckFolderTreeClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllFolderTreeItem.Click
         ListViewHelpers.CheckItemsByName(True, False)
     End Sub
 
-    Private Sub OnScanFocusedFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkMasterFolderItem.Click
+    Private Sub OnCheckMasterFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkMasterFolderItem.Click
         ListViewHelpers.CheckItemsByPath(FileListView.FocusedItem.SubItems(1).Text, False, True, False)
     End Sub
 
-    Private Sub OnScanFocusedFolderRecursiveClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkMasterFolderSubsItem.Click
+    Private Sub OnCheckMasterFolderSubsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkMasterFolderSubsItem.Click
         ListViewHelpers.CheckItemsByPath(FileListView.FocusedItem.SubItems(1).Text, True, True, False)
     End Sub
 
-    Private Sub OnCompareFocusedFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkMasterFolderItem.Click
+    Private Sub OnUncheckMasterFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkMasterFolderItem.Click
         ListViewHelpers.CheckItemsByPath(FileListView.FocusedItem.SubItems(1).Text, False, False, False)
     End Sub
 
-    Private Sub OnCompareFocusedFolderRecursiveClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkMasterFolderSubsItem.Click
+    Private Sub OnUncheckMasterFolderSubsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkMasterFolderSubsItem.Click
         ListViewHelpers.CheckItemsByPath(FileListView.FocusedItem.SubItems(1).Text, True, False, False)
     End Sub
 
-    Private Sub OnMarkFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMenuItem.Click
+    Private Sub OnBreakHardLinkClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BreakHardLinkItem.Click
         If FileListView.SelectedIndices.Count > 0 Then
             Dim filename As String = System.IO.Path.Combine(FileListView.FocusedItem.SubItems(1).Text, FileListView.FocusedItem.Text)
             If filename = vbNullString Then Exit Sub
@@ -417,7 +417,7 @@ Partial Public Class DC_Main
 
     '---------------------------------------------------
 
-    Private Sub OnNumericOnlyKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MinFileSizeTxt.KeyPress
+    Private Sub OnMinSizeKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MinFileSizeTxt.KeyPress
         ' Identical to the MaxFileSizeTxt handler; any key that is neither IsNumeric, the
         ' separator string nor Backspace is swallowed.
         Dim IsNumericValue As Boolean = IsNumeric(e.KeyChar)
@@ -426,7 +426,7 @@ Partial Public Class DC_Main
         If Not IsNumericValue And Not IsdecimalSeparator And e.KeyChar <> ControlChars.Back Then e.Handled = True
     End Sub
 
-    Private Sub OnNumericOnlyKeyPressCopy(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MaxFileSizeTxt.KeyPress
+    Private Sub OnMaxSizeKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MaxFileSizeTxt.KeyPress
         Dim IsNumericValue As Boolean = IsNumeric(e.KeyChar)
         Dim IsdecimalSeparator As Boolean = e.KeyChar.ToString = ResourceStrings2.GetString(1441345917)
 
@@ -464,7 +464,7 @@ Partial Public Class DC_Main
 
     ''' <summary>Ignoring hard links is offered only while hard links are counted.</summary>
     Public Sub MoreOptsSet()
-        mIgHardLink.Enabled = ShowSizesMenuItem.Checked
+        mIgHardLink.Enabled = CountHardLinksItem.Checked
     End Sub
 
     Private Sub PathListButtonState()
@@ -483,15 +483,15 @@ Partial Public Class DC_Main
         Return ProgressBar
     End Function
 
-    Private Sub OnAddPathClick(ByVal sender As Object, ByVal e As EventArgs) Handles AddBtn.Click, ContextOpenItem.Click
+    Private Sub OnAddPathClick(ByVal sender As Object, ByVal e As EventArgs) Handles AddBtn.Click, ContextAddItem.Click
         AddPath()
     End Sub
 
-    Private Sub OnBrowsePathClick(ByVal sender As Object, ByVal e As EventArgs) Handles SelFolderBtn.Click, ContextSelectItem.Click
+    Private Sub OnBrowsePathClick(ByVal sender As Object, ByVal e As EventArgs) Handles SelFolderBtn.Click, ContextBrowseItem.Click
         If FolderDialog.ShowDialog(Me) = DialogResult.OK Then AddPath(FolderDialog.SelectedPath)
     End Sub
 
-    Private Sub OnRemovePathClick(ByVal sender As Object, ByVal e As EventArgs) Handles RemoveBtn.Click, ContextDeleteItem.Click
+    Private Sub OnRemovePathClick(ByVal sender As Object, ByVal e As EventArgs) Handles RemoveBtn.Click, ContextRemoveItem.Click
         For Each listItem As ListViewItem In PathListView.SelectedItems
             PathListView.Items.Remove(listItem)
         Next

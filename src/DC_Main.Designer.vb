@@ -18,30 +18,30 @@ Partial Class DC_Main
         Me.mExit = New System.Windows.Forms.ToolStripMenuItem
         Me.mView = New System.Windows.Forms.ToolStripMenuItem
         Me.mPreview = New System.Windows.Forms.ToolStripMenuItem
-        Me.ScanOptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ScanWindowItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RemoveMissingMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.menuOptionsMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.mScanSubChk = New System.Windows.Forms.ToolStripMenuItem
         Me.mSysScan = New System.Windows.Forms.ToolStripMenuItem
-        Me.FollowReparseItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ShowSizesMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.IgnoreReparseItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CountHardLinksItem = New System.Windows.Forms.ToolStripMenuItem
         Me.mIgHardLink = New System.Windows.Forms.ToolStripMenuItem
         Me.mIgZero = New System.Windows.Forms.ToolStripMenuItem
-        Me.ReportMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.RescanMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ReportSaveMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ShowHiddenMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FuzzyNamesItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PhoneticNamesItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditDistanceItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ReadMp3TagsItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ReadImageTagsItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ScanMenuSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.mWinSys = New System.Windows.Forms.ToolStripMenuItem
         Me.mProgfiles = New System.Windows.Forms.ToolStripMenuItem
         Me.mExeDll = New System.Windows.Forms.ToolStripMenuItem
         Me.Separator8 = New System.Windows.Forms.ToolStripSeparator
-        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RemoveOrphansItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OptionsMenuSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.mSelLang = New System.Windows.Forms.ToolStripMenuItem
-        Me.ShowLogMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OptionsDialogItem = New System.Windows.Forms.ToolStripMenuItem
         Me.menuHelp = New System.Windows.Forms.ToolStripMenuItem
         Me.mInstruct = New System.Windows.Forms.ToolStripMenuItem
         Me.mVisitWeb = New System.Windows.Forms.ToolStripMenuItem
@@ -66,25 +66,25 @@ Partial Class DC_Main
         Me.AddBtn = New System.Windows.Forms.Button
         Me.PathListView = New System.Windows.Forms.ListView
         Me.ThumbnailImages = New System.Windows.Forms.ImageList(Me._components)
-        Me.FilterGroupBox = New System.Windows.Forms.GroupBox
+        Me.FolderTreeGroup = New System.Windows.Forms.GroupBox
         Me.FolderTree = New System.Windows.Forms.TreeView
         Me.DateOptionsGroup = New System.Windows.Forms.GroupBox
-        Me.ExactModeRadio = New System.Windows.Forms.RadioButton
-        Me.NameModeRadio = New System.Windows.Forms.RadioButton
-        Me.ContentModeRadio = New System.Windows.Forms.RadioButton
+        Me.CreationDateRadio = New System.Windows.Forms.RadioButton
+        Me.LastWriteDateRadio = New System.Windows.Forms.RadioButton
+        Me.AnyDateRadio = New System.Windows.Forms.RadioButton
         Me.MinDatePicker = New System.Windows.Forms.DateTimePicker
         Me.MaxDatePicker = New System.Windows.Forms.DateTimePicker
         Me.MaxDateLbl = New System.Windows.Forms.Label
         Me.MinDateLbl = New System.Windows.Forms.Label
-        Me.DateRangeGroup = New System.Windows.Forms.GroupBox
-        Me.UseDateCheck = New System.Windows.Forms.CheckBox
+        Me.SizeRangeGroup = New System.Windows.Forms.GroupBox
+        Me.AnySizeCheck = New System.Windows.Forms.CheckBox
         Me.MinFileSizeTxt = New System.Windows.Forms.TextBox
         Me.MaxLbl = New System.Windows.Forms.Label
         Me.MaxFileSizeTxt = New System.Windows.Forms.TextBox
         Me.MinLbl = New System.Windows.Forms.Label
-        Me.FileSizeGroup = New System.Windows.Forms.GroupBox
+        Me.CompareGroup = New System.Windows.Forms.GroupBox
         Me.HeaderPictureBox = New System.Windows.Forms.PictureBox
-        Me.FooterPictureBox = New System.Windows.Forms.PictureBox
+        Me.Mp3PictureBox = New System.Windows.Forms.PictureBox
         Me.SameCrDateChk = New System.Windows.Forms.CheckBox
         Me.SameAlbumMP3 = New System.Windows.Forms.CheckBox
         Me.SameName = New System.Windows.Forms.CheckBox
@@ -93,52 +93,52 @@ Partial Class DC_Main
         Me.SameCRC = New System.Windows.Forms.CheckBox
         Me.SameDate = New System.Windows.Forms.CheckBox
         Me.SameSize = New System.Windows.Forms.CheckBox
-        Me.CompareGroup = New System.Windows.Forms.GroupBox
-        Me.ScanLabel = New System.Windows.Forms.Label
-        Me.StatusInfoLabel = New System.Windows.Forms.Label
+        Me.FilterGroup = New System.Windows.Forms.GroupBox
+        Me.ExcludeLabel = New System.Windows.Forms.Label
+        Me.IncludeLabel = New System.Windows.Forms.Label
         Me.ExcludeFilter = New System.Windows.Forms.ComboBox
         Me.FFSelButton = New System.Windows.Forms.Button
         Me.FileFilter = New System.Windows.Forms.ComboBox
-        Me.MainTabPage = New System.Windows.Forms.TabPage
+        Me.ResultsTabPage = New System.Windows.Forms.TabPage
         Me.AllGroupsSelectButton = New System.Windows.Forms.Button
         Me.ViewImageTagsButton = New System.Windows.Forms.Button
         Me.ViewGroupsButton = New System.Windows.Forms.Button
-        Me.CancelButton = New System.Windows.Forms.Button
-        Me.ProgressLabel = New System.Windows.Forms.Label
-        Me.StartButton = New System.Windows.Forms.Button
+        Me.ViewMp3TagsButton = New System.Windows.Forms.Button
+        Me.ViewLabel = New System.Windows.Forms.Label
+        Me.ViewAllButton = New System.Windows.Forms.Button
         Me.InfoLabel = New System.Windows.Forms.Label
         Me.ScanButton = New System.Windows.Forms.Button
         Me.FileListView = New System.Windows.Forms.ListView
-        Me.Label1 = New System.Windows.Forms.Label
+        Me.ResultsHintLabel = New System.Windows.Forms.Label
         Me.ToolBar = New System.Windows.Forms.ToolStrip
-        Me.FirstToolButton = New System.Windows.Forms.ToolStripButton
+        Me.AboutToolButton = New System.Windows.Forms.ToolStripButton
         Me.StartScanButton = New System.Windows.Forms.ToolStripButton
-        Me.FourthToolButton = New System.Windows.Forms.ToolStripButton
-        Me.SecondToolButton = New System.Windows.Forms.ToolStripButton
-        Me.ThirdToolButton = New System.Windows.Forms.ToolStripButton
-        Me.MoreOptionsButton = New System.Windows.Forms.ToolStripButton
-        Me.ScanToolButton = New System.Windows.Forms.ToolStripButton
+        Me.PreviewToolButton = New System.Windows.Forms.ToolStripButton
+        Me.SelectionToolButton = New System.Windows.Forms.ToolStripButton
+        Me.ActionToolButton = New System.Windows.Forms.ToolStripButton
+        Me.OptionsToolButton = New System.Windows.Forms.ToolStripButton
+        Me.ExitToolButton = New System.Windows.Forms.ToolStripButton
         Me.Separator10 = New System.Windows.Forms.ToolStripSeparator
         Me.Separator11 = New System.Windows.Forms.ToolStripSeparator
         Me.FolderDialog = New System.Windows.Forms.FolderBrowserDialog
         Me.ListContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
-        Me.ContextDeleteItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ContextOpenItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ContextSelectItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ContextRemoveItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ContextAddItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ContextBrowseItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Separator7 = New System.Windows.Forms.ToolStripSeparator
         Me.ManualEnterItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HintToolTip = New System.Windows.Forms.ToolTip(Me._components)
         Me.TreeContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
-        Me.SelectAllMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ClearSelectionMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OpenFileItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OpenFolderItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FileMenuSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.FilterMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.UpdateMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.RecentFoldersMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.OptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MarkMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MarkAllByTypeItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MarkAllFolderItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MarkAllFolderTreeItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MarkMasterFolderItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MarkMasterFolderSubsItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.WebsiteMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.UnmarkMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.UnmarkAllByTypeItem = New System.Windows.Forms.ToolStripMenuItem
         Me.UnmarkAllFolderItem = New System.Windows.Forms.ToolStripMenuItem
         Me.UnmarkAllFolderTreeItem = New System.Windows.Forms.ToolStripMenuItem
@@ -146,22 +146,22 @@ Partial Class DC_Main
         Me.UnmarkMasterFolderSubsItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MarkAllSelectedItem = New System.Windows.Forms.ToolStripMenuItem
         Me.UnmarkAllSelectedItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.InvertSelectionMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.LanguageMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.OpenFolderMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToggleMarkItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.UnmarkAllItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.InvertMarksItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Separator12 = New System.Windows.Forms.ToolStripSeparator
         Me.JumpPrevMarkedItem = New System.Windows.Forms.ToolStripMenuItem
         Me.JumpNextMarkedItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SortMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SelectionDialogItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolsMenuSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.SettingsMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ReportLoadMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RemoveSelectedItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RemoveMarkedItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolbarSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExportMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ImportMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RemoveMissingItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PropertiesItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RenameItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpMenuSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.DeleteMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.BreakHardLinkItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OpenFileDialog = New System.Windows.Forms.OpenFileDialog
         Me.SaveFileDialog = New System.Windows.Forms.SaveFileDialog
         Me.MainMenu1.SuspendLayout()
@@ -170,14 +170,14 @@ Partial Class DC_Main
         Me.SettingsTabPage.SuspendLayout()
         CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.FolderGroupBox.SuspendLayout()
-        Me.FilterGroupBox.SuspendLayout()
+        Me.FolderTreeGroup.SuspendLayout()
         Me.DateOptionsGroup.SuspendLayout()
-        Me.DateRangeGroup.SuspendLayout()
-        Me.FileSizeGroup.SuspendLayout()
-        CType(Me.HeaderPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.FooterPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SizeRangeGroup.SuspendLayout()
         Me.CompareGroup.SuspendLayout()
-        Me.MainTabPage.SuspendLayout()
+        CType(Me.HeaderPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Mp3PictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.FilterGroup.SuspendLayout()
+        Me.ResultsTabPage.SuspendLayout()
         Me.ToolBar.SuspendLayout()
         Me.ListContextMenu.SuspendLayout()
         Me.TreeContextMenu.SuspendLayout()
@@ -238,7 +238,7 @@ Partial Class DC_Main
         '
         'mView
         '
-        Me.mView.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mPreview, Me.ScanOptionsMenuItem, Me.ExitSeparator, Me.ExitMenuItem})
+        Me.mView.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mPreview, Me.ScanWindowItem, Me.ExitSeparator, Me.RemoveMissingMenuItem})
         Me.mView.Name = "mView"
         Me.mView.Size = New System.Drawing.Size(41, 20)
         Me.mView.Text = "&View"
@@ -249,28 +249,28 @@ Partial Class DC_Main
         Me.mPreview.Size = New System.Drawing.Size(186, 22)
         Me.mPreview.Text = "&Preview allowed language"
         '
-        'ScanOptionsMenuItem
+        'ScanWindowItem
         '
-        Me.ScanOptionsMenuItem.Image = CType(resources.GetObject("mBrowseMarked.Image"), System.Drawing.Image)
-        Me.ScanOptionsMenuItem.Name = "mBrowseMarked"
-        Me.ScanOptionsMenuItem.Size = New System.Drawing.Size(186, 22)
-        Me.ScanOptionsMenuItem.Text = "Browse Marked files"
+        Me.ScanWindowItem.Image = CType(resources.GetObject("mBrowseMarked.Image"), System.Drawing.Image)
+        Me.ScanWindowItem.Name = "mBrowseMarked"
+        Me.ScanWindowItem.Size = New System.Drawing.Size(186, 22)
+        Me.ScanWindowItem.Text = "Browse Marked files"
         '
         'ExitSeparator
         '
         Me.ExitSeparator.Name = "ToolStripSeparator3"
         Me.ExitSeparator.Size = New System.Drawing.Size(183, 6)
         '
-        'ExitMenuItem
+        'RemoveMissingMenuItem
         '
-        Me.ExitMenuItem.Image = CType(resources.GetObject("mRefreshTree.Image"), System.Drawing.Image)
-        Me.ExitMenuItem.Name = "mRefreshTree"
-        Me.ExitMenuItem.Size = New System.Drawing.Size(186, 22)
-        Me.ExitMenuItem.Text = "Refresh Folder Tree"
+        Me.RemoveMissingMenuItem.Image = CType(resources.GetObject("mRefreshTree.Image"), System.Drawing.Image)
+        Me.RemoveMissingMenuItem.Name = "mRefreshTree"
+        Me.RemoveMissingMenuItem.Size = New System.Drawing.Size(186, 22)
+        Me.RemoveMissingMenuItem.Text = "Refresh Folder Tree"
         '
         'menuOptionsMenu
         '
-        Me.menuOptionsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mScanSubChk, Me.mSysScan, Me.FollowReparseItem, Me.ShowSizesMenuItem, Me.mIgHardLink, Me.mIgZero, Me.ReportMenuItem, Me.ShowHiddenMenuItem, Me.ReadImageTagsItem, Me.ScanMenuSeparator, Me.mWinSys, Me.mProgfiles, Me.mExeDll, Me.Separator8, Me.AboutMenuItem, Me.OptionsMenuSeparator, Me.mSelLang, Me.ShowLogMenuItem})
+        Me.menuOptionsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mScanSubChk, Me.mSysScan, Me.IgnoreReparseItem, Me.CountHardLinksItem, Me.mIgHardLink, Me.mIgZero, Me.FuzzyNamesItem, Me.ReadMp3TagsItem, Me.ReadImageTagsItem, Me.ScanMenuSeparator, Me.mWinSys, Me.mProgfiles, Me.mExeDll, Me.Separator8, Me.RemoveOrphansItem, Me.OptionsMenuSeparator, Me.mSelLang, Me.OptionsDialogItem})
         Me.menuOptionsMenu.Name = "menuOptionsMenu"
         Me.menuOptionsMenu.Size = New System.Drawing.Size(56, 20)
         Me.menuOptionsMenu.Text = "Option&s"
@@ -289,19 +289,19 @@ Partial Class DC_Main
         Me.mSysScan.Size = New System.Drawing.Size(347, 22)
         Me.mSysScan.Text = "Perform Checks On System Files"
         '
-        'FollowReparseItem
+        'IgnoreReparseItem
         '
-        Me.FollowReparseItem.CheckOnClick = True
-        Me.FollowReparseItem.Name = "mCheckLinks"
-        Me.FollowReparseItem.Size = New System.Drawing.Size(347, 22)
-        Me.FollowReparseItem.Text = "Scan Shorcuts (Http links and Internet shortcuts)"
+        Me.IgnoreReparseItem.CheckOnClick = True
+        Me.IgnoreReparseItem.Name = "mCheckLinks"
+        Me.IgnoreReparseItem.Size = New System.Drawing.Size(347, 22)
+        Me.IgnoreReparseItem.Text = "Scan Shorcuts (Http links and Internet shortcuts)"
         '
-        'ShowSizesMenuItem
+        'CountHardLinksItem
         '
-        Me.ShowSizesMenuItem.CheckOnClick = True
-        Me.ShowSizesMenuItem.Name = "mScanHiddenFiles"
-        Me.ShowSizesMenuItem.Size = New System.Drawing.Size(347, 22)
-        Me.ShowSizesMenuItem.Text = "Scan Hidden Files"
+        Me.CountHardLinksItem.CheckOnClick = True
+        Me.CountHardLinksItem.Name = "mScanHiddenFiles"
+        Me.CountHardLinksItem.Size = New System.Drawing.Size(347, 22)
+        Me.CountHardLinksItem.Text = "Scan Hidden Files"
         '
         'mIgHardLink
         '
@@ -318,34 +318,34 @@ Partial Class DC_Main
         Me.mIgZero.Size = New System.Drawing.Size(347, 22)
         Me.mIgZero.Text = "Ignore Zero Byte Files"
         '
-        'ReportMenuItem
+        'FuzzyNamesItem
         '
-        Me.ReportMenuItem.CheckOnClick = True
-        Me.ReportMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RescanMenuItem, Me.ReportSaveMenuItem})
-        Me.ReportMenuItem.Name = "mSizeIgnore"
-        Me.ReportMenuItem.Size = New System.Drawing.Size(347, 22)
-        Me.ReportMenuItem.Text = "Ignore Files By Size Limit"
+        Me.FuzzyNamesItem.CheckOnClick = True
+        Me.FuzzyNamesItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PhoneticNamesItem, Me.EditDistanceItem})
+        Me.FuzzyNamesItem.Name = "mSizeIgnore"
+        Me.FuzzyNamesItem.Size = New System.Drawing.Size(347, 22)
+        Me.FuzzyNamesItem.Text = "Ignore Files By Size Limit"
         '
-        'RescanMenuItem
+        'PhoneticNamesItem
         '
-        Me.RescanMenuItem.Enabled = False
-        Me.RescanMenuItem.Name = "mIgSizeLess"
-        Me.RescanMenuItem.Size = New System.Drawing.Size(159, 22)
-        Me.RescanMenuItem.Text = "Less ..."
+        Me.PhoneticNamesItem.Enabled = False
+        Me.PhoneticNamesItem.Name = "mIgSizeLess"
+        Me.PhoneticNamesItem.Size = New System.Drawing.Size(159, 22)
+        Me.PhoneticNamesItem.Text = "Less ..."
         '
-        'ReportSaveMenuItem
+        'EditDistanceItem
         '
-        Me.ReportSaveMenuItem.Enabled = False
-        Me.ReportSaveMenuItem.Name = "mIgSizeGreat"
-        Me.ReportSaveMenuItem.Size = New System.Drawing.Size(159, 22)
-        Me.ReportSaveMenuItem.Text = "Greater ..."
+        Me.EditDistanceItem.Enabled = False
+        Me.EditDistanceItem.Name = "mIgSizeGreat"
+        Me.EditDistanceItem.Size = New System.Drawing.Size(159, 22)
+        Me.EditDistanceItem.Text = "Greater ..."
         '
-        'ShowHiddenMenuItem
+        'ReadMp3TagsItem
         '
-        Me.ShowHiddenMenuItem.CheckOnClick = True
-        Me.ShowHiddenMenuItem.Name = "mSetToZero"
-        Me.ShowHiddenMenuItem.Size = New System.Drawing.Size(347, 22)
-        Me.ShowHiddenMenuItem.Text = "Set Files Size To Zero After Delete"
+        Me.ReadMp3TagsItem.CheckOnClick = True
+        Me.ReadMp3TagsItem.Name = "mSetToZero"
+        Me.ReadMp3TagsItem.Size = New System.Drawing.Size(347, 22)
+        Me.ReadMp3TagsItem.Text = "Set Files Size To Zero After Delete"
         '
         'ReadImageTagsItem
         '
@@ -385,12 +385,12 @@ Partial Class DC_Main
         Me.Separator8.Name = "ToolStripSeparator4"
         Me.Separator8.Size = New System.Drawing.Size(344, 6)
         '
-        'AboutMenuItem
+        'RemoveOrphansItem
         '
-        Me.AboutMenuItem.CheckOnClick = True
-        Me.AboutMenuItem.Name = "mAutoRefresh"
-        Me.AboutMenuItem.Size = New System.Drawing.Size(347, 22)
-        Me.AboutMenuItem.Text = "Response of winows file operation"
+        Me.RemoveOrphansItem.CheckOnClick = True
+        Me.RemoveOrphansItem.Name = "mAutoRefresh"
+        Me.RemoveOrphansItem.Size = New System.Drawing.Size(347, 22)
+        Me.RemoveOrphansItem.Text = "Response of winows file operation"
         '
         'OptionsMenuSeparator
         '
@@ -404,11 +404,11 @@ Partial Class DC_Main
         Me.mSelLang.Size = New System.Drawing.Size(347, 22)
         Me.mSelLang.Text = "Select Program Language"
         '
-        'ShowLogMenuItem
+        'OptionsDialogItem
         '
-        Me.ShowLogMenuItem.Name = "mSaveConfig"
-        Me.ShowLogMenuItem.Size = New System.Drawing.Size(347, 22)
-        Me.ShowLogMenuItem.Text = "Save Configuration On Exit"
+        Me.OptionsDialogItem.Name = "mSaveConfig"
+        Me.OptionsDialogItem.Size = New System.Drawing.Size(347, 22)
+        Me.OptionsDialogItem.Text = "Save Configuration On Exit"
         '
         'menuHelp
         '
@@ -486,7 +486,7 @@ Partial Class DC_Main
         'MainTabs
         '
         Me.MainTabs.Controls.Add(Me.SettingsTabPage)
-        Me.MainTabs.Controls.Add(Me.MainTabPage)
+        Me.MainTabs.Controls.Add(Me.ResultsTabPage)
         Me.MainTabs.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MainTabs.Location = New System.Drawing.Point(12, 65)
         Me.MainTabs.Name = "TabControl1"
@@ -500,11 +500,11 @@ Partial Class DC_Main
         Me.SettingsTabPage.Controls.Add(Me.Label2)
         Me.SettingsTabPage.Controls.Add(Me.LogoPictureBox)
         Me.SettingsTabPage.Controls.Add(Me.FolderGroupBox)
-        Me.SettingsTabPage.Controls.Add(Me.FilterGroupBox)
+        Me.SettingsTabPage.Controls.Add(Me.FolderTreeGroup)
         Me.SettingsTabPage.Controls.Add(Me.DateOptionsGroup)
-        Me.SettingsTabPage.Controls.Add(Me.DateRangeGroup)
-        Me.SettingsTabPage.Controls.Add(Me.FileSizeGroup)
+        Me.SettingsTabPage.Controls.Add(Me.SizeRangeGroup)
         Me.SettingsTabPage.Controls.Add(Me.CompareGroup)
+        Me.SettingsTabPage.Controls.Add(Me.FilterGroup)
         Me.SettingsTabPage.Location = New System.Drawing.Point(4, 25)
         Me.SettingsTabPage.Name = "tabStartScan"
         Me.SettingsTabPage.Padding = New System.Windows.Forms.Padding(3)
@@ -660,15 +660,15 @@ Partial Class DC_Main
         Me.ThumbnailImages.Images.SetKeyName(11, "conversation.bmp")
         Me.ThumbnailImages.Images.SetKeyName(12, "Prohibition 1.bmp")
         '
-        'FilterGroupBox
+        'FolderTreeGroup
         '
-        Me.FilterGroupBox.Controls.Add(Me.FolderTree)
-        Me.FilterGroupBox.Location = New System.Drawing.Point(8, 244)
-        Me.FilterGroupBox.Name = "TreeViewFolderPreview"
-        Me.FilterGroupBox.Size = New System.Drawing.Size(403, 237)
-        Me.FilterGroupBox.TabIndex = 4
-        Me.FilterGroupBox.TabStop = False
-        Me.FilterGroupBox.Text = "Target Folders"
+        Me.FolderTreeGroup.Controls.Add(Me.FolderTree)
+        Me.FolderTreeGroup.Location = New System.Drawing.Point(8, 244)
+        Me.FolderTreeGroup.Name = "TreeViewFolderPreview"
+        Me.FolderTreeGroup.Size = New System.Drawing.Size(403, 237)
+        Me.FolderTreeGroup.TabIndex = 4
+        Me.FolderTreeGroup.TabStop = False
+        Me.FolderTreeGroup.Text = "Target Folders"
         '
         'FolderTree
         '
@@ -684,9 +684,9 @@ Partial Class DC_Main
         '
         'DateOptionsGroup
         '
-        Me.DateOptionsGroup.Controls.Add(Me.ExactModeRadio)
-        Me.DateOptionsGroup.Controls.Add(Me.NameModeRadio)
-        Me.DateOptionsGroup.Controls.Add(Me.ContentModeRadio)
+        Me.DateOptionsGroup.Controls.Add(Me.CreationDateRadio)
+        Me.DateOptionsGroup.Controls.Add(Me.LastWriteDateRadio)
+        Me.DateOptionsGroup.Controls.Add(Me.AnyDateRadio)
         Me.DateOptionsGroup.Controls.Add(Me.MinDatePicker)
         Me.DateOptionsGroup.Controls.Add(Me.MaxDatePicker)
         Me.DateOptionsGroup.Controls.Add(Me.MaxDateLbl)
@@ -698,38 +698,38 @@ Partial Class DC_Main
         Me.DateOptionsGroup.TabStop = False
         Me.DateOptionsGroup.Text = "Date range to search"
         '
-        'ExactModeRadio
+        'CreationDateRadio
         '
-        Me.ExactModeRadio.AutoSize = True
-        Me.ExactModeRadio.Location = New System.Drawing.Point(10, 69)
-        Me.ExactModeRadio.Name = "rdoBtnCrDate"
-        Me.ExactModeRadio.Size = New System.Drawing.Size(78, 20)
-        Me.ExactModeRadio.TabIndex = 2
-        Me.ExactModeRadio.TabStop = True
-        Me.ExactModeRadio.Text = "CreateDate"
-        Me.ExactModeRadio.UseVisualStyleBackColor = True
+        Me.CreationDateRadio.AutoSize = True
+        Me.CreationDateRadio.Location = New System.Drawing.Point(10, 69)
+        Me.CreationDateRadio.Name = "rdoBtnCrDate"
+        Me.CreationDateRadio.Size = New System.Drawing.Size(78, 20)
+        Me.CreationDateRadio.TabIndex = 2
+        Me.CreationDateRadio.TabStop = True
+        Me.CreationDateRadio.Text = "CreateDate"
+        Me.CreationDateRadio.UseVisualStyleBackColor = True
         '
-        'NameModeRadio
+        'LastWriteDateRadio
         '
-        Me.NameModeRadio.AutoSize = True
-        Me.NameModeRadio.Location = New System.Drawing.Point(10, 45)
-        Me.NameModeRadio.Name = "rdoBtnLastAccDate"
-        Me.NameModeRadio.Size = New System.Drawing.Size(74, 20)
-        Me.NameModeRadio.TabIndex = 1
-        Me.NameModeRadio.TabStop = True
-        Me.NameModeRadio.Text = "AccDate"
-        Me.NameModeRadio.UseVisualStyleBackColor = True
+        Me.LastWriteDateRadio.AutoSize = True
+        Me.LastWriteDateRadio.Location = New System.Drawing.Point(10, 45)
+        Me.LastWriteDateRadio.Name = "rdoBtnLastAccDate"
+        Me.LastWriteDateRadio.Size = New System.Drawing.Size(74, 20)
+        Me.LastWriteDateRadio.TabIndex = 1
+        Me.LastWriteDateRadio.TabStop = True
+        Me.LastWriteDateRadio.Text = "AccDate"
+        Me.LastWriteDateRadio.UseVisualStyleBackColor = True
         '
-        'ContentModeRadio
+        'AnyDateRadio
         '
-        Me.ContentModeRadio.AutoSize = True
-        Me.ContentModeRadio.Location = New System.Drawing.Point(10, 21)
-        Me.ContentModeRadio.Name = "rdoBtnModifyDate"
-        Me.ContentModeRadio.Size = New System.Drawing.Size(81, 20)
-        Me.ContentModeRadio.TabIndex = 0
-        Me.ContentModeRadio.TabStop = True
-        Me.ContentModeRadio.Text = "ModifyDate"
-        Me.ContentModeRadio.UseVisualStyleBackColor = True
+        Me.AnyDateRadio.AutoSize = True
+        Me.AnyDateRadio.Location = New System.Drawing.Point(10, 21)
+        Me.AnyDateRadio.Name = "rdoBtnModifyDate"
+        Me.AnyDateRadio.Size = New System.Drawing.Size(81, 20)
+        Me.AnyDateRadio.TabIndex = 0
+        Me.AnyDateRadio.TabStop = True
+        Me.AnyDateRadio.Text = "ModifyDate"
+        Me.AnyDateRadio.UseVisualStyleBackColor = True
         '
         'MinDatePicker
         '
@@ -775,29 +775,29 @@ Partial Class DC_Main
         Me.MinDateLbl.Text = "Modified Date:"
         Me.MinDateLbl.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'DateRangeGroup
+        'SizeRangeGroup
         '
-        Me.DateRangeGroup.Controls.Add(Me.UseDateCheck)
-        Me.DateRangeGroup.Controls.Add(Me.MinFileSizeTxt)
-        Me.DateRangeGroup.Controls.Add(Me.MaxLbl)
-        Me.DateRangeGroup.Controls.Add(Me.MaxFileSizeTxt)
-        Me.DateRangeGroup.Controls.Add(Me.MinLbl)
-        Me.DateRangeGroup.Location = New System.Drawing.Point(570, 6)
-        Me.DateRangeGroup.Name = "dateRangeGroupbox"
-        Me.DateRangeGroup.Size = New System.Drawing.Size(283, 100)
-        Me.DateRangeGroup.TabIndex = 2
-        Me.DateRangeGroup.TabStop = False
-        Me.DateRangeGroup.Text = "Files Size to search"
+        Me.SizeRangeGroup.Controls.Add(Me.AnySizeCheck)
+        Me.SizeRangeGroup.Controls.Add(Me.MinFileSizeTxt)
+        Me.SizeRangeGroup.Controls.Add(Me.MaxLbl)
+        Me.SizeRangeGroup.Controls.Add(Me.MaxFileSizeTxt)
+        Me.SizeRangeGroup.Controls.Add(Me.MinLbl)
+        Me.SizeRangeGroup.Location = New System.Drawing.Point(570, 6)
+        Me.SizeRangeGroup.Name = "dateRangeGroupbox"
+        Me.SizeRangeGroup.Size = New System.Drawing.Size(283, 100)
+        Me.SizeRangeGroup.TabIndex = 2
+        Me.SizeRangeGroup.TabStop = False
+        Me.SizeRangeGroup.Text = "Files Size to search"
         '
-        'UseDateCheck
+        'AnySizeCheck
         '
-        Me.UseDateCheck.AutoSize = True
-        Me.UseDateCheck.Location = New System.Drawing.Point(9, 19)
-        Me.UseDateCheck.Name = "ckbEnableSizeRangeLimit"
-        Me.UseDateCheck.Size = New System.Drawing.Size(79, 20)
-        Me.UseDateCheck.TabIndex = 0
-        Me.UseDateCheck.Text = "Limit size"
-        Me.UseDateCheck.UseVisualStyleBackColor = True
+        Me.AnySizeCheck.AutoSize = True
+        Me.AnySizeCheck.Location = New System.Drawing.Point(9, 19)
+        Me.AnySizeCheck.Name = "ckbEnableSizeRangeLimit"
+        Me.AnySizeCheck.Size = New System.Drawing.Size(79, 20)
+        Me.AnySizeCheck.TabIndex = 0
+        Me.AnySizeCheck.Text = "Limit size"
+        Me.AnySizeCheck.UseVisualStyleBackColor = True
         '
         'MinFileSizeTxt
         '
@@ -859,24 +859,24 @@ Partial Class DC_Main
         Me.MinLbl.Text = "MIN File Size (KB):"
         Me.MinLbl.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'FileSizeGroup
+        'CompareGroup
         '
-        Me.FileSizeGroup.Controls.Add(Me.HeaderPictureBox)
-        Me.FileSizeGroup.Controls.Add(Me.FooterPictureBox)
-        Me.FileSizeGroup.Controls.Add(Me.SameCrDateChk)
-        Me.FileSizeGroup.Controls.Add(Me.SameAlbumMP3)
-        Me.FileSizeGroup.Controls.Add(Me.SameName)
-        Me.FileSizeGroup.Controls.Add(Me.SameArtistMP3)
-        Me.FileSizeGroup.Controls.Add(Me.SameTitleMP3)
-        Me.FileSizeGroup.Controls.Add(Me.SameCRC)
-        Me.FileSizeGroup.Controls.Add(Me.SameDate)
-        Me.FileSizeGroup.Controls.Add(Me.SameSize)
-        Me.FileSizeGroup.Location = New System.Drawing.Point(147, 100)
-        Me.FileSizeGroup.Name = "GroupBox12"
-        Me.FileSizeGroup.Size = New System.Drawing.Size(403, 125)
-        Me.FileSizeGroup.TabIndex = 1
-        Me.FileSizeGroup.TabStop = False
-        Me.FileSizeGroup.Text = "Files considered 'Same' if ALL the following options are matched"
+        Me.CompareGroup.Controls.Add(Me.HeaderPictureBox)
+        Me.CompareGroup.Controls.Add(Me.Mp3PictureBox)
+        Me.CompareGroup.Controls.Add(Me.SameCrDateChk)
+        Me.CompareGroup.Controls.Add(Me.SameAlbumMP3)
+        Me.CompareGroup.Controls.Add(Me.SameName)
+        Me.CompareGroup.Controls.Add(Me.SameArtistMP3)
+        Me.CompareGroup.Controls.Add(Me.SameTitleMP3)
+        Me.CompareGroup.Controls.Add(Me.SameCRC)
+        Me.CompareGroup.Controls.Add(Me.SameDate)
+        Me.CompareGroup.Controls.Add(Me.SameSize)
+        Me.CompareGroup.Location = New System.Drawing.Point(147, 100)
+        Me.CompareGroup.Name = "GroupBox12"
+        Me.CompareGroup.Size = New System.Drawing.Size(403, 125)
+        Me.CompareGroup.TabIndex = 1
+        Me.CompareGroup.TabStop = False
+        Me.CompareGroup.Text = "Files considered 'Same' if ALL the following options are matched"
         '
         'HeaderPictureBox
         '
@@ -887,14 +887,14 @@ Partial Class DC_Main
         Me.HeaderPictureBox.TabIndex = 21
         Me.HeaderPictureBox.TabStop = False
         '
-        'FooterPictureBox
+        'Mp3PictureBox
         '
-        Me.FooterPictureBox.Image = CType(resources.GetObject("PictureBox3.Image"), System.Drawing.Image)
-        Me.FooterPictureBox.Location = New System.Drawing.Point(209, 22)
-        Me.FooterPictureBox.Name = "PictureBox3"
-        Me.FooterPictureBox.Size = New System.Drawing.Size(16, 16)
-        Me.FooterPictureBox.TabIndex = 20
-        Me.FooterPictureBox.TabStop = False
+        Me.Mp3PictureBox.Image = CType(resources.GetObject("PictureBox3.Image"), System.Drawing.Image)
+        Me.Mp3PictureBox.Location = New System.Drawing.Point(209, 22)
+        Me.Mp3PictureBox.Name = "PictureBox3"
+        Me.Mp3PictureBox.Size = New System.Drawing.Size(16, 16)
+        Me.Mp3PictureBox.TabIndex = 20
+        Me.Mp3PictureBox.TabStop = False
         '
         'SameCrDateChk
         '
@@ -1018,37 +1018,37 @@ Partial Class DC_Main
         Me.SameSize.Text = "Same File Size"
         Me.SameSize.UseVisualStyleBackColor = False
         '
-        'CompareGroup
+        'FilterGroup
         '
-        Me.CompareGroup.Controls.Add(Me.ScanLabel)
-        Me.CompareGroup.Controls.Add(Me.StatusInfoLabel)
-        Me.CompareGroup.Controls.Add(Me.ExcludeFilter)
-        Me.CompareGroup.Controls.Add(Me.FFSelButton)
-        Me.CompareGroup.Controls.Add(Me.FileFilter)
-        Me.CompareGroup.Location = New System.Drawing.Point(147, 6)
-        Me.CompareGroup.Name = "GroupBox11"
-        Me.CompareGroup.Size = New System.Drawing.Size(403, 88)
-        Me.CompareGroup.TabIndex = 0
-        Me.CompareGroup.TabStop = False
-        Me.CompareGroup.Text = "File Filters"
+        Me.FilterGroup.Controls.Add(Me.ExcludeLabel)
+        Me.FilterGroup.Controls.Add(Me.IncludeLabel)
+        Me.FilterGroup.Controls.Add(Me.ExcludeFilter)
+        Me.FilterGroup.Controls.Add(Me.FFSelButton)
+        Me.FilterGroup.Controls.Add(Me.FileFilter)
+        Me.FilterGroup.Location = New System.Drawing.Point(147, 6)
+        Me.FilterGroup.Name = "GroupBox11"
+        Me.FilterGroup.Size = New System.Drawing.Size(403, 88)
+        Me.FilterGroup.TabIndex = 0
+        Me.FilterGroup.TabStop = False
+        Me.FilterGroup.Text = "File Filters"
         '
-        'ScanLabel
+        'ExcludeLabel
         '
-        Me.ScanLabel.AutoSize = True
-        Me.ScanLabel.Location = New System.Drawing.Point(12, 50)
-        Me.ScanLabel.Name = "Label2"
-        Me.ScanLabel.Size = New System.Drawing.Size(59, 16)
-        Me.ScanLabel.TabIndex = 1
-        Me.ScanLabel.Text = "Exclude:"
+        Me.ExcludeLabel.AutoSize = True
+        Me.ExcludeLabel.Location = New System.Drawing.Point(12, 50)
+        Me.ExcludeLabel.Name = "Label2"
+        Me.ExcludeLabel.Size = New System.Drawing.Size(59, 16)
+        Me.ExcludeLabel.TabIndex = 1
+        Me.ExcludeLabel.Text = "Exclude:"
         '
-        'StatusInfoLabel
+        'IncludeLabel
         '
-        Me.StatusInfoLabel.AutoSize = True
-        Me.StatusInfoLabel.Location = New System.Drawing.Point(15, 23)
-        Me.StatusInfoLabel.Name = "Label1"
-        Me.StatusInfoLabel.Size = New System.Drawing.Size(54, 16)
-        Me.StatusInfoLabel.TabIndex = 0
-        Me.StatusInfoLabel.Text = "Include:"
+        Me.IncludeLabel.AutoSize = True
+        Me.IncludeLabel.Location = New System.Drawing.Point(15, 23)
+        Me.IncludeLabel.Name = "Label1"
+        Me.IncludeLabel.Size = New System.Drawing.Size(54, 16)
+        Me.IncludeLabel.TabIndex = 0
+        Me.IncludeLabel.Text = "Include:"
         '
         'ExcludeFilter
         '
@@ -1091,25 +1091,25 @@ Partial Class DC_Main
         Me.FileFilter.TabIndex = 2
         Me.FileFilter.Text = "*.*"
         '
-        'MainTabPage
+        'ResultsTabPage
         '
-        Me.MainTabPage.Controls.Add(Me.AllGroupsSelectButton)
-        Me.MainTabPage.Controls.Add(Me.ViewImageTagsButton)
-        Me.MainTabPage.Controls.Add(Me.ViewGroupsButton)
-        Me.MainTabPage.Controls.Add(Me.CancelButton)
-        Me.MainTabPage.Controls.Add(Me.ProgressLabel)
-        Me.MainTabPage.Controls.Add(Me.StartButton)
-        Me.MainTabPage.Controls.Add(Me.InfoLabel)
-        Me.MainTabPage.Controls.Add(Me.ScanButton)
-        Me.MainTabPage.Controls.Add(Me.FileListView)
-        Me.MainTabPage.Controls.Add(Me.Label1)
-        Me.MainTabPage.Location = New System.Drawing.Point(4, 25)
-        Me.MainTabPage.Name = "tabExpResults"
-        Me.MainTabPage.Padding = New System.Windows.Forms.Padding(3)
-        Me.MainTabPage.Size = New System.Drawing.Size(1014, 523)
-        Me.MainTabPage.TabIndex = 1
-        Me.MainTabPage.Text = "Explore Results"
-        Me.MainTabPage.UseVisualStyleBackColor = True
+        Me.ResultsTabPage.Controls.Add(Me.AllGroupsSelectButton)
+        Me.ResultsTabPage.Controls.Add(Me.ViewImageTagsButton)
+        Me.ResultsTabPage.Controls.Add(Me.ViewGroupsButton)
+        Me.ResultsTabPage.Controls.Add(Me.ViewMp3TagsButton)
+        Me.ResultsTabPage.Controls.Add(Me.ViewLabel)
+        Me.ResultsTabPage.Controls.Add(Me.ViewAllButton)
+        Me.ResultsTabPage.Controls.Add(Me.InfoLabel)
+        Me.ResultsTabPage.Controls.Add(Me.ScanButton)
+        Me.ResultsTabPage.Controls.Add(Me.FileListView)
+        Me.ResultsTabPage.Controls.Add(Me.ResultsHintLabel)
+        Me.ResultsTabPage.Location = New System.Drawing.Point(4, 25)
+        Me.ResultsTabPage.Name = "tabExpResults"
+        Me.ResultsTabPage.Padding = New System.Windows.Forms.Padding(3)
+        Me.ResultsTabPage.Size = New System.Drawing.Size(1014, 523)
+        Me.ResultsTabPage.TabIndex = 1
+        Me.ResultsTabPage.Text = "Explore Results"
+        Me.ResultsTabPage.UseVisualStyleBackColor = True
         '
         'AllGroupsSelectButton
         '
@@ -1151,43 +1151,43 @@ Partial Class DC_Main
         Me.ViewGroupsButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.ViewGroupsButton.UseVisualStyleBackColor = False
         '
-        'CancelButton
+        'ViewMp3TagsButton
         '
-        Me.CancelButton.BackColor = System.Drawing.Color.Transparent
-        Me.CancelButton.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.CancelButton.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.CancelButton.Location = New System.Drawing.Point(468, 6)
-        Me.CancelButton.Name = "AutoMarkBtn"
-        Me.CancelButton.Size = New System.Drawing.Size(83, 28)
-        Me.CancelButton.TabIndex = 5
-        Me.CancelButton.Text = "Auto Mark"
-        Me.CancelButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.CancelButton.UseVisualStyleBackColor = False
+        Me.ViewMp3TagsButton.BackColor = System.Drawing.Color.Transparent
+        Me.ViewMp3TagsButton.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ViewMp3TagsButton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ViewMp3TagsButton.Location = New System.Drawing.Point(468, 6)
+        Me.ViewMp3TagsButton.Name = "AutoMarkBtn"
+        Me.ViewMp3TagsButton.Size = New System.Drawing.Size(83, 28)
+        Me.ViewMp3TagsButton.TabIndex = 5
+        Me.ViewMp3TagsButton.Text = "Auto Mark"
+        Me.ViewMp3TagsButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.ViewMp3TagsButton.UseVisualStyleBackColor = False
         '
-        'ProgressLabel
+        'ViewLabel
         '
-        Me.ProgressLabel.AutoSize = True
-        Me.ProgressLabel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ProgressLabel.ForeColor = System.Drawing.Color.Black
-        Me.ProgressLabel.Location = New System.Drawing.Point(184, 12)
-        Me.ProgressLabel.Name = "MarkedSize"
-        Me.ProgressLabel.Size = New System.Drawing.Size(100, 16)
-        Me.ProgressLabel.TabIndex = 4
-        Me.ProgressLabel.Text = "Marked Size:  0 kb"
+        Me.ViewLabel.AutoSize = True
+        Me.ViewLabel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ViewLabel.ForeColor = System.Drawing.Color.Black
+        Me.ViewLabel.Location = New System.Drawing.Point(184, 12)
+        Me.ViewLabel.Name = "MarkedSize"
+        Me.ViewLabel.Size = New System.Drawing.Size(100, 16)
+        Me.ViewLabel.TabIndex = 4
+        Me.ViewLabel.Text = "Marked Size:  0 kb"
         '
-        'StartButton
+        'ViewAllButton
         '
-        Me.StartButton.BackColor = System.Drawing.Color.Transparent
-        Me.StartButton.Enabled = False
-        Me.StartButton.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.StartButton.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.StartButton.Location = New System.Drawing.Point(290, 6)
-        Me.StartButton.Name = "btnMarkExt"
-        Me.StartButton.Size = New System.Drawing.Size(83, 28)
-        Me.StartButton.TabIndex = 3
-        Me.StartButton.Text = "Select Files"
-        Me.StartButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.StartButton.UseVisualStyleBackColor = False
+        Me.ViewAllButton.BackColor = System.Drawing.Color.Transparent
+        Me.ViewAllButton.Enabled = False
+        Me.ViewAllButton.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ViewAllButton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ViewAllButton.Location = New System.Drawing.Point(290, 6)
+        Me.ViewAllButton.Name = "btnMarkExt"
+        Me.ViewAllButton.Size = New System.Drawing.Size(83, 28)
+        Me.ViewAllButton.TabIndex = 3
+        Me.ViewAllButton.Text = "Select Files"
+        Me.ViewAllButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.ViewAllButton.UseVisualStyleBackColor = False
         '
         'InfoLabel
         '
@@ -1232,34 +1232,34 @@ Partial Class DC_Main
         Me.FileListView.Visible = False
         Me.FileListView.ContextMenuStrip = Me.TreeContextMenu
         '
-        'Label1
+        'ResultsHintLabel
         '
-        Me.Label1.BackColor = System.Drawing.Color.Transparent
-        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label1.Location = New System.Drawing.Point(178, 3)
-        Me.Label1.Name = "StartscanBtnLbl"
-        Me.Label1.Size = New System.Drawing.Size(480, 34)
-        Me.Label1.TabIndex = 9
+        Me.ResultsHintLabel.BackColor = System.Drawing.Color.Transparent
+        Me.ResultsHintLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ResultsHintLabel.Location = New System.Drawing.Point(178, 3)
+        Me.ResultsHintLabel.Name = "StartscanBtnLbl"
+        Me.ResultsHintLabel.Size = New System.Drawing.Size(480, 34)
+        Me.ResultsHintLabel.TabIndex = 9
         '
         'ToolBar
         '
         Me.ToolBar.AllowItemReorder = True
         Me.ToolBar.ImageScalingSize = New System.Drawing.Size(32, 32)
-        Me.ToolBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FirstToolButton, Me.StartScanButton, Me.FourthToolButton, Me.SecondToolButton, Me.ThirdToolButton, Me.MoreOptionsButton, Me.ScanToolButton})
+        Me.ToolBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolButton, Me.StartScanButton, Me.PreviewToolButton, Me.SelectionToolButton, Me.ActionToolButton, Me.OptionsToolButton, Me.ExitToolButton})
         Me.ToolBar.Location = New System.Drawing.Point(0, 24)
         Me.ToolBar.Name = "toolStripMenu"
         Me.ToolBar.Padding = New System.Windows.Forms.Padding(1, 0, 1, 0)
         Me.ToolBar.Size = New System.Drawing.Size(1070, 39)
         Me.ToolBar.TabIndex = 1
         '
-        'FirstToolButton
+        'AboutToolButton
         '
-        Me.FirstToolButton.Image = CType(resources.GetObject("startScanBtn.Image"), System.Drawing.Image)
-        Me.FirstToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.FirstToolButton.Name = "startScanBtn"
-        Me.FirstToolButton.Padding = New System.Windows.Forms.Padding(0, 0, 12, 0)
-        Me.FirstToolButton.Size = New System.Drawing.Size(96, 36)
-        Me.FirstToolButton.Text = "&About Duplicate Cleaner..."
+        Me.AboutToolButton.Image = CType(resources.GetObject("startScanBtn.Image"), System.Drawing.Image)
+        Me.AboutToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.AboutToolButton.Name = "startScanBtn"
+        Me.AboutToolButton.Padding = New System.Windows.Forms.Padding(0, 0, 12, 0)
+        Me.AboutToolButton.Size = New System.Drawing.Size(96, 36)
+        Me.AboutToolButton.Text = "&About Duplicate Cleaner..."
         '
         'StartScanButton
         '
@@ -1270,48 +1270,48 @@ Partial Class DC_Main
         Me.StartScanButton.Size = New System.Drawing.Size(105, 36)
         Me.StartScanButton.Text = "Reset Mark"
         '
-        'FourthToolButton
+        'PreviewToolButton
         '
-        Me.FourthToolButton.Image = CType(resources.GetObject("ImportBtnMenu.Image"), System.Drawing.Image)
-        Me.FourthToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.FourthToolButton.Name = "ImportBtnMenu"
-        Me.FourthToolButton.Padding = New System.Windows.Forms.Padding(0, 0, 12, 0)
-        Me.FourthToolButton.Size = New System.Drawing.Size(126, 36)
-        Me.FourthToolButton.Text = "Import Results"
+        Me.PreviewToolButton.Image = CType(resources.GetObject("ImportBtnMenu.Image"), System.Drawing.Image)
+        Me.PreviewToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.PreviewToolButton.Name = "ImportBtnMenu"
+        Me.PreviewToolButton.Padding = New System.Windows.Forms.Padding(0, 0, 12, 0)
+        Me.PreviewToolButton.Size = New System.Drawing.Size(126, 36)
+        Me.PreviewToolButton.Text = "Import Results"
         '
-        'SecondToolButton
+        'SelectionToolButton
         '
-        Me.SecondToolButton.Image = CType(resources.GetObject("ExportBtnMenu.Image"), System.Drawing.Image)
-        Me.SecondToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.SecondToolButton.Name = "ExportBtnMenu"
-        Me.SecondToolButton.Padding = New System.Windows.Forms.Padding(0, 0, 12, 0)
-        Me.SecondToolButton.Size = New System.Drawing.Size(157, 36)
-        Me.SecondToolButton.Text = "Export Full Results"
+        Me.SelectionToolButton.Image = CType(resources.GetObject("ExportBtnMenu.Image"), System.Drawing.Image)
+        Me.SelectionToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.SelectionToolButton.Name = "ExportBtnMenu"
+        Me.SelectionToolButton.Padding = New System.Windows.Forms.Padding(0, 0, 12, 0)
+        Me.SelectionToolButton.Size = New System.Drawing.Size(157, 36)
+        Me.SelectionToolButton.Text = "Export Full Results"
         '
-        'ThirdToolButton
+        'ActionToolButton
         '
-        Me.ThirdToolButton.Image = CType(resources.GetObject("mExportMarkedBtn.Image"), System.Drawing.Image)
-        Me.ThirdToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ThirdToolButton.Name = "mExportMarkedBtn"
-        Me.ThirdToolButton.Padding = New System.Windows.Forms.Padding(0, 0, 12, 0)
-        Me.ThirdToolButton.Size = New System.Drawing.Size(130, 36)
-        Me.ThirdToolButton.Text = "Export Marked"
+        Me.ActionToolButton.Image = CType(resources.GetObject("mExportMarkedBtn.Image"), System.Drawing.Image)
+        Me.ActionToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ActionToolButton.Name = "mExportMarkedBtn"
+        Me.ActionToolButton.Padding = New System.Windows.Forms.Padding(0, 0, 12, 0)
+        Me.ActionToolButton.Size = New System.Drawing.Size(130, 36)
+        Me.ActionToolButton.Text = "Export Marked"
         '
-        'MoreOptionsButton
+        'OptionsToolButton
         '
-        Me.MoreOptionsButton.Image = CType(resources.GetObject("mAutoMark.Image"), System.Drawing.Image)
-        Me.MoreOptionsButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.MoreOptionsButton.Name = "mAutoMark"
-        Me.MoreOptionsButton.Size = New System.Drawing.Size(119, 36)
-        Me.MoreOptionsButton.Text = "Save Configuration On Exit"
+        Me.OptionsToolButton.Image = CType(resources.GetObject("mAutoMark.Image"), System.Drawing.Image)
+        Me.OptionsToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.OptionsToolButton.Name = "mAutoMark"
+        Me.OptionsToolButton.Size = New System.Drawing.Size(119, 36)
+        Me.OptionsToolButton.Text = "Save Configuration On Exit"
         '
-        'ScanToolButton
+        'ExitToolButton
         '
-        Me.ScanToolButton.Image = CType(resources.GetObject("mDeleteFiles.Image"), System.Drawing.Image)
-        Me.ScanToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ScanToolButton.Name = "mDeleteFiles"
-        Me.ScanToolButton.Size = New System.Drawing.Size(61, 36)
-        Me.ScanToolButton.Text = "Delete"
+        Me.ExitToolButton.Image = CType(resources.GetObject("mDeleteFiles.Image"), System.Drawing.Image)
+        Me.ExitToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ExitToolButton.Name = "mDeleteFiles"
+        Me.ExitToolButton.Size = New System.Drawing.Size(61, 36)
+        Me.ExitToolButton.Text = "Delete"
         '
         'Separator10
         '
@@ -1325,28 +1325,28 @@ Partial Class DC_Main
         '
         'ListContextMenu
         '
-        Me.ListContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContextDeleteItem, Me.ContextOpenItem, Me.ContextSelectItem, Me.Separator7, Me.ManualEnterItem})
+        Me.ListContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContextRemoveItem, Me.ContextAddItem, Me.ContextBrowseItem, Me.Separator7, Me.ManualEnterItem})
         Me.ListContextMenu.Name = "lvContextDups"
         Me.ListContextMenu.Size = New System.Drawing.Size(221, 98)
         '
-        'ContextDeleteItem
+        'ContextRemoveItem
         '
-        Me.ContextDeleteItem.Name = "mOpenFiles"
-        Me.ContextDeleteItem.Size = New System.Drawing.Size(220, 22)
-        Me.ContextDeleteItem.Text = "Open Selected File(s)..."
+        Me.ContextRemoveItem.Name = "mOpenFiles"
+        Me.ContextRemoveItem.Size = New System.Drawing.Size(220, 22)
+        Me.ContextRemoveItem.Text = "Open Selected File(s)..."
         '
-        'ContextOpenItem
+        'ContextAddItem
         '
-        Me.ContextOpenItem.Name = "mOpenDir"
-        Me.ContextOpenItem.Size = New System.Drawing.Size(220, 22)
-        Me.ContextOpenItem.Text = "Open Containing Folder(s)..."
+        Me.ContextAddItem.Name = "mOpenDir"
+        Me.ContextAddItem.Size = New System.Drawing.Size(220, 22)
+        Me.ContextAddItem.Text = "Open Containing Folder(s)..."
         '
-        'ContextSelectItem
+        'ContextBrowseItem
         '
-        Me.ContextSelectItem.Image = CType(resources.GetObject("mShowExifData.Image"), System.Drawing.Image)
-        Me.ContextSelectItem.Name = "mShowExifData"
-        Me.ContextSelectItem.Size = New System.Drawing.Size(220, 22)
-        Me.ContextSelectItem.Text = "Access Metadata"
+        Me.ContextBrowseItem.Image = CType(resources.GetObject("mShowExifData.Image"), System.Drawing.Image)
+        Me.ContextBrowseItem.Name = "mShowExifData"
+        Me.ContextBrowseItem.Size = New System.Drawing.Size(220, 22)
+        Me.ContextBrowseItem.Text = "Access Metadata"
         '
         'Separator7
         '
@@ -1361,57 +1361,57 @@ Partial Class DC_Main
         '
         'TreeContextMenu
         '
-        Me.TreeContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectAllMenuItem, Me.ClearSelectionMenuItem, Me.FileMenuSeparator, Me.FilterMenuItem, Me.WebsiteMenuItem, Me.MarkAllSelectedItem, Me.UnmarkAllSelectedItem, Me.InvertSelectionMenuItem, Me.LanguageMenuItem, Me.OpenFolderMenuItem, Me.Separator12, Me.JumpPrevMarkedItem, Me.JumpNextMarkedItem, Me.SortMenuItem, Me.ToolsMenuSeparator, Me.SettingsMenuItem, Me.ReportLoadMenuItem, Me.ToolbarSeparator, Me.HelpMenuItem, Me.ExportMenuItem, Me.ImportMenuItem, Me.HelpMenuSeparator, Me.DeleteMenuItem})
+        Me.TreeContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenFileItem, Me.OpenFolderItem, Me.FileMenuSeparator, Me.MarkMenuItem, Me.UnmarkMenuItem, Me.MarkAllSelectedItem, Me.UnmarkAllSelectedItem, Me.ToggleMarkItem, Me.UnmarkAllItem, Me.InvertMarksItem, Me.Separator12, Me.JumpPrevMarkedItem, Me.JumpNextMarkedItem, Me.SelectionDialogItem, Me.ToolsMenuSeparator, Me.RemoveSelectedItem, Me.RemoveMarkedItem, Me.ToolbarSeparator, Me.RemoveMissingItem, Me.PropertiesItem, Me.RenameItem, Me.HelpMenuSeparator, Me.BreakHardLinkItem})
         Me.TreeContextMenu.Name = "cmenuFolderTools"
         Me.TreeContextMenu.Size = New System.Drawing.Size(242, 430)
         '
-        'SelectAllMenuItem
+        'OpenFileItem
         '
-        Me.SelectAllMenuItem.Image = CType(resources.GetObject("mSelAllChild.Image"), System.Drawing.Image)
-        Me.SelectAllMenuItem.Name = "mSelAllChild"
-        Me.SelectAllMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.SelectAllMenuItem.Text = "Select All Child Folder"
+        Me.OpenFileItem.Image = CType(resources.GetObject("mSelAllChild.Image"), System.Drawing.Image)
+        Me.OpenFileItem.Name = "mSelAllChild"
+        Me.OpenFileItem.Size = New System.Drawing.Size(241, 22)
+        Me.OpenFileItem.Text = "Select All Child Folder"
         '
-        'ClearSelectionMenuItem
+        'OpenFolderItem
         '
-        Me.ClearSelectionMenuItem.Image = CType(resources.GetObject("mClearAllChild.Image"), System.Drawing.Image)
-        Me.ClearSelectionMenuItem.Name = "mClearAllChild"
-        Me.ClearSelectionMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.ClearSelectionMenuItem.Text = "Clear All Child Folder"
+        Me.OpenFolderItem.Image = CType(resources.GetObject("mClearAllChild.Image"), System.Drawing.Image)
+        Me.OpenFolderItem.Name = "mClearAllChild"
+        Me.OpenFolderItem.Size = New System.Drawing.Size(241, 22)
+        Me.OpenFolderItem.Text = "Clear All Child Folder"
         '
         'FileMenuSeparator
         '
         Me.FileMenuSeparator.Name = "ToolStripMenuItem10"
         Me.FileMenuSeparator.Size = New System.Drawing.Size(238, 6)
         '
-        'FilterMenuItem
+        'MarkMenuItem
         '
-        Me.FilterMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UpdateMenuItem, Me.RecentFoldersMenuItem, Me.OptionsMenuItem, Me.MarkMasterFolderItem, Me.MarkMasterFolderSubsItem})
-        Me.FilterMenuItem.Image = CType(resources.GetObject("mOpenFolderTools.Image"), System.Drawing.Image)
-        Me.FilterMenuItem.Name = "mOpenFolderTools"
-        Me.FilterMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.FilterMenuItem.Text = "Open Selected Folder(s)..."
+        Me.MarkMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MarkAllByTypeItem, Me.MarkAllFolderItem, Me.MarkAllFolderTreeItem, Me.MarkMasterFolderItem, Me.MarkMasterFolderSubsItem})
+        Me.MarkMenuItem.Image = CType(resources.GetObject("mOpenFolderTools.Image"), System.Drawing.Image)
+        Me.MarkMenuItem.Name = "mOpenFolderTools"
+        Me.MarkMenuItem.Size = New System.Drawing.Size(241, 22)
+        Me.MarkMenuItem.Text = "Open Selected Folder(s)..."
         '
-        'UpdateMenuItem
+        'MarkAllByTypeItem
         '
-        Me.UpdateMenuItem.Image = CType(resources.GetObject("mScanFolder.Image"), System.Drawing.Image)
-        Me.UpdateMenuItem.Name = "mScanFolder"
-        Me.UpdateMenuItem.Size = New System.Drawing.Size(334, 22)
-        Me.UpdateMenuItem.Text = "Scan Selected Folder(s) Super Source"
+        Me.MarkAllByTypeItem.Image = CType(resources.GetObject("mScanFolder.Image"), System.Drawing.Image)
+        Me.MarkAllByTypeItem.Name = "mScanFolder"
+        Me.MarkAllByTypeItem.Size = New System.Drawing.Size(334, 22)
+        Me.MarkAllByTypeItem.Text = "Scan Selected Folder(s) Super Source"
         '
-        'RecentFoldersMenuItem
+        'MarkAllFolderItem
         '
-        Me.RecentFoldersMenuItem.Image = CType(resources.GetObject("mCopyFolderToClip.Image"), System.Drawing.Image)
-        Me.RecentFoldersMenuItem.Name = "mCopyFolderToClip"
-        Me.RecentFoldersMenuItem.Size = New System.Drawing.Size(334, 22)
-        Me.RecentFoldersMenuItem.Text = "Copy Selected Folder(s) To Clipboard"
+        Me.MarkAllFolderItem.Image = CType(resources.GetObject("mCopyFolderToClip.Image"), System.Drawing.Image)
+        Me.MarkAllFolderItem.Name = "mCopyFolderToClip"
+        Me.MarkAllFolderItem.Size = New System.Drawing.Size(334, 22)
+        Me.MarkAllFolderItem.Text = "Copy Selected Folder(s) To Clipboard"
         '
-        'OptionsMenuItem
+        'MarkAllFolderTreeItem
         '
-        Me.OptionsMenuItem.Image = CType(resources.GetObject("mNewUserFolder.Image"), System.Drawing.Image)
-        Me.OptionsMenuItem.Name = "mNewUserFolder"
-        Me.OptionsMenuItem.Size = New System.Drawing.Size(334, 22)
-        Me.OptionsMenuItem.Text = "Add New Super Target"
+        Me.MarkAllFolderTreeItem.Image = CType(resources.GetObject("mNewUserFolder.Image"), System.Drawing.Image)
+        Me.MarkAllFolderTreeItem.Name = "mNewUserFolder"
+        Me.MarkAllFolderTreeItem.Size = New System.Drawing.Size(334, 22)
+        Me.MarkAllFolderTreeItem.Text = "Add New Super Target"
         '
         'MarkMasterFolderItem
         '
@@ -1427,13 +1427,13 @@ Partial Class DC_Main
         Me.MarkMasterFolderSubsItem.Size = New System.Drawing.Size(334, 22)
         Me.MarkMasterFolderSubsItem.Text = "Create Sub-Folder(s), Within Selected Folder(s), Super Target"
         '
-        'WebsiteMenuItem
+        'UnmarkMenuItem
         '
-        Me.WebsiteMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UnmarkAllByTypeItem, Me.UnmarkAllFolderItem, Me.UnmarkAllFolderTreeItem, Me.UnmarkMasterFolderItem, Me.UnmarkMasterFolderSubsItem})
-        Me.WebsiteMenuItem.Image = CType(resources.GetObject("mCopyToFolder.Image"), System.Drawing.Image)
-        Me.WebsiteMenuItem.Name = "mCopyToFolder"
-        Me.WebsiteMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.WebsiteMenuItem.Text = "Copy Selected Folder(s)'s To Super Source"
+        Me.UnmarkMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UnmarkAllByTypeItem, Me.UnmarkAllFolderItem, Me.UnmarkAllFolderTreeItem, Me.UnmarkMasterFolderItem, Me.UnmarkMasterFolderSubsItem})
+        Me.UnmarkMenuItem.Image = CType(resources.GetObject("mCopyToFolder.Image"), System.Drawing.Image)
+        Me.UnmarkMenuItem.Name = "mCopyToFolder"
+        Me.UnmarkMenuItem.Size = New System.Drawing.Size(241, 22)
+        Me.UnmarkMenuItem.Text = "Copy Selected Folder(s)'s To Super Source"
         '
         'UnmarkAllByTypeItem
         '
@@ -1477,24 +1477,24 @@ Partial Class DC_Main
         Me.UnmarkAllSelectedItem.Size = New System.Drawing.Size(241, 22)
         Me.UnmarkAllSelectedItem.Text = "Scan SubFolder Only"
         '
-        'InvertSelectionMenuItem
+        'ToggleMarkItem
         '
-        Me.InvertSelectionMenuItem.Name = "ToolStripMenuItem5"
-        Me.InvertSelectionMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.InvertSelectionMenuItem.Text = "Copy Only"
+        Me.ToggleMarkItem.Name = "ToolStripMenuItem5"
+        Me.ToggleMarkItem.Size = New System.Drawing.Size(241, 22)
+        Me.ToggleMarkItem.Text = "Copy Only"
         '
-        'LanguageMenuItem
+        'UnmarkAllItem
         '
-        Me.LanguageMenuItem.Name = "ToolStripMenuItem6"
-        Me.LanguageMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.LanguageMenuItem.Text = "Move Only"
+        Me.UnmarkAllItem.Name = "ToolStripMenuItem6"
+        Me.UnmarkAllItem.Size = New System.Drawing.Size(241, 22)
+        Me.UnmarkAllItem.Text = "Move Only"
         '
-        'OpenFolderMenuItem
+        'InvertMarksItem
         '
-        Me.OpenFolderMenuItem.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441346914)), System.Drawing.Image)
-        Me.OpenFolderMenuItem.Name = "ToolStripMenuItem7"
-        Me.OpenFolderMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.OpenFolderMenuItem.Text = "Delete Only"
+        Me.InvertMarksItem.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441346914)), System.Drawing.Image)
+        Me.InvertMarksItem.Name = "ToolStripMenuItem7"
+        Me.InvertMarksItem.Size = New System.Drawing.Size(241, 22)
+        Me.InvertMarksItem.Text = "Delete Only"
         '
         'Separator12
         '
@@ -1515,68 +1515,68 @@ Partial Class DC_Main
         Me.JumpNextMarkedItem.Size = New System.Drawing.Size(241, 22)
         Me.JumpNextMarkedItem.Text = "Selected filter"
         '
-        'SortMenuItem
+        'SelectionDialogItem
         '
-        Me.SortMenuItem.Name = "mSelFilter0"
-        Me.SortMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.SortMenuItem.Text = "Export Full Results"
+        Me.SelectionDialogItem.Name = "mSelFilter0"
+        Me.SelectionDialogItem.Size = New System.Drawing.Size(241, 22)
+        Me.SelectionDialogItem.Text = "Export Full Results"
         '
         'ToolsMenuSeparator
         '
         Me.ToolsMenuSeparator.Name = "ToolStripMenuItem11"
         Me.ToolsMenuSeparator.Size = New System.Drawing.Size(238, 6)
         '
-        'SettingsMenuItem
+        'RemoveSelectedItem
         '
-        Me.SettingsMenuItem.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441346785)), System.Drawing.Image)
-        Me.SettingsMenuItem.Name = "mCheckHashList"
-        Me.SettingsMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.SettingsMenuItem.Text = "Add Checked items to hash list"
+        Me.RemoveSelectedItem.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441346785)), System.Drawing.Image)
+        Me.RemoveSelectedItem.Name = "mCheckHashList"
+        Me.RemoveSelectedItem.Size = New System.Drawing.Size(241, 22)
+        Me.RemoveSelectedItem.Text = "Add Checked items to hash list"
         '
-        'ReportLoadMenuItem
+        'RemoveMarkedItem
         '
-        Me.ReportLoadMenuItem.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441347395)), System.Drawing.Image)
-        Me.ReportLoadMenuItem.Name = "mUncheckHashList"
-        Me.ReportLoadMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.ReportLoadMenuItem.Text = "Uncheck items in the hash list"
+        Me.RemoveMarkedItem.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441347395)), System.Drawing.Image)
+        Me.RemoveMarkedItem.Name = "mUncheckHashList"
+        Me.RemoveMarkedItem.Size = New System.Drawing.Size(241, 22)
+        Me.RemoveMarkedItem.Text = "Uncheck items in the hash list"
         '
         'ToolbarSeparator
         '
         Me.ToolbarSeparator.Name = "ToolStripMenuItem9"
         Me.ToolbarSeparator.Size = New System.Drawing.Size(238, 6)
         '
-        'HelpMenuItem
+        'RemoveMissingItem
         '
-        Me.HelpMenuItem.Name = "mCheckSame"
-        Me.HelpMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.HelpMenuItem.Text = "Refresh Folder Tree"
+        Me.RemoveMissingItem.Name = "mCheckSame"
+        Me.RemoveMissingItem.Size = New System.Drawing.Size(241, 22)
+        Me.RemoveMissingItem.Text = "Refresh Folder Tree"
         '
-        'ExportMenuItem
+        'PropertiesItem
         '
-        Me.ExportMenuItem.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441347552)), System.Drawing.Image)
-        Me.ExportMenuItem.Name = "mCheckDiff"
-        Me.ExportMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.ExportMenuItem.Text = "Check All Differant Item(s)"
+        Me.PropertiesItem.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441347552)), System.Drawing.Image)
+        Me.PropertiesItem.Name = "mCheckDiff"
+        Me.PropertiesItem.Size = New System.Drawing.Size(241, 22)
+        Me.PropertiesItem.Text = "Check All Differant Item(s)"
         '
-        'ImportMenuItem
+        'RenameItem
         '
-        Me.ImportMenuItem.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441347147)), System.Drawing.Image)
-        Me.ImportMenuItem.Name = "mCheckCustom"
-        Me.ImportMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.ImportMenuItem.Text = "Custom Check..."
-        Me.ImportMenuItem.Visible = False
+        Me.RenameItem.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441347147)), System.Drawing.Image)
+        Me.RenameItem.Name = "mCheckCustom"
+        Me.RenameItem.Size = New System.Drawing.Size(241, 22)
+        Me.RenameItem.Text = "Custom Check..."
+        Me.RenameItem.Visible = False
         '
         'HelpMenuSeparator
         '
         Me.HelpMenuSeparator.Name = "ToolStripMenuItem12"
         Me.HelpMenuSeparator.Size = New System.Drawing.Size(238, 6)
         '
-        'DeleteMenuItem
+        'BreakHardLinkItem
         '
-        Me.DeleteMenuItem.Image = CType(resources.GetObject("mSelOneAll.Image"), System.Drawing.Image)
-        Me.DeleteMenuItem.Name = "mSelOneAll"
-        Me.DeleteMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.DeleteMenuItem.Text = "Deselect All And Choose One"
+        Me.BreakHardLinkItem.Image = CType(resources.GetObject("mSelOneAll.Image"), System.Drawing.Image)
+        Me.BreakHardLinkItem.Name = "mSelOneAll"
+        Me.BreakHardLinkItem.Size = New System.Drawing.Size(241, 22)
+        Me.BreakHardLinkItem.Text = "Deselect All And Choose One"
         '
         'OpenFileDialog
         '
@@ -1605,19 +1605,19 @@ Partial Class DC_Main
         Me.SettingsTabPage.ResumeLayout(False)
         CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         Me.FolderGroupBox.ResumeLayout(False)
-        Me.FilterGroupBox.ResumeLayout(False)
+        Me.FolderTreeGroup.ResumeLayout(False)
         Me.DateOptionsGroup.ResumeLayout(False)
         Me.DateOptionsGroup.PerformLayout()
-        Me.DateRangeGroup.ResumeLayout(False)
-        Me.DateRangeGroup.PerformLayout()
-        Me.FileSizeGroup.ResumeLayout(False)
-        Me.FileSizeGroup.PerformLayout()
-        CType(Me.HeaderPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.FooterPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SizeRangeGroup.ResumeLayout(False)
+        Me.SizeRangeGroup.PerformLayout()
         Me.CompareGroup.ResumeLayout(False)
         Me.CompareGroup.PerformLayout()
-        Me.MainTabPage.ResumeLayout(False)
-        Me.MainTabPage.PerformLayout()
+        CType(Me.HeaderPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Mp3PictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.FilterGroup.ResumeLayout(False)
+        Me.FilterGroup.PerformLayout()
+        Me.ResultsTabPage.ResumeLayout(False)
+        Me.ResultsTabPage.PerformLayout()
         Me.ToolBar.ResumeLayout(False)
         Me.ToolBar.PerformLayout()
         Me.ListContextMenu.ResumeLayout(False)

@@ -794,7 +794,7 @@ Public Class DC_ScanForm
                 Me.Text = AppState.GetTranslation(131, String.Empty, String.Empty, String.Empty)
                 DC_Main.StatusLabel.Text = AppState.GetTranslation(131, String.Empty, String.Empty, String.Empty)
                 DC_Main.FileListView.Visible = True
-                DC_Main.SecondToolButton.Enabled = True
+                DC_Main.SelectionToolButton.Enabled = True
 
                 DC_Main.AllowListChkUpdate = True
 
@@ -876,12 +876,12 @@ Public Class DC_ScanForm
             CloseBtn.Enabled = False
 
             ModuleBW1.DupCheck_IncludeSub = DC_Main.mScanSubChk.Checked
-            ModuleBW1.DupCheck_ID3 = DC_Main.ShowHiddenMenuItem.Checked
-            ModuleBW1.DupCheck_EXIF = DC_Main.ShowSizesMenuItem.Checked
+            ModuleBW1.DupCheck_ID3 = DC_Main.ReadMp3TagsItem.Checked
+            ModuleBW1.DupCheck_EXIF = DC_Main.CountHardLinksItem.Checked
             ModuleBW1.DupCheck_IPTC = DC_Main.ReadImageTagsItem.Checked
             ModuleBW1.DupCheck_ExifIPTCMode = 0
-            If DC_Main.ReportMenuItem.Checked And DC_Main.RescanMenuItem.Checked Then ModuleBW1.DupCheck_ExifIPTCMode = 1
-            If DC_Main.ReportMenuItem.Checked And DC_Main.ReportSaveMenuItem.Checked Then ModuleBW1.DupCheck_ExifIPTCMode = 2
+            If DC_Main.FuzzyNamesItem.Checked And DC_Main.PhoneticNamesItem.Checked Then ModuleBW1.DupCheck_ExifIPTCMode = 1
+            If DC_Main.FuzzyNamesItem.Checked And DC_Main.EditDistanceItem.Checked Then ModuleBW1.DupCheck_ExifIPTCMode = 2
             ModuleBW1.CheckCount = 0
 
             AppState.IsBusy = False
@@ -1009,7 +1009,7 @@ Public Class DC_ScanForm
             ReDim DC_SubScanLst(0)
 
             DC_Main.MainTabs.SelectedIndex = 1
-            If Not DC_Main.UseDateCheck.Checked Then
+            If Not DC_Main.AnySizeCheck.Checked Then
                 ' Input is in KB, and Val gives 0 for non-numeric text, so "500" becomes 512000
                 ' bytes. A maximum below the minimum means no upper limit.
                 ModuleBW1.MinFileSize = Val(DC_Main.MinFileSizeTxt.Text) * 1024
@@ -1023,17 +1023,17 @@ Public Class DC_ScanForm
             End If
 
             ModuleBW1.DateType = 0
-            If DC_Main.NameModeRadio.Checked Then
+            If DC_Main.LastWriteDateRadio.Checked Then
                 ModuleBW1.DateType = 1
             End If
             ' Checked last, so it wins if both buttons are checked.
-            If DC_Main.ExactModeRadio.Checked Then
+            If DC_Main.CreationDateRadio.Checked Then
                 ModuleBW1.DateType = 2
             End If
             ModuleBW1.StartDate = DC_Main.MinDatePicker.Value
             ModuleBW1.EndDate = DC_Main.MaxDatePicker.Value
 
-            DC_Main.Label1.Visible = False
+            DC_Main.ResultsHintLabel.Visible = False
             ' The main window is hidden during the scan and shown again by _GoScan_Finished.
             DC_Main.Visible = False
             iconDrive.Visible = True

@@ -458,7 +458,7 @@ Friend Module ListViewHelpers
 					DC_Main.MainTabs().SelectedIndex = 1
 					' False means no rows are removed, only recoloured and recounted.
 					RemoveMissingItems(False)
-					DC_Main.Label1.Visible = False
+					DC_Main.ResultsHintLabel.Visible = False
 					DC_Main.FileListView().Visible = True
 					DC_Main.ScanButton().Enabled = False
 					DC_Main.StatusLabel().Text = AppState.GetTranslation(88, String.Empty, String.Empty, String.Empty)

@@ -43,8 +43,8 @@ Friend NotInheritable Class SelectionDialog
       doinit = False
 
       'Set button images to reduce memory hits
-      UncheckButton.Image = DC_Main.LanguageMenuItem.Image
-      InvertSelectionButton.Image = DC_Main.OpenFolderMenuItem.Image
+      UncheckButton.Image = DC_Main.UnmarkAllItem.Image
+      InvertSelectionButton.Image = DC_Main.InvertMarksItem.Image
     End If
   End Sub
 

@@ -20,11 +20,11 @@ Public Class MainWindowTests
         main.PathListView.Items.Clear()
         main.AddPathLine(folder, True)
         main.mScanSubChk.Checked = False
-        main.UseDateCheck.Checked = False
+        main.AnySizeCheck.Checked = False
         main.MinFileSizeTxt.Text = "5"
         main.FileFilter.Text = "*.jpg"
         main.SameName.Checked = True
-        main.NameModeRadio.Checked = True
+        main.LastWriteDateRadio.Checked = True
         AppState.SaveSettingsFromForm()
         Global.DuplicateCleaner.My.MySettings.Default.Save()
         CloseMainWindow()
@@ -33,11 +33,11 @@ Public Class MainWindowTests
             main = ShowMainWindow()
             Assert.Equal(folder, main.PathListView.Items(0).Text)
             Assert.False(main.mScanSubChk.Checked)
-            Assert.False(main.UseDateCheck.Checked)
+            Assert.False(main.AnySizeCheck.Checked)
             Assert.Equal("5", main.MinFileSizeTxt.Text)
             Assert.Equal("*.jpg", main.FileFilter.Text)
             Assert.True(main.SameName.Checked)
-            Assert.True(main.NameModeRadio.Checked)
+            Assert.True(main.LastWriteDateRadio.Checked)
         Finally
             Global.DuplicateCleaner.My.MySettings.Default.Reset()
             CloseMainWindow()
@@ -73,14 +73,14 @@ Public Class MainWindowTests
         Dim main As DC_Main = ShowMainWindow()
         AddResultRow(main, "a.txt", "/x/", 1)
         main.ViewAll()
-        main.CancelButton.PerformClick()
+        main.ViewMp3TagsButton.PerformClick()
         Assert.Equal(0, main.FileListView.Columns(1).Width)
         Assert.NotEqual(0, main.FileListView.Columns(9).Width)
-        Assert.False(main.CancelButton.Enabled)
+        Assert.False(main.ViewMp3TagsButton.Enabled)
         main.ViewImageTagsButton.PerformClick()
         Assert.NotEqual(0, main.FileListView.Columns(1).Width)
         Assert.Equal(0, main.FileListView.Columns(9).Width)
-        main.StartButton.PerformClick()
+        main.ViewAllButton.PerformClick()
         Assert.NotEqual(0, main.FileListView.Columns(9).Width)
         CloseMainWindow()
     End Sub
@@ -94,7 +94,7 @@ Public Class MainWindowTests
         AddResultRow(main, "c.jpg", "/x/", 2)
         main.FileListView.Items(0).Selected = True
         main.FileListView.FocusedItem = main.FileListView.Items(0)
-        main.UpdateMenuItem.PerformClick()
+        main.MarkAllByTypeItem.PerformClick()
         Assert.Equal({True, True, False}, main.FileListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Checked).ToArray())
         Assert.Equal(2, main.ListCheckedCount)
         main.UnmarkAllFolderItem.PerformClick()
@@ -152,7 +152,7 @@ Public Class MainWindowTests
                            options.OKBtn.PerformClick()
                            Return True
                        End Function
-        main.ShowLogMenuItem.PerformClick()
+        main.OptionsDialogItem.PerformClick()
         Assert.Equal(Drawing.Color.Red, AppState.PrimaryListColor)
         Assert.Equal(2, AppState.HashType)
         AnswerDialog = Function(dialog)
@@ -162,7 +162,7 @@ Public Class MainWindowTests
                            options.Cancel.PerformClick()
                            Return True
                        End Function
-        main.MoreOptionsButton.PerformClick()
+        main.OptionsToolButton.PerformClick()
         Assert.Equal(Drawing.Color.Red, AppState.PrimaryListColor)
         Assert.Equal(2, AppState.HashType)
         CloseMainWindow()
@@ -177,7 +177,7 @@ Public Class MainWindowTests
         Next
         AppState.LanguageNames = {"one", "two"}
         AppState.LanguageFilePaths = files
-        main.UseDateCheck.Text = "before"
+        main.AnySizeCheck.Text = "before"
         Dim listed As String() = Nothing
         AnswerDialog = Function(dialog)
                            Dim languages As LanguageForm = TryCast(dialog, LanguageForm)
@@ -190,7 +190,7 @@ Public Class MainWindowTests
         main.mSelLang.PerformClick()
         Assert.Equal({"one", "two"}, listed)
         Assert.Equal(files(1), AppState.LanguageFilePath)
-        Assert.NotEqual("before", main.UseDateCheck.Text)
+        Assert.NotEqual("before", main.AnySizeCheck.Text)
         CloseMainWindow()
     End Sub
 
@@ -205,7 +205,7 @@ Public Class MainWindowTests
                            Return True
                        End Function
         main.mAbout.PerformClick()
-        main.FirstToolButton.PerformClick()
+        main.AboutToolButton.PerformClick()
         Assert.Equal({"AboutForm", "AboutForm"}, opened)
         CloseMainWindow()
     End Sub
@@ -216,9 +216,9 @@ Public Class MainWindowTests
         Dim forms = Global.DuplicateCleaner.My.MyProject.Forms
         AddResultRow(main, "a.txt", "/x/", 1)
         main.ResetButtons()
-        main.FourthToolButton.PerformClick()
+        main.PreviewToolButton.PerformClick()
         Assert.True(forms.MainForm.Visible)
-        main.FourthToolButton.PerformClick()
+        main.PreviewToolButton.PerformClick()
         Assert.False(forms.MainForm.Visible)
         main.mPreview.PerformClick()
         Assert.True(forms.MainForm.Visible)
@@ -239,10 +239,10 @@ Public Class MainWindowTests
     Public Sub ToolbarOpensTheSelectionWindowOnlyWithResults()
         Dim main As DC_Main = ShowMainWindow()
         main.ResetButtons()
-        Assert.False(main.SecondToolButton.Enabled)
+        Assert.False(main.SelectionToolButton.Enabled)
         AddResultRow(main, "a.txt", "/x/", 1)
         main.ResetButtons()
-        main.SecondToolButton.PerformClick()
+        main.SelectionToolButton.PerformClick()
         Pump(100)
         Dim forms = Global.DuplicateCleaner.My.MyProject.Forms
         Assert.True(forms.SelectionDialog.Visible)

@@ -30,9 +30,9 @@ Public Class MatchingTests
         main.SameCRC.Checked = False
         main.SameSize.Checked = False
         main.SameName.Checked = True
-        main.ReportMenuItem.Checked = True
-        main.RescanMenuItem.Checked = True
-        main.ReportSaveMenuItem.Checked = False
+        main.FuzzyNamesItem.Checked = True
+        main.PhoneticNamesItem.Checked = True
+        main.EditDistanceItem.Checked = False
         RunScan(main)
         Assert.Equal({"smith.txt", "smyth.txt"}, RowNames(main))
         CloseMainWindow()
@@ -59,7 +59,7 @@ Public Class MatchingTests
         RunScan(main)
         Assert.Equal({"big1.txt", "big2.txt", "data1.log", "data2.log"}, RowNames(main))
         main.ExcludeFilter.Text = String.Empty
-        main.UseDateCheck.Checked = False
+        main.AnySizeCheck.Checked = False
         Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         For Each key As Char In {ControlChars.Back, "x"c}
             Dim press As New KeyPressEventArgs(key)
@@ -70,13 +70,13 @@ Public Class MatchingTests
         main.MaxFileSizeTxt.Text = "1"
         RunScan(main)
         Assert.Equal({"data1.log", "data2.log", "small1.txt", "small2.txt"}, RowNames(main))
-        main.UseDateCheck.Checked = True
-        main.NameModeRadio.Checked = True
+        main.AnySizeCheck.Checked = True
+        main.LastWriteDateRadio.Checked = True
         main.MinDatePicker.Value = New DateTime(2010, 1, 1)
         main.MaxDatePicker.Value = DateTime.Now.AddDays(1)
         RunScan(main)
         Assert.Equal({"big1.txt", "big2.txt", "data1.log", "data2.log"}, RowNames(main))
-        main.ExactModeRadio.Checked = True
+        main.CreationDateRadio.Checked = True
         RunScan(main)
         Assert.Equal(6, RowNames(main).Count)
         CloseMainWindow()
@@ -124,9 +124,9 @@ Public Class MatchingTests
         main.SameCRC.Checked = False
         main.SameSize.Checked = False
         main.SameName.Checked = True
-        main.ReportMenuItem.Checked = False
+        main.FuzzyNamesItem.Checked = False
         RunScan(main)
-        main.SecondToolButton.PerformClick()
+        main.SelectionToolButton.PerformClick()
         Dim selection As SelectionDialog = Global.DuplicateCleaner.My.MyProject.Forms.SelectionDialog
         selection.SmallestValueOption.Checked = True
         selection.GenerateSelectButton.PerformClick()

@@ -52,8 +52,8 @@ Friend Module TestHelpers
         Next
         main.FileFilter.Text = "*.*"
         main.ExcludeFilter.Text = String.Empty
-        main.UseDateCheck.Checked = True
-        main.ContentModeRadio.Checked = True
+        main.AnySizeCheck.Checked = True
+        main.AnyDateRadio.Checked = True
         main.FileListView.Items.Clear()
         Return main
     End Function
