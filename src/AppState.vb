@@ -28,11 +28,11 @@ Module AppState
     Public MoveFolderPath As String
     Public FileTypeNames As String()
     Public FileTypeFilters As String()
-    Public PendingCount As Integer
+    Public GroupCount As Integer
     Public WindowsDirectory As String
     Public ProgramFilesDirectory As String
     Public ProgramFilesRoot As String
-    Public IsBusy As Boolean
+    Public ContentMatched As Boolean
     Public Translations As String()
     Public Language As String
     Public LanguageFilePath As String
@@ -54,7 +54,7 @@ Module AppState
     ''' </summary>
     Public FileListColumnWidths As Integer() = New Integer(16) {}
     Public PathListColumnWidths As Integer() = New Integer(1) {}
-    Public IsInitialized As Boolean = False
+    Public StartupFailed As Boolean = False
 
     ''' <summary>
     ''' Returns False instead of throwing when CheckRequirement raises any exception.
@@ -493,14 +493,14 @@ Module AppState
 
             ThisEntryArray = New Specialized.StringCollection
             For Each anEntry As String In My.Forms.DC_Main.FileFilter.Items
-                ThisEntryArray.Add(anEntry.ToString)
+                ThisEntryArray.Add(anEntry)
             Next
             My.Settings.FilterList = ThisEntryArray
             My.Settings.FileFilter_current = My.Forms.DC_Main.FileFilter.Text
 
             ThisEntryArray = New Specialized.StringCollection
             For Each anEntry As String In My.Forms.DC_Main.ExcludeFilter.Items
-                ThisEntryArray.Add(anEntry.ToString)
+                ThisEntryArray.Add(anEntry)
             Next
             My.Settings.ExcludeList = ThisEntryArray
             My.Settings.ExcludeFilter_current = My.Forms.DC_Main.ExcludeFilter.Text
@@ -571,13 +571,13 @@ Module AppState
         Try
             If Size <= 0.0 Then Return "0 Bytes"
             If Size >= 1073741824.0 Then
-                FormatFileSize = SizeDifference(Size / 1073741824.0) & " GB"
+                FormatFileSize = FormatSizeNumber(Size / 1073741824.0) & " GB"
             Else
                 If Size >= 1048576.0 Then
-                    FormatFileSize = SizeDifference(Size / 1048576.0) & " MB"
+                    FormatFileSize = FormatSizeNumber(Size / 1048576.0) & " MB"
                 Else
                     If Size >= 1024.0 Then
-                        FormatFileSize = SizeDifference(Size / 1024.0) & " KB"
+                        FormatFileSize = FormatSizeNumber(Size / 1024.0) & " KB"
                     Else
                         FormatFileSize = CStr(Size) & " Bytes"
                     End If
@@ -588,18 +588,18 @@ Module AppState
         End Try
     End Function
 
-    Private Function SizeDifference(ByVal Difference As Double) As String
+    Private Function FormatSizeNumber(ByVal Value As Double) As String
         ' Integer.TryParse sees the value's string form, so only whole results pass and print
         ' without decimals. For example, 2048 bytes gives 2 and prints "2 KB".
-        If Integer.TryParse(Difference, Nothing) Then
-            Return CStr(Int(Difference))
-        ElseIf Difference >= 100 Then
+        If Integer.TryParse(Value, Nothing) Then
+            Return CStr(Int(Value))
+        ElseIf Value >= 100 Then
             ' CInt rounds half to even, so 100.5 becomes 100 and 101.5 becomes 102.
-            Return Format(CInt(Difference), String.Empty)
-        ElseIf Difference >= 10 Then
-            Return Format(Difference, "0.0")
+            Return Format(CInt(Value), String.Empty)
+        ElseIf Value >= 10 Then
+            Return Format(Value, "0.0")
         Else
-            Return Format(Difference, "0.00")
+            Return Format(Value, "0.00")
         End If
     End Function
 
@@ -657,8 +657,7 @@ Module AppState
     Public Function ToUnixTime(ByVal value As Date) As Integer
         Dim TimeStart As Date = New Date(1970, 1, 1, 0, 0, 0, 0)
         ' Return the total seconds (which is a UNIX timestamp)
-        ToUnixTime = CInt(Math.Round((value - TimeStart.ToLocalTime()).TotalSeconds, 0))
-        Return ToUnixTime
+        Return CInt(Math.Round((value - TimeStart.ToLocalTime()).TotalSeconds, 0))
     End Function
 
 End Module

@@ -109,10 +109,10 @@ Partial Public Class DC_Main
             StatusCountLabel.Text = String.Empty
 
         Catch ex As Exception       'Did an error occur
-            ' Setting IsInitialized before closing skips both the exit confirmation and the
+            ' Setting StartupFailed before closing skips both the exit confirmation and the
             ' settings save, so a failed start does not store half-loaded values.
             MsgBox("An error occured in the applications starting..." & ex.Message, MsgBoxStyle.Exclamation)
-            AppState.IsInitialized = True
+            AppState.StartupFailed = True
             Me.Close()
         End Try
 
@@ -122,7 +122,7 @@ Partial Public Class DC_Main
         ' This runs on Shown, after Load, so a language file that gave no text at index 1 closes
         ' the window the same way as a startup error.
         If AppState.Translations Is Nothing OrElse AppState.Translations.Length < 2 OrElse AppState.Translations(1) = "" Then
-            AppState.IsInitialized = True
+            AppState.StartupFailed = True
             Me.Close()
             Exit Sub
         End If
@@ -151,9 +151,9 @@ Partial Public Class DC_Main
 
     Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        ' Confirmation is asked only when the user setting asks for it and IsInitialized is False;
+        ' Confirmation is asked only when the user setting asks for it and StartupFailed is False;
         ' the error paths set it True so the form closes without asking.
-        If My.Settings.ConfirmExit And Not AppState.IsInitialized Then 'does user want confirmation, has it closed normally
+        If My.Settings.ConfirmExit And Not AppState.StartupFailed Then 'does user want confirmation, has it closed normally
             If MsgBox(AppState.GetTranslation(80, String.Empty, String.Empty, String.Empty), MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.No Then 'does user want to close
                 e.Cancel = True
             End If
@@ -162,8 +162,8 @@ Partial Public Class DC_Main
 
     Private Sub HandleFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Settings are saved only on a normal close; after a startup error or missing translations
-        ' IsInitialized is True and nothing is written back.
-        If Not AppState.IsInitialized Then     'Did it close normally
+        ' StartupFailed is True and nothing is written back.
+        If Not AppState.StartupFailed Then     'Did it close normally
             AppState.SaveSettingsFromForm()
         End If
     End Sub

@@ -321,11 +321,11 @@ Partial Public Class DC_Main
     End Sub
 
     Private Sub OnCheckFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkAllFolderItem.Click
-        ListViewHelpers.CheckItemsByName(False, True)
+        ListViewHelpers.CheckItemsByFolder(False, True)
     End Sub
 
     Private Sub OnCheckFolderTreeClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkAllFolderTreeItem.Click
-        ListViewHelpers.CheckItemsByName(True, True)
+        ListViewHelpers.CheckItemsByFolder(True, True)
     End Sub
 
     Private Sub OnCheckByTypeClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkAllByTypeItem.Click
@@ -337,11 +337,11 @@ Partial Public Class DC_Main
     End Sub
 
     Private Sub OnUncheckFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllFolderItem.Click
-        ListViewHelpers.CheckItemsByName(False, False)
+        ListViewHelpers.CheckItemsByFolder(False, False)
     End Sub
 
     Private Sub OnUncheckFolderTreeClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnmarkAllFolderTreeItem.Click
-        ListViewHelpers.CheckItemsByName(True, False)
+        ListViewHelpers.CheckItemsByFolder(True, False)
     End Sub
 
     Private Sub OnCheckMasterFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarkMasterFolderItem.Click

@@ -352,9 +352,9 @@ Public Class DC_ScanForm
                 Try
                     TextOut.Lbl2 = AppState.GetTranslation(180, CStr(Math.Round(CurrentIndex / FoundCount * 100, 1)) & " % [File: " & CStr(CurrentIndex) & "/" & CStr(FoundCount), String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & CurrentSizeStr & ResourceStrings2.GetString(1441345697)
                     TextOut.Title = CStr(Math.Round(CurrentIndex / FoundCount * 100, 1)) & ScanCriteria_Msg
-                    ' PendingCount is the number of groups created so far.
-                    If AppState.PendingCount > 0 Then
-                        TextOut.Lbl3 = AppState.GetTranslation(181, CStr(AppState.PendingCount), String.Empty, String.Empty)
+                    ' GroupCount is the number of groups created so far.
+                    If AppState.GroupCount > 0 Then
+                        TextOut.Lbl3 = AppState.GetTranslation(181, CStr(AppState.GroupCount), String.Empty, String.Empty)
                     End If
                     _BW.ReportProgress(CInt(Int(CurrentIndex / (FoundCount - 1) * 100)), TextOut)
                 Catch ex As Exception
@@ -601,7 +601,7 @@ Public Class DC_ScanForm
                         End If
                         ' If the reference already has a group the other file joins it; otherwise
                         ' the reference joins the other's group; otherwise a new group number is
-                        ' taken from PendingCount. Group numbers start at 1, and 0 means
+                        ' taken from GroupCount. Group numbers start at 1, and 0 means
                         ' ungrouped.
                         If TotalDupes = 0 Then
                             If FoundDupesIndex(CurrentIndex) > 0 Then
@@ -611,9 +611,9 @@ Public Class DC_ScanForm
                                 FoundDupesIndex(CurrentIndex) = FoundDupesIndex(CurrIndex)
                                 DupFileCount += 1
                             Else
-                                AppState.PendingCount += 1
-                                FoundDupesIndex(CurrentIndex) = AppState.PendingCount
-                                FoundDupesIndex(CurrIndex) = AppState.PendingCount
+                                AppState.GroupCount += 1
+                                FoundDupesIndex(CurrentIndex) = AppState.GroupCount
+                                FoundDupesIndex(CurrIndex) = AppState.GroupCount
                                 DupFileCount += 2
                             End If
                         End If
@@ -810,14 +810,14 @@ Public Class DC_ScanForm
                 TimeLbl.Text = AppState.GetTranslation(133, String.Empty, String.Empty, String.Empty) & ": " & scantime
                 ProgLbl1.Text = AppState.GetTranslation(131, String.Empty, String.Empty, String.Empty)
                 ProgLbl2.Text = AppState.GetTranslation(128, CStr(ScanResultMe.Index) & "/" & CStr(ScanResultMe.F_Count), String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & ScanResultMe.TotalSizeStr & ResourceStrings2.GetString(1441345697)
-                ProgLbl3.Text = AppState.GetTranslation(129, CStr(AppState.PendingCount), String.Empty, String.Empty)
+                ProgLbl3.Text = AppState.GetTranslation(129, CStr(AppState.GroupCount), String.Empty, String.Empty)
                 ProgLbl4.Text = AppState.GetTranslation(130, CStr(DC_Main.FileListView.Items.Count), String.Empty, String.Empty) & vbNewLine & AppState.FormatFileSize(ScanResultMe.TotalSize) & ResourceStrings2.GetString(1441345697)
-                If AppState.PendingCount > 0 Then
+                If AppState.GroupCount > 0 Then
                     InfoLbl.Text = AppState.GetTranslation(132, String.Empty, String.Empty, String.Empty)
                 Else
                     InfoLbl.Text = AppState.GetTranslation(134, String.Empty, String.Empty, String.Empty)
                 End If
-                DC_Main.MainTabs.TabPages(1).Text = AppState.GetTranslation(49, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & CStr(DC_Main.FileListView.Items.Count) & ResourceStrings2.GetString(1441345697)
+                DC_Main.ResultsTabPage.Text = AppState.GetTranslation(49, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & CStr(DC_Main.FileListView.Items.Count) & ResourceStrings2.GetString(1441345697)
                 ' Column 7 holds the group number, so sorting on it keeps each group's files
                 ' together.
                 ListViewSortHelper.SortListViewColumn(DC_Main.FileListView, 7, True, True)
@@ -870,7 +870,7 @@ Public Class DC_ScanForm
 
         Try
             DupFoundCheckBoxes = String.Empty
-            AppState.PendingCount = 0
+            AppState.GroupCount = 0
 
             Button2.Enabled = True
             CloseBtn.Enabled = False
@@ -884,9 +884,9 @@ Public Class DC_ScanForm
             If DC_Main.FuzzyNamesItem.Checked And DC_Main.EditDistanceItem.Checked Then ModuleBW1.DupCheck_ExifIPTCMode = 2
             ModuleBW1.CheckCount = 0
 
-            AppState.IsBusy = False
+            AppState.ContentMatched = False
             If DC_Main.SameCRC.Checked Then
-                AppState.IsBusy = True
+                AppState.ContentMatched = True
                 ModuleBW1.CheckSameCrc = True
                 ModuleBW1.CheckCount += 1
                 DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameCRC.Text

@@ -156,7 +156,7 @@ Friend NotInheritable Class DuplicateActionForm
             MoveButton.Enabled = True
             CopyButton.Enabled = True
             RenameButton.Enabled = True
-            If AppState.IsBusy Then
+            If AppState.ContentMatched Then
                 HardlinkButton.Enabled = True
             Else
                 HardlinkButton.Enabled = False
@@ -171,9 +171,9 @@ Friend NotInheritable Class DuplicateActionForm
     Private Function ManageListView(ByVal Dir As Boolean) As Boolean
 
         ' Both arrays are indexed by the group id in column 7, so every id must lie between 0 and
-        ' AppState.PendingCount.
-        Dim Total_Similar_In_List(AppState.PendingCount) As Integer
-        Dim Ckd_Similar_In_List(AppState.PendingCount) As Integer
+        ' AppState.GroupCount.
+        Dim Total_Similar_In_List(AppState.GroupCount) As Integer
+        Dim Ckd_Similar_In_List(AppState.GroupCount) As Integer
         Dim i As Integer
         Dim Similar_Total As Integer
         Dim Duplicate_Group As Integer
@@ -503,7 +503,7 @@ Friend NotInheritable Class DuplicateActionForm
         End If
 
         ' The results tab shows the row count left after removals.
-        My.Forms.DC_Main.MainTabs.TabPages(1).Text = AppState.GetTranslation(25, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & CStr(My.Forms.DC_Main.FileListView.Items.Count) & ResourceStrings2.GetString(1441345697)
+        My.Forms.DC_Main.ResultsTabPage.Text = AppState.GetTranslation(25, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & CStr(My.Forms.DC_Main.FileListView.Items.Count) & ResourceStrings2.GetString(1441345697)
 
         MoveMessage = String.Empty
         If Skipped > 0 Then

@@ -1,7 +1,7 @@
 Imports System.IO
 
 Friend Module ListViewHelpers
-	Public Sub RemoveMissingItems(ByVal refill As Boolean)
+	Public Sub RemoveMissingItems(ByVal removeMissing As Boolean)
 		Dim i As Integer
 		Dim rp As String
 		'Test for results
@@ -11,7 +11,7 @@ Friend Module ListViewHelpers
 		DC_Main.Cursor = Cursors.WaitCursor
 		Application.DoEvents()
 		'If items should be removed
-		If refill Then
+		If removeMissing Then
 			'Go through every item
 			For i = DC_Main.FileListView().Items.Count - 1 To 0 Step -1
 				'If files doesn't exist, remove item at index i
@@ -29,7 +29,7 @@ Friend Module ListViewHelpers
 		'Reset backcolors
 		ColorAlternateRows()
 		'Show number of items
-		DC_Main.MainTabs().TabPages(1).Text = AppState.GetTranslation(49, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & DC_Main.FileListView().Items.Count & ResourceStrings2.GetString(1441345697)
+		DC_Main.ResultsTabPage.Text = AppState.GetTranslation(49, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & DC_Main.FileListView().Items.Count & ResourceStrings2.GetString(1441345697)
 		DC_Main.UpdateCheckedCount(False)
 		DC_Main.Cursor = Cursors.Arrow
 		DC_Main.StatusLabel().Text = AppState.GetTranslation(5, String.Empty, String.Empty, String.Empty)
@@ -49,7 +49,7 @@ Friend Module ListViewHelpers
 
 		If AppState.RemoveOrphans Then RemoveUniqueItems()
 		ColorAlternateRows()
-		DC_Main.MainTabs().TabPages(1).Text = AppState.GetTranslation(49, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & DC_Main.FileListView().Items.Count & ResourceStrings2.GetString(1441345697)
+		DC_Main.ResultsTabPage.Text = AppState.GetTranslation(49, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & DC_Main.FileListView().Items.Count & ResourceStrings2.GetString(1441345697)
 		DC_Main.UpdateCheckedCount(False)
 		DC_Main.Cursor = Cursors.Arrow
 	End Sub
@@ -69,7 +69,7 @@ Friend Module ListViewHelpers
 
 		If AppState.RemoveOrphans Then RemoveUniqueItems()
 		ColorAlternateRows()
-		DC_Main.MainTabs().TabPages(1).Text = AppState.GetTranslation(49, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & DC_Main.FileListView().Items.Count & ResourceStrings2.GetString(1441345697)
+		DC_Main.ResultsTabPage.Text = AppState.GetTranslation(49, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345710) & DC_Main.FileListView().Items.Count & ResourceStrings2.GetString(1441345697)
 		DC_Main.UpdateCheckedCount(False)
 		DC_Main.Cursor = Cursors.Arrow
 	End Sub
@@ -79,19 +79,19 @@ Friend Module ListViewHelpers
 		' adjacent rows. Rows must therefore be ordered by group to form solid bands. For groups
 		' 3,3,4,5 the first group is odd, so it gets the secondary colour, then 4 gets primary and
 		' 5 secondary.
-		Dim usenormal As Boolean = True, Index, ip As Integer
+		Dim isFirstRow As Boolean = True, previousGroup, ip As Integer
 		ip = 1
 		DC_Main.FileListView().SuspendLayout()
 		Dim lvi As ListViewItem
 		For Each lvi In DC_Main.FileListView().Items
-			If usenormal Then
+			If isFirstRow Then
 				' Column 7 text is converted to Integer here, so a non-numeric value throws.
-				Index = lvi.SubItems(7).Text
+				previousGroup = lvi.SubItems(7).Text
 				' An even first group starts on the primary colour, so each group's first colour
 				' follows its parity.
-				If Index Mod 2 = 0 Then ip = 2
-				usenormal = False
-			ElseIf lvi.SubItems(7).Text <> Index Then
+				If previousGroup Mod 2 = 0 Then ip = 2
+				isFirstRow = False
+			ElseIf lvi.SubItems(7).Text <> previousGroup Then
 				If ip = 1 Then
 					ip = 2
 				Else
@@ -104,29 +104,29 @@ Friend Module ListViewHelpers
 				lvi.BackColor = AppState.SecondaryListColor
 			End If
 			If lvi.Tag = ResourceStrings2.GetString(1441344989) Then lvi.ForeColor = Color.Red
-			Index = lvi.SubItems(7).Text
+			previousGroup = lvi.SubItems(7).Text
 		Next
 		DC_Main.FileListView().ResumeLayout()
 	End Sub
 
 	Public Sub RemoveUniqueItems()
-		' VB sizes y to PendingCount + 1 slots, so every group index in column 7 must lie between
-		' 0 and PendingCount or the count throws.
-		Dim y(AppState.PendingCount) As Integer, Index, e As Integer
-		Dim x As Integer = DC_Main.FileListView().Items.Count
-		If x > 0 Then
+		' VB sizes groupSizes to GroupCount + 1 slots, so every group index in column 7 must lie between
+		' 0 and GroupCount or the count throws.
+		Dim groupSizes(AppState.GroupCount) As Integer, Index, e As Integer
+		Dim itemCount As Integer = DC_Main.FileListView().Items.Count
+		If itemCount > 0 Then
 			' The first pass counts the rows in each group, and the second removes rows whose
-			' group has exactly one member. For groups 1,1,2, y(1)=2 and y(2)=1, so only the
+			' group has exactly one member. For groups 1,1,2, groupSizes(1)=2 and groupSizes(2)=1, so only the
 			' group-2 row goes.
-			For e = 0 To x - 1
+			For e = 0 To itemCount - 1
 				Index = CInt(DC_Main.FileListView().Items(e).SubItems(7).Text)
-				y(Index) += 1
+				groupSizes(Index) += 1
 			Next e
 			' Backwards for the same reason as RemoveMissingItems: removals must not shift
 			' unvisited indices.
-			For e = x - 1 To 0 Step -1
+			For e = itemCount - 1 To 0 Step -1
 				Index = CInt(DC_Main.FileListView().Items(e).SubItems(7).Text)
-				If y(Index) = 1 Then
+				If groupSizes(Index) = 1 Then
 					If DC_Main.FileListView().Items(e).Checked Then DC_Main.ListCheckedCount -= 1
 					DC_Main.FileListView().Items.RemoveAt(e)
 				End If
@@ -134,28 +134,28 @@ Friend Module ListViewHelpers
 		End If
 	End Sub
 
-	Public Sub CheckItemsByName(ByVal IncludeSubfolders As Boolean, ByVal Checked As Boolean)
+	Public Sub CheckItemsByFolder(ByVal IncludeSubfolders As Boolean, ByVal Checked As Boolean)
 		If DC_Main.FileListView().SelectedIndices.Count <= 0 Then Exit Sub
 		' Per-item check handling is switched off during the bulk change, and UpdateCheckedCount
 		' recounts once afterwards.
 		DC_Main.AllowListChkUpdate = False ' Disable updating while we check all items
 		DC_Main.Cursor = Cursors.WaitCursor ' Set Busy Cursor
 
-		Dim X As String = DC_Main.FileListView().FocusedItem.SubItems(1).Text
-		Dim XLen As Integer = X.Length
-		Dim sSub As String
+		Dim FocusedFolder As String = DC_Main.FileListView().FocusedItem.SubItems(1).Text
+		Dim FocusedFolderLength As Integer = FocusedFolder.Length
+		Dim RowFolder As String
 
 		With DC_Main.FileListView() ' Check or uncheck same folder items
 			Dim i As Integer
 			For i = 0 To .Items.Count - 1
 				If IncludeSubfolders Then
-					sSub = .Items(i).SubItems(1).Text
+					RowFolder = .Items(i).SubItems(1).Text
 					' With subfolders, a row matches when its folder text starts with the focused
 					' row's folder. The comparison is case-sensitive.
-					If sSub.Length >= XLen Then ' Only check the root of the folders if it's long enough as that's where we'll find the match
-						If sSub.Substring(0, XLen) = X Then .Items(i).Checked = Checked
+					If RowFolder.Length >= FocusedFolderLength Then ' Only check the root of the folders if it's long enough as that's where we'll find the match
+						If RowFolder.Substring(0, FocusedFolderLength) = FocusedFolder Then .Items(i).Checked = Checked
 					End If
-				ElseIf .Items(i).SubItems(1).Text = X Then
+				ElseIf .Items(i).SubItems(1).Text = FocusedFolder Then
 					.Items(i).Checked = Checked
 				End If
 			Next i
@@ -171,11 +171,11 @@ Friend Module ListViewHelpers
 		DC_Main.Cursor = Cursors.WaitCursor ' Set Busy Cursor
 
 		' Check or uncheck same extension items
-		Dim X As String = Path.GetExtension(DC_Main.FileListView().FocusedItem.Text)
+		Dim Extension As String = Path.GetExtension(DC_Main.FileListView().FocusedItem.Text)
 		With DC_Main.FileListView()
 			Dim i As Integer
 			For i = 0 To .Items.Count - 1
-				If Path.GetExtension(.Items(i).Text) = X Then .Items(i).Checked = Checked
+				If Path.GetExtension(.Items(i).Text) = Extension Then .Items(i).Checked = Checked
 			Next i
 		End With
 		DC_Main.AllowListChkUpdate = True ' Enable check updating again
@@ -183,46 +183,46 @@ Friend Module ListViewHelpers
 		DC_Main.Cursor = Cursors.Default ' Set cursor back to default
 	End Sub
 
-	Public Sub CheckItemsByPath(ByVal FolderPath As String, ByVal IncludeSubfolder As Boolean, ByVal Checked As Boolean, ByVal DoAll As Boolean)
+	Public Sub CheckItemsByPath(ByVal FolderPath As String, ByVal IncludeSubfolder As Boolean, ByVal Checked As Boolean, ByVal UncheckFolderItems As Boolean)
 		Try
 			If FolderPath = String.Empty Then Exit Sub
 			' Folders are compared in lower case on both sides, so matching ignores case.
 			FolderPath = FolderPath.ToLower
-			Dim mpe As String, times As Integer, TimesLoop As Boolean
-			Dim FoundParentLen As Short
-			Dim ParentList() As Integer
-			Dim ParentIndex As Integer = 0
+			Dim RowFolder As String, GroupIndex As Integer, AlreadyListed As Boolean
+			Dim FolderPathLength As Short
+			Dim FolderGroups() As Integer
+			Dim FolderGroupCount As Integer = 0
 			Dim dlv As ListView = DC_Main.FileListView()
 
 			'If last character is not a backslash, add one then continue
 			DC_Main.AllowListChkUpdate = False ' Disable checking updates
 			DC_Main.Cursor = Cursors.WaitCursor ' Set Busy Cursor
-			ReDim ParentList(1)
+			ReDim FolderGroups(1)
 			If Right(FolderPath, 1) <> ResourceStrings2.GetString(1441346461) Then FolderPath = FolderPath & ResourceStrings2.GetString(1441346461)
 			' The length is taken after the trailing separator is appended, so the prefix compare
 			' covers the separator too.
-			FoundParentLen = Len(FolderPath) ' Then we get the string length (this makes sure it doesn't change)
+			FolderPathLength = Len(FolderPath) ' Then we get the string length (this makes sure it doesn't change)
 
 			' Get all parent folders
 			For x As Integer = 0 To dlv.Items.Count - 1
 				If IncludeSubfolder Then
-					mpe = Left(dlv.Items.Item(x).SubItems(1).Text.ToLower, FoundParentLen)
+					RowFolder = Left(dlv.Items.Item(x).SubItems(1).Text.ToLower, FolderPathLength)
 				Else
-					mpe = dlv.Items.Item(x).SubItems(1).Text.ToLower
+					RowFolder = dlv.Items.Item(x).SubItems(1).Text.ToLower
 				End If
-				If mpe = FolderPath Then ' If this is the parent folder
-					times = dlv.Items.Item(x).SubItems(7).Text
-					TimesLoop = False
-					For y As Integer = 1 To UBound(ParentList)
-						If ParentList(y) = times Then
-							TimesLoop = True
+				If RowFolder = FolderPath Then ' If this is the parent folder
+					GroupIndex = dlv.Items.Item(x).SubItems(7).Text
+					AlreadyListed = False
+					For y As Integer = 1 To UBound(FolderGroups)
+						If FolderGroups(y) = GroupIndex Then
+							AlreadyListed = True
 							Exit For
 						End If
 					Next y
-					If TimesLoop = False Then ' Check if the item hasn't already been added
-						ParentIndex += 1
-						ReDim Preserve ParentList(ParentIndex)
-						ParentList(ParentIndex) = times
+					If AlreadyListed = False Then ' Check if the item hasn't already been added
+						FolderGroupCount += 1
+						ReDim Preserve FolderGroups(FolderGroupCount)
+						FolderGroups(FolderGroupCount) = GroupIndex
 					End If
 				End If
 			Next x
@@ -230,16 +230,16 @@ Friend Module ListViewHelpers
 			'Check or Uncheck the subfolders
 			For x As Integer = 0 To dlv.Items.Count - 1
 				If IncludeSubfolder Then
-					mpe = Left(LCase(dlv.Items.Item(x).SubItems(1).Text), FoundParentLen)
+					RowFolder = Left(LCase(dlv.Items.Item(x).SubItems(1).Text), FolderPathLength)
 				Else
-					mpe = LCase(dlv.Items.Item(x).SubItems(1).Text)
+					RowFolder = LCase(dlv.Items.Item(x).SubItems(1).Text)
 				End If
-				If mpe = FolderPath Then
-					If DoAll Then dlv.Items.Item(x).Checked = False
+				If RowFolder = FolderPath Then
+					If UncheckFolderItems Then dlv.Items.Item(x).Checked = False
 				Else
-					times = dlv.Items.Item(x).SubItems(7).Text ' Set times equal to the current items index
-					For e As Integer = 1 To UBound(ParentList) ' Cycles through all of the parent folders
-						If ParentList(e) = times Then ' If an item is found that has the same index number as the current time being search
+					GroupIndex = dlv.Items.Item(x).SubItems(7).Text ' Set GroupIndex equal to the current items index
+					For e As Integer = 1 To UBound(FolderGroups) ' Cycles through all of the parent folders
+						If FolderGroups(e) = GroupIndex Then ' If an item is found that has the same index number as the current time being search
 							dlv.Items.Item(x).Checked = Checked ' Check or uncheck it
 							Exit For ' Make search more effective by stopping the search as soon as a match has been found
 						End If
@@ -262,7 +262,7 @@ Friend Module ListViewHelpers
 
 	Public Sub ExportListToCsv(ByRef LV As ListView, ByVal OnlySaveChecked As Boolean)
 		Dim i As Integer, j As Integer
-		Dim s As String = String.Empty
+		Dim FileName As String = String.Empty
 		Dim results As Integer, Filter As String, sline As String
 
 		Try
@@ -275,16 +275,16 @@ Friend Module ListViewHelpers
 				.OverwritePrompt = True ' Warn if file exists
 				.CheckPathExists = True ' Make sure path exists
 				If .ShowDialog = DialogResult.Cancel Then Exit Sub
-				s = .FileName
+				FileName = .FileName
 			End With
 
 			' Test for result string
-			If s = String.Empty Then Exit Sub
+			If FileName = String.Empty Then Exit Sub
 			results = 0
 
 			' Opens the file
 			Dim TextWriter As StreamWriter
-			TextWriter = My.Computer.FileSystem.OpenTextFileWriter(s, False)
+			TextWriter = My.Computer.FileSystem.OpenTextFileWriter(FileName, False)
 
 			'Lets the user know what is happening
 			DC_Main.Cursor = Cursors.WaitCursor
@@ -328,7 +328,7 @@ Friend Module ListViewHelpers
 			TextWriter = Nothing
 
 			DC_Main.Cursor = Cursors.Arrow 'set out of busy cursor
-			MsgBox(AppState.GetTranslation(70, CStr(results), String.Empty, String.Empty) & ResourceStrings2.GetString(1441346108) & s, MsgBoxStyle.Information) 'show informative to user
+			MsgBox(AppState.GetTranslation(70, CStr(results), String.Empty, String.Empty) & ResourceStrings2.GetString(1441346108) & FileName, MsgBoxStyle.Information) 'show informative to user
 
 		Catch Ex As Exception
 			MsgBox(ResourceStrings2.GetString(1441344078) & Ex.Message, MsgBoxStyle.Exclamation)
@@ -365,7 +365,7 @@ Friend Module ListViewHelpers
 			DC_Main.FileListView().Items.Clear()
 			DC_Main.FileListView().Font = AppState.ListFont
 			DC_Main.Refresh()
-			AppState.PendingCount = 0 'set max group index to 0
+			AppState.GroupCount = 0 'set max group index to 0
 
 			'===Open stream===
 			linesTotal = 0
@@ -398,18 +398,18 @@ Friend Module ListViewHelpers
 
 					While .EndOfData = False 'until the end of the file keeps looping
 						Try
-							Dim TempplateValues() As String = .ReadFields 'plce fields from line into a string(); container 
+							Dim LineFields() As String = .ReadFields 'plce fields from line into a string(); container 
 							Dim dupeItems() As String
 							' The array has one slot more than needed, because VB's upper bound
 							' equals the field count while field 0 is the check flag.
-							ReDim dupeItems(TempplateValues.Length) 'set length for group of values created later in code
+							ReDim dupeItems(LineFields.Length) 'set length for group of values created later in code
 							'===NOTE: fields start with 0 also-----------------------------------------------------
 							'the raw values of columns 2 and 12 are formatted again
 							'to convert them back to a displayable state
-							For i As Integer = 0 To TempplateValues.Length - 2 'loop remainder of listbox
+							For i As Integer = 0 To LineFields.Length - 2 'loop remainder of listbox
 								' Field i + 1 fills subitem i, undoing the one-field shift of the
 								' export.
-								s = TempplateValues(i + 1)
+								s = LineFields(i + 1)
 								If i = 2 Then
 									dupeItems(i) = AppState.FormatFileSize(CDbl(s))
 								ElseIf i = 12 Then
@@ -419,18 +419,18 @@ Friend Module ListViewHelpers
 								End If
 							Next
 
-							' Field 8 is the group index (subitem 7). PendingCount tracks the
+							' Field 8 is the group index (subitem 7). GroupCount tracks the
 							' largest value so that RemoveUniqueItems' array can hold every group.
-							If CInt(TempplateValues(8)) > AppState.PendingCount Then AppState.PendingCount = CInt(TempplateValues(8))
+							If CInt(LineFields(8)) > AppState.GroupCount Then AppState.GroupCount = CInt(LineFields(8))
 
 							'create final object and set checked if needed
 							objItem = New ListViewItem(dupeItems)
-							objItem.Checked = IIf(TempplateValues(0) = ResourceStrings2.GetString(1441344024), True, False)
+							objItem.Checked = IIf(LineFields(0) = ResourceStrings2.GetString(1441344024), True, False)
 
 							'set unique seperate items like size, hash
-							objItem.SubItems(2).Tag = TempplateValues(3)
-							objItem.SubItems(12).Tag = TempplateValues(13)
-							objItem.SubItems(13).Tag = TempplateValues(14)
+							objItem.SubItems(2).Tag = LineFields(3)
+							objItem.SubItems(12).Tag = LineFields(13)
+							objItem.SubItems(13).Tag = LineFields(14)
 
 							Items.Add(objItem) 'add to array
 							linesProgress = linesProgress + 1
@@ -469,7 +469,7 @@ Friend Module ListViewHelpers
 					DC_Main.UpdateCheckedCount(True)
 					MessageBox.Show(DC_Main, AppState.GetTranslation(88, String.Empty, String.Empty, String.Empty) & ResourceStrings2.GetString(1441345606) & AppState.GetTranslation(89, String.Empty, String.Empty, String.Empty), ResourceStrings2.GetString(1441340334), MessageBoxButtons.OK, MessageBoxIcon.Information)
 					DC_Main.GetProgressBar().Visible = False
-					AppState.IsBusy = True
+					AppState.ContentMatched = True
 				End With
 			End If
 		Catch Ex As Exception

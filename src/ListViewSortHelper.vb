@@ -4,7 +4,7 @@ Module ListViewSortHelper
     ''' The last sorted column and order live in Static locals, so one state is shared across every
     ''' list view passed in, not kept per control.
     ''' </summary>
-    Friend Sub SortListViewColumn(ByVal targetListView As System.Windows.Forms.ListView, ByVal columnIndex As Integer, ByVal sendinchangedirectionvalueyourself As Boolean, ByVal createTagIfNothingexist As Boolean)
+    Friend Sub SortListViewColumn(ByVal targetListView As System.Windows.Forms.ListView, ByVal columnIndex As Integer, ByVal keepSortOrder As Boolean, ByVal createTagIfMissing As Boolean)
         Static sortedcolumnIndex As Integer = -1
         Static sortedSortOrder As System.Windows.Forms.SortOrder = System.Windows.Forms.SortOrder.Ascending
         Dim i As Integer
@@ -12,7 +12,7 @@ Module ListViewSortHelper
 
         ' True reapplies the remembered order instead of toggling it, for example to re-sort after
         ' the list is refilled.
-        If sendinchangedirectionvalueyourself = True Then
+        If keepSortOrder = True Then
             newSortOrder = sortedSortOrder
         Else
             ' Clicking the same column again flips the order. A different column always starts
@@ -31,7 +31,7 @@ Module ListViewSortHelper
         ' A column without a Tag is skipped unless the caller allows one to be created. On that
         ' early exit the remembered column and order stay unchanged.
         If String.IsNullOrEmpty(CStr(targetListView.Columns(columnIndex).Tag)) Then
-            If createTagIfNothingexist = True Then
+            If createTagIfMissing = True Then
                 targetListView.Columns(columnIndex).Tag = "Size"
             Else
                 Exit Sub

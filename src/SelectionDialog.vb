@@ -231,7 +231,7 @@ Friend NotInheritable Class SelectionDialog
 
   ''' <summary>
   ''' Within each group, every row except the last one in ItemsToSelect order gets DoSel.
-  ''' SubItems(7) holds the group index, which must lie in 0..AppState.PendingCount. Example: a
+  ''' SubItems(7) holds the group index, which must lie in 0..AppState.GroupCount. Example: a
   ''' group with three rows counts 3; the second pass drops the count to 2, 1, 0, so only the third
   ''' row is exempt.
   ''' </summary>
@@ -247,7 +247,7 @@ Friend NotInheritable Class SelectionDialog
     GetSelectedIndices(ItemsToSelect)
 
     'Initialize the array used to track duplicate names
-    Dim NameCount(AppState.PendingCount) As Integer
+    Dim NameCount(AppState.GroupCount) As Integer
 
     'Loop through the list of items to be selected and increment the NameCount Array accordingly
     Dim CheckedIndex As Integer
@@ -296,8 +296,8 @@ Friend NotInheritable Class SelectionDialog
   Private Sub SelectDateTime(ByVal DoSel As Boolean, ByVal SelectedColumnIndex As Integer, ByVal Largest As Boolean, ByVal UseTagVal As Boolean, ByVal LeaveOldChecked As Boolean, ByVal SetEmptyUnselected As Boolean)
     'Works for those fields with a numeric value in the text or in the Tag
     Dim WorkingListView As ListView
-    ' The bound is an upper bound, so group indices 0..AppState.PendingCount fit.
-    Dim GrpLastDT(AppState.PendingCount) As Double
+    ' The bound is an upper bound, so group indices 0..AppState.GroupCount fit.
+    Dim GrpLastDT(AppState.GroupCount) As Double
     Dim ItemIndex As Integer
 
     'Obtain the list of items to be processed
@@ -368,7 +368,7 @@ Friend NotInheritable Class SelectionDialog
   Private Sub SelectDateTime(ByVal DoSel As Boolean, ByVal SelectedColumnIndex As Integer, ByVal Largest As Boolean, ByVal UseTagVal As Boolean, ByVal LeaveOldChecked As Boolean)
     'Works for those fields with the text value saved as a valid DateTime in the Tag
     Dim WorkingListView As ListView
-    Dim GrpLastDT(AppState.PendingCount) As Date
+    Dim GrpLastDT(AppState.GroupCount) As Date
     Dim ItemIndex As Integer
     Dim ItemsToSelect(0) As Integer
 
@@ -429,7 +429,7 @@ Friend NotInheritable Class SelectionDialog
   ''' </summary>
   Private Sub SelectExtremeName(ByVal DoSel As Boolean, ByVal Largest As Boolean, ByVal LeaveOldChecked As Boolean)
     Dim WorkingListView As ListView
-    Dim SelLen(AppState.PendingCount) As Double
+    Dim SelLen(AppState.GroupCount) As Double
     Dim ItemIndex As Integer
 
     'Obtain the list of items to be processed

@@ -11,10 +11,10 @@ Module TextMatcher
 
    ''' <summary>
    ''' Counts words of txt, ignoring case, that equal str (only when countExact), lie within
-   ''' phoneticAlg edits (SearchMode 1) or share a phonetic code (SearchMode 2).
+   ''' maxDistance edits (SearchMode 1) or share a phonetic code (SearchMode 2).
    ''' </summary>
    Public Function CountMatchingWords(ByVal txt As String, ByVal str As String, _
-                                   ByVal phoneticAlg As Integer, ByVal countExact As Boolean, ByVal SearchMode As Integer) As Integer
+                                   ByVal maxDistance As Integer, ByVal countExact As Boolean, ByVal SearchMode As Integer) As Integer
       Dim i As Integer = 0
       Dim words() As String = txt.Split(wordSplitChars)
       str = str.ToLower
@@ -40,7 +40,7 @@ Module TextMatcher
             Select Case SearchMode
                Case 1
                   d = LevenshteinDistance(tmp, str)
-                  If d <= phoneticAlg And tmp.Length > 0 Then
+                  If d <= maxDistance And tmp.Length > 0 Then
                      i += 1
                   End If
                Case 2
@@ -67,7 +67,7 @@ Module TextMatcher
    ''' appearance, so "c++" then "cat" give "c\+\+|cat".
    ''' </summary>
    Public Function BuildHighlightPattern(ByVal txt As String, ByVal str As String, _
-                              ByVal phoneticAlg As Integer, ByVal regexOp As Boolean, ByVal SearchMode As Integer) As String
+                              ByVal maxDistance As Integer, ByVal includeExact As Boolean, ByVal SearchMode As Integer) As String
       Dim d As Integer
       Dim pattern As String = String.Empty
       Dim alreadyfoundstrings As New ArrayList
@@ -85,10 +85,10 @@ Module TextMatcher
       For Each tmp As String In words
          tmp = tmp.ToLower
          If tmp = str Then
-            If regexOp = True Then
+            If includeExact = True Then
                d = 0
             Else
-               ' A value of 99 keeps exact matches out of the pattern unless phoneticAlg is 99 or
+               ' A value of 99 keeps exact matches out of the pattern unless maxDistance is 99 or
                ' more.
                d = 99
             End If
@@ -109,7 +109,7 @@ Module TextMatcher
          End If
 
 
-         If d <= phoneticAlg And tmp.Length > 0 Then
+         If d <= maxDistance And tmp.Length > 0 Then
             If alreadyfoundstrings.Contains(tmp) = False Then
                If pattern <> String.Empty Then
                   pattern &= "|" 'or

@@ -33,7 +33,7 @@ Friend Module TestHelpers
         CloseMainWindow()
         AppState.LanguageFilePath = String.Empty
         AppState.Translations = {String.Empty, "T"}
-        AppState.IsInitialized = False
+        AppState.StartupFailed = False
         AnswerDialog = Nothing
         dismisser.Start()
         Dim main As DC_Main = forms.DC_Main
@@ -68,7 +68,7 @@ Friend Module TestHelpers
             openForm.Hide()
         Next
         If forms.DC_Main IsNot Nothing Then
-            AppState.IsInitialized = True
+            AppState.StartupFailed = True
             forms.DC_Main.Close()
             forms.DC_Main = Nothing
         End If
