@@ -234,7 +234,7 @@ Partial Public Class DC_Main
             filename = System.IO.Path.Combine(FileListView.FocusedItem.SubItems(1).Text, FileListView.FocusedItem.Text)
             If filename <> vbNullString Then
                 ptr = New IntPtr(Handle.ToInt32)
-                ShellFileHelper.OpenFileWithShell(filename, ptr)
+                ShellFileHelper.ShowFileProperties(filename, ptr)
             End If
         Catch ex As Exception
             MsgBox(ResourceStrings2.GetString(1441348968))

@@ -30,24 +30,24 @@ Partial Class DC_ScanForm
         Me.ProgLbl3 = New System.Windows.Forms.Label()
         Me.ProgLbl2 = New System.Windows.Forms.Label()
         Me.ProgLbl1 = New System.Windows.Forms.Label()
-        Me.Button2 = New System.Windows.Forms.Button()
-        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.CancelBtn = New System.Windows.Forms.Button()
+        Me.ProgressGroup = New System.Windows.Forms.GroupBox()
         Me.StatsBtn = New System.Windows.Forms.Button()
         Me.iconDupes = New System.Windows.Forms.PictureBox()
         Me.iconTime = New System.Windows.Forms.PictureBox()
         Me.iconDrive = New System.Windows.Forms.PictureBox()
         Me.iconGroups = New System.Windows.Forms.PictureBox()
-        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.InfoGroup = New System.Windows.Forms.GroupBox()
         Me.CloseBtn = New System.Windows.Forms.Button()
         Me.ScanIcon = New System.Windows.Forms.PictureBox()
         Me.ScanFinIcon = New System.Windows.Forms.PictureBox()
         Me.BW1 = New System.ComponentModel.BackgroundWorker()
-        Me.GroupBox1.SuspendLayout()
+        Me.ProgressGroup.SuspendLayout()
         CType(Me.iconDupes, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.iconTime, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.iconDrive, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.iconGroups, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBox2.SuspendLayout()
+        Me.InfoGroup.SuspendLayout()
         CType(Me.ScanIcon, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ScanFinIcon, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -144,32 +144,32 @@ Partial Class DC_ScanForm
         Me.ProgLbl1.TabIndex = 55
         Me.ProgLbl1.Text = "ProgLabel1"
         '
-        'Button2
+        'CancelBtn
         '
-        Me.Button2.Location = New System.Drawing.Point(98, 225)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(172, 43)
-        Me.Button2.TabIndex = 62
-        Me.Button2.Text = "Cancel"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.CancelBtn.Location = New System.Drawing.Point(98, 225)
+        Me.CancelBtn.Name = "Button2"
+        Me.CancelBtn.Size = New System.Drawing.Size(172, 43)
+        Me.CancelBtn.TabIndex = 62
+        Me.CancelBtn.Text = "Cancel"
+        Me.CancelBtn.UseVisualStyleBackColor = True
         '
-        'GroupBox1
+        'ProgressGroup
         '
-        Me.GroupBox1.Controls.Add(Me.StatsBtn)
-        Me.GroupBox1.Controls.Add(Me.iconDupes)
-        Me.GroupBox1.Controls.Add(Me.iconTime)
-        Me.GroupBox1.Controls.Add(Me.iconDrive)
-        Me.GroupBox1.Controls.Add(Me.iconGroups)
-        Me.GroupBox1.Controls.Add(Me.ProgLbl2)
-        Me.GroupBox1.Controls.Add(Me.ProgLbl3)
-        Me.GroupBox1.Controls.Add(Me.ProgLbl4)
-        Me.GroupBox1.Controls.Add(Me.TimeLbl)
-        Me.GroupBox1.Location = New System.Drawing.Point(16, 60)
-        Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(322, 145)
-        Me.GroupBox1.TabIndex = 63
-        Me.GroupBox1.TabStop = False
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.ProgressGroup.Controls.Add(Me.StatsBtn)
+        Me.ProgressGroup.Controls.Add(Me.iconDupes)
+        Me.ProgressGroup.Controls.Add(Me.iconTime)
+        Me.ProgressGroup.Controls.Add(Me.iconDrive)
+        Me.ProgressGroup.Controls.Add(Me.iconGroups)
+        Me.ProgressGroup.Controls.Add(Me.ProgLbl2)
+        Me.ProgressGroup.Controls.Add(Me.ProgLbl3)
+        Me.ProgressGroup.Controls.Add(Me.ProgLbl4)
+        Me.ProgressGroup.Controls.Add(Me.TimeLbl)
+        Me.ProgressGroup.Location = New System.Drawing.Point(16, 60)
+        Me.ProgressGroup.Name = "GroupBox1"
+        Me.ProgressGroup.Size = New System.Drawing.Size(322, 145)
+        Me.ProgressGroup.TabIndex = 63
+        Me.ProgressGroup.TabStop = False
+        Me.ProgressGroup.Text = "GroupBox1"
         '
         'StatsBtn
         '
@@ -217,15 +217,15 @@ Partial Class DC_ScanForm
         Me.iconGroups.TabIndex = 61
         Me.iconGroups.TabStop = False
         '
-        'GroupBox2
+        'InfoGroup
         '
-        Me.GroupBox2.Controls.Add(Me.InfoLbl)
-        Me.GroupBox2.Location = New System.Drawing.Point(351, 60)
-        Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(222, 144)
-        Me.GroupBox2.TabIndex = 64
-        Me.GroupBox2.TabStop = False
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.InfoGroup.Controls.Add(Me.InfoLbl)
+        Me.InfoGroup.Location = New System.Drawing.Point(351, 60)
+        Me.InfoGroup.Name = "GroupBox2"
+        Me.InfoGroup.Size = New System.Drawing.Size(222, 144)
+        Me.InfoGroup.TabIndex = 64
+        Me.InfoGroup.TabStop = False
+        Me.InfoGroup.Text = "GroupBox2"
         '
         'CloseBtn
         '
@@ -268,9 +268,9 @@ Partial Class DC_ScanForm
         Me.Controls.Add(Me.ScanFinIcon)
         Me.Controls.Add(Me.ScanIcon)
         Me.Controls.Add(Me.CloseBtn)
-        Me.Controls.Add(Me.GroupBox2)
-        Me.Controls.Add(Me.GroupBox1)
-        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.InfoGroup)
+        Me.Controls.Add(Me.ProgressGroup)
+        Me.Controls.Add(Me.CancelBtn)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.ProgLbl1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -278,13 +278,13 @@ Partial Class DC_ScanForm
         Me.Name = "DC_ScanForm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Scanning..."
-        Me.GroupBox1.ResumeLayout(False)
-        Me.GroupBox1.PerformLayout()
+        Me.ProgressGroup.ResumeLayout(False)
+        Me.ProgressGroup.PerformLayout()
         CType(Me.iconDupes, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.iconTime, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.iconDrive, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.iconGroups, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBox2.ResumeLayout(False)
+        Me.InfoGroup.ResumeLayout(False)
         CType(Me.ScanIcon, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ScanFinIcon, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
@@ -298,9 +298,9 @@ Partial Class DC_ScanForm
     Public WithEvents ProgLbl3 As System.Windows.Forms.Label
     Public WithEvents ProgLbl2 As System.Windows.Forms.Label
     Public WithEvents ProgLbl1 As System.Windows.Forms.Label
-    Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents CancelBtn As System.Windows.Forms.Button
+    Friend WithEvents ProgressGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents InfoGroup As System.Windows.Forms.GroupBox
     Friend WithEvents CloseBtn As System.Windows.Forms.Button
     Friend WithEvents iconGroups As System.Windows.Forms.PictureBox
     Friend WithEvents iconDrive As System.Windows.Forms.PictureBox

@@ -10,7 +10,7 @@ Public Class DC_ScanForm
     Dim DC_ScanLst() As String
     Dim DC_SubScanLst() As Integer
     Dim DC_FileLst() As String
-    Dim OpenForm As Boolean = False
+    Dim StartScanOnShow As Boolean = False
     ''' <summary>
     ''' Patterns used with Like to pick the files whose music tags are read.
     ''' </summary>
@@ -25,16 +25,16 @@ Public Class DC_ScanForm
         Me.Icon = DC_Main.Icon
         Me.ScanIcon.Image = DC_Main.LogoPictureBox.Image
         ' Cancel is enabled only once a scan actually starts.
-        Button2.Enabled = False
+        CancelBtn.Enabled = False
 
         Apply_Lang()
     End Sub
     Private Sub DC_ScanForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
-        ' OpenForm is set by SetUpScanForm, so each setup starts exactly one scan when the form is
+        ' StartScanOnShow is set by SetUpScanForm, so each setup starts exactly one scan when the form is
         ' shown.
-        If OpenForm Then
-            OpenForm = False
+        If StartScanOnShow Then
+            StartScanOnShow = False
             If Not BW1.IsBusy Then _GoScan()
         End If
 
@@ -52,9 +52,9 @@ Public Class DC_ScanForm
     End Sub
     Public Sub Apply_Lang()
         CloseBtn.Text = AppState.GetTranslation(4, String.Empty, String.Empty, String.Empty)
-        GroupBox1.Text = AppState.GetTranslation(227, String.Empty, String.Empty, String.Empty)
-        GroupBox2.Text = AppState.GetTranslation(228, String.Empty, String.Empty, String.Empty)
-        Button2.Text = AppState.GetTranslation(104, String.Empty, String.Empty, String.Empty)
+        ProgressGroup.Text = AppState.GetTranslation(227, String.Empty, String.Empty, String.Empty)
+        InfoGroup.Text = AppState.GetTranslation(228, String.Empty, String.Empty, String.Empty)
+        CancelBtn.Text = AppState.GetTranslation(104, String.Empty, String.Empty, String.Empty)
     End Sub
 #Region "Backgroundworker Scan"
     ''' <summary>
@@ -65,10 +65,10 @@ Public Class DC_ScanForm
     Private Structure ScanOptions
         Dim DupCheck_IncludeSub As Boolean
         Dim DupCheck_ID3 As Boolean
-        Dim DupCheck_EXIF As Boolean
-        Dim DupCheck_IPTC As Boolean
-        Dim DupCheck_ExifIPTCMode As Integer
-        Dim ScanFoldersCnt As Integer
+        Dim DupCheck_HardLinks As Boolean
+        Dim DupCheck_ImageTags As Boolean
+        Dim DupCheck_MatchMode As Integer
+        Dim ExcludeFoldersCnt As Integer
         Dim CheckSameCrc As Boolean
         Dim CheckSameSize As Boolean
         Dim CheckSameName As Boolean
@@ -87,7 +87,7 @@ Public Class DC_ScanForm
         Dim ScanFiltersCnt As Integer
         Dim ExcludeFiltersLst() As String
         Dim ExcludeFiltersCnt As Integer
-        Dim ScanFolderLst() As String
+        Dim ExcludeFolderLst() As String
     End Structure
     Private Structure ProgressState
         Dim Lbl1 As String
@@ -105,16 +105,16 @@ Public Class DC_ScanForm
     Private Sub DC_Scan(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BW1.DoWork
         Dim ShouldAdd As Boolean
         Dim Mp3Bitrate As Integer
-        Dim TotalDupes As Integer
+        Dim UnmetCriteria As Integer
         Dim ShowFilename As String
-        Dim Curr_DirSel As String
+        Dim Curr_Path As String
         Dim DupFileCount As Integer
         Dim Mp3Length As Single
         Dim CurrCreateTime As DateTime
         Dim CurrLastWriteTime As DateTime
         Dim FileName As String
         Dim FileSize As Decimal
-        Dim EncodingEnabled As Boolean
+        Dim PartCrcMatch As Boolean
         Dim HardLinks As Integer
         Dim hFile As Integer
         Dim CurrIndex As Integer
@@ -142,7 +142,7 @@ Public Class DC_ScanForm
         Dim FileID3_Title(0) As String
         Dim FileID3_Album(0) As String
         Dim FileID3_Artist(0) As String
-        Dim DirectoryList As FileSystemNative.FindFileData = Nothing
+        Dim FindData As FileSystemNative.FindFileData = Nothing
         Dim CurrDir As String = String.Empty
         ' DC_ScanLst is both the queue and the result list. Subfolders are appended past
         ' LastFolderIndex and walked when the loop reaches them, and slots beyond LastFolderIndex
@@ -181,31 +181,31 @@ Public Class DC_ScanForm
             Try
                 ' A handle of -1 means the folder could not be listed. Any exception for a folder
                 ' is swallowed, its search handle closed, and the walk continues with the next one.
-                hFile = CInt(FileSystemNative.FindFirstFileW(CurrDir & "*", DirectoryList))
+                hFile = CInt(FileSystemNative.FindFirstFileW(CurrDir & "*", FindData))
 
                 If Not hFile = -1 Then
                     Do
-                        FileName = Strings.Left(DirectoryList.FileName, CInt(FileSystemNative.lstrlenA(DirectoryList.FileName)))
-                        Curr_DirSel = DC_ScanLst(CurrentFolder) & FileName
+                        FileName = Strings.Left(FindData.FileName, CInt(FileSystemNative.lstrlenA(FindData.FileName)))
+                        Curr_Path = DC_ScanLst(CurrentFolder) & FileName
                         ' Attribute bit 4 is system, 16 is directory and 1024 is reparse point.
                         ' System entries, files and folders alike, are skipped when
                         ' IgnoreSystemFiles is set.
-                        If Not ((DirectoryList.FileAttributes And 4UL) > 0 And AppState.IgnoreSystemFiles) Then
-                            If (DirectoryList.FileAttributes And 16UL) > 0 Then
+                        If Not ((FindData.FileAttributes And IO.FileAttributes.System) > 0 And AppState.IgnoreSystemFiles) Then
+                            If (FindData.FileAttributes And IO.FileAttributes.Directory) > 0 Then
                                 ' Reparse points such as junctions can point back to an ancestor
                                 ' and make the walk revisit folders, so they are skipped when
                                 ' IgnoreReparsePoints is set. Subfolders are only queued when
                                 ' subfolder scanning is on.
-                                If Not FileName = "." And Not FileName = ".." AndAlso Not ((DirectoryList.FileAttributes And 1024UL) > 0 And AppState.IgnoreReparsePoints) AndAlso args.DupCheck_IncludeSub Then
+                                If Not FileName = "." And Not FileName = ".." AndAlso Not ((FindData.FileAttributes And IO.FileAttributes.ReparsePoint) > 0 And AppState.IgnoreReparsePoints) AndAlso args.DupCheck_IncludeSub Then
                                     ShouldAdd = True
-                                    If args.ScanFoldersCnt > 0 Then
-                                        For CurrIndex = 0 To args.ScanFoldersCnt
-                                            ' ScanFolderLst is filled from index 1, and slot 0 is
+                                    If args.ExcludeFoldersCnt > 0 Then
+                                        For CurrIndex = 0 To args.ExcludeFoldersCnt
+                                            ' ExcludeFolderLst is filled from index 1, and slot 0 is
                                             ' Nothing and never equals a path. Entries are
                                             ' lowercase with a trailing separator, matching the
                                             ' form built here. An excluded folder is never queued,
                                             ' so nothing below it is walked.
-                                            If Curr_DirSel.ToLower & "\" = args.ScanFolderLst(CurrIndex) Then
+                                            If Curr_Path.ToLower & "\" = args.ExcludeFolderLst(CurrIndex) Then
                                                 ShouldAdd = False
                                             End If
                                         Next
@@ -217,7 +217,7 @@ Public Class DC_ScanForm
                                             ReDim Preserve DC_ScanLst(LastFolderIndex + 25)
                                         End If
                                         LastFolderIndex += 1
-                                        DC_ScanLst(LastFolderIndex) = Curr_DirSel & "\"
+                                        DC_ScanLst(LastFolderIndex) = Curr_Path & "\"
                                     End If
                                 End If
                             Else
@@ -240,12 +240,12 @@ Public Class DC_ScanForm
                                     End If
                                 Next
                                 If FilterMatch Then
-                                    FileSize = FileSystemNative.ComputeFileSize(DirectoryList.FileSizeHigh, DirectoryList.FileSizeLow)
+                                    FileSize = FileSystemNative.ComputeFileSize(FindData.FileSizeHigh, FindData.FileSizeLow)
                                     ' FILETIME arrives as two 32-bit halves and is combined into
                                     ' one 64-bit count of 100 ns ticks; high 1, low 0 gives
                                     ' 4294967296 ticks. FromFileTime returns local time.
-                                    CurrLastWriteTime = DateTime.FromFileTime((CLng(DirectoryList.LastWriteTime.dwHighDateTime) << 32) + (CLng(DirectoryList.LastWriteTime.dwLowDateTime) And &HFFFFFFFFL))
-                                    CurrCreateTime = DateTime.FromFileTime((CLng(DirectoryList.CreationTime.dwHighDateTime) << 32) + (CLng(DirectoryList.CreationTime.dwLowDateTime) And &HFFFFFFFFL))
+                                    CurrLastWriteTime = DateTime.FromFileTime((CLng(FindData.LastWriteTime.dwHighDateTime) << 32) + (CLng(FindData.LastWriteTime.dwLowDateTime) And &HFFFFFFFFL))
+                                    CurrCreateTime = DateTime.FromFileTime((CLng(FindData.CreationTime.dwHighDateTime) << 32) + (CLng(FindData.CreationTime.dwLowDateTime) And &HFFFFFFFFL))
                                     ' Sizes are in bytes. A MaxFileSize of -1 means no upper
                                     ' limit, and empty files are dropped when IgnoreZeroSize is
                                     ' set.
@@ -263,7 +263,6 @@ Public Class DC_ScanForm
                                             If FoundCount = UBound(DC_FileLst) Then
                                                 ReDim Preserve DC_FileLst(FoundCount + 500)
                                                 ReDim Preserve DC_SubScanLst(FoundCount + 500)
-                                                ReDim Preserve DupSize(FoundCount + 500)
                                                 ReDim Preserve DupSize(FoundCount + 500)
                                                 ReDim Preserve DupCreateTime(FoundCount + 500)
                                                 ReDim Preserve DupLastWriteTime(FoundCount + 500)
@@ -296,7 +295,7 @@ Public Class DC_ScanForm
                                                 If FilterMatch Then
                                                     ' ReadTags must run before the getters, which return
                                                     ' values from the last file read.
-                                                    SystemChecks.ReadTags(Curr_DirSel)
+                                                    SystemChecks.ReadTags(Curr_Path)
                                                     FileID3_Title(FoundCount) = SystemChecks.GetTitle()
                                                     FileID3_Artist(FoundCount) = SystemChecks.GetArtist()
                                                     FileID3_Album(FoundCount) = SystemChecks.GetAlbum()
@@ -308,7 +307,7 @@ Public Class DC_ScanForm
                                 End If
                             End If
                         End If
-                    Loop While FileSystemNative.FindNextFileW(CUInt(hFile), DirectoryList) <> 0
+                    Loop While FileSystemNative.FindNextFileW(CUInt(hFile), FindData) <> 0
                     FileSystemNative.FindClose(CType(hFile, IntPtr))
                 End If
 
@@ -325,23 +324,23 @@ Public Class DC_ScanForm
         _BW.ReportProgress(-3, TextOut)
 
         ' Sized FoundCount + 1, so the slot at FoundCount holds no file and its group stays 0.
-        ' FoundDupes and FoundDupesDup cache each file's hashes, and FoundDupesIndex holds its
+        ' DupCrc and DupPartCrc cache each file's hashes, and DupGroup holds its
         ' group number.
-        Dim FoundDupes(FoundCount) As String
-        Dim FoundDupesDup(FoundCount) As String
-        Dim FoundDupesIndex(FoundCount) As Integer
+        Dim DupCrc(FoundCount) As String
+        Dim DupPartCrc(FoundCount) As String
+        Dim DupGroup(FoundCount) As Integer
         Dim CurrentPartCrc As String = String.Empty
         Dim CurrentPartCrcDup As String = String.Empty
-        Dim CurrentFile As PhoneticCode = Nothing
-        Dim OtherFile As PhoneticCode = Nothing
-        Dim DupArtist1 As PhoneticCode = Nothing
-        Dim DupTitle1 As PhoneticCode = Nothing
-        Dim DupAlbum1 As PhoneticCode = Nothing
+        Dim CurrentNameCode As PhoneticCode = Nothing
+        Dim OtherCode As PhoneticCode = Nothing
+        Dim DupArtistCode As PhoneticCode = Nothing
+        Dim DupTitleCode As PhoneticCode = Nothing
+        Dim DupAlbumCode As PhoneticCode = Nothing
         Dim DupTotalSize As Decimal = 0
-        Dim JustifiedGroupID As Integer = 0
-        Dim UnjustifiedGroupID As Integer = 0
-        Dim JustifiedDuplicates As Integer = 0
-        Dim CurrentFile1 As FileContentComparer = New FileContentComparer
+        Dim PartCrcCount As Integer = 0
+        Dim FullCrcCount As Integer = 0
+        Dim PartCrcMismatches As Integer = 0
+        Dim ContentComparer As FileContentComparer = New FileContentComparer
         Dim ExifInfo As ExifReader = New ExifReader
         Dim CurrentSizeStr As String = AppState.FormatFileSize(TotalSize)
         Dim ScanCriteria_Msg As String = vbNewLine & AppState.GetTranslation(270, String.Empty, String.Empty, String.Empty) & vbNewLine
@@ -363,11 +362,11 @@ Public Class DC_ScanForm
             End If
             ' A file already placed in a group is not used as a reference again. It was compared
             ' with later files through the reference that grouped it.
-            If FoundDupesIndex(CurrentIndex) = 0 Then
+            If DupGroup(CurrentIndex) = 0 Then
                 FileName = DC_FileLst(CurrentIndex)
                 FileSize = DupSize(CurrentIndex)
-                If args.DupCheck_ExifIPTCMode = 1 Then
-                    CurrentFile = PhoneticEncoder.Encode(FileName)
+                If args.DupCheck_MatchMode = 1 Then
+                    CurrentNameCode = PhoneticEncoder.Encode(FileName)
                 End If
                 CurrCreateTime = DupCreateTime(CurrentIndex)
                 CurrLastWriteTime = DupLastWriteTime(CurrentIndex)
@@ -386,22 +385,22 @@ Public Class DC_ScanForm
                     DupArtist = FileID3_Artist(CurrentIndex)
                     DupTitle = FileID3_Title(CurrentIndex)
                     DupAlbum = FileID3_Album(CurrentIndex)
-                    If args.DupCheck_ExifIPTCMode = 1 Then
-                        DupArtist1 = PhoneticEncoder.Encode(DupArtist)
-                        DupTitle1 = PhoneticEncoder.Encode(DupTitle)
-                        DupAlbum1 = PhoneticEncoder.Encode(DupAlbum)
+                    If args.DupCheck_MatchMode = 1 Then
+                        DupArtistCode = PhoneticEncoder.Encode(DupArtist)
+                        DupTitleCode = PhoneticEncoder.Encode(DupTitle)
+                        DupAlbumCode = PhoneticEncoder.Encode(DupAlbum)
                     End If
                 End If
 
-                Curr_DirSel = DC_ScanLst(DC_SubScanLst(CurrentIndex)) & FileName
+                Curr_Path = DC_ScanLst(DC_SubScanLst(CurrentIndex)) & FileName
                 ' The reference may already have cached hashes from being the other file of an
                 ' earlier pair. HashType 0 uses FileContentComparer with the reference set once
                 ' per outer file instead of FileHasher.
                 If args.CheckSameCrc Then
-                    CurrentCrc = FoundDupes(CurrentIndex)
-                    CurrentPartCrc = FoundDupesDup(CurrentIndex)
+                    CurrentCrc = DupCrc(CurrentIndex)
+                    CurrentPartCrc = DupPartCrc(CurrentIndex)
                     If AppState.HashType = 0 Then
-                        CurrentFile1.SetReference(Curr_DirSel)
+                        ContentComparer.SetReference(Curr_Path)
                     End If
                 End If
 
@@ -436,104 +435,104 @@ Public Class DC_ScanForm
                     ' Each pair starts at the number of enabled criteria and every met criterion
                     ' subtracts one, so a pair only counts as duplicates when all are met. For
                     ' example, hash plus name gives 2, and both matching brings it to 0.
-                    TotalDupes = args.CheckCount
+                    UnmetCriteria = args.CheckCount
 
                     If Not CurrIndex = CurrentIndex Then
                         If args.CheckSameName Then
-                            If args.DupCheck_ExifIPTCMode = 0 Then
+                            If args.DupCheck_MatchMode = 0 Then
                                 If DC_FileLst(CurrIndex) = FileName Then
-                                    TotalDupes -= 1
+                                    UnmetCriteria -= 1
                                 End If
-                            ElseIf args.DupCheck_ExifIPTCMode = 1 Then
-                                OtherFile = PhoneticEncoder.Encode(DC_FileLst(CurrIndex))
+                            ElseIf args.DupCheck_MatchMode = 1 Then
+                                OtherCode = PhoneticEncoder.Encode(DC_FileLst(CurrIndex))
                                 ' The phonetic codes match when any primary or alternate code of
                                 ' one equals any primary or alternate code of the other.
-                                If CurrentFile.Primary = OtherFile.Primary Or CurrentFile.Primary = OtherFile.Alternate Then
-                                    TotalDupes -= 1
-                                ElseIf CurrentFile.Alternate = OtherFile.Primary Or CurrentFile.Alternate = OtherFile.Alternate Then
-                                    TotalDupes -= 1
+                                If CurrentNameCode.Primary = OtherCode.Primary Or CurrentNameCode.Primary = OtherCode.Alternate Then
+                                    UnmetCriteria -= 1
+                                ElseIf CurrentNameCode.Alternate = OtherCode.Primary Or CurrentNameCode.Alternate = OtherCode.Alternate Then
+                                    UnmetCriteria -= 1
                                 End If
-                            ElseIf args.DupCheck_ExifIPTCMode = 2 Then
+                            ElseIf args.DupCheck_MatchMode = 2 Then
                                 ' A fuzzy match needs an edit distance strictly below
                                 ' DefaultFuzzyLevel. With a level of 3, "song1.mp3" and
                                 ' "song2.mp3" (distance 1) match.
                                 If TextMatcher.LevenshteinDistance(DC_FileLst(CurrIndex), FileName) < AppState.DefaultFuzzyLevel Then
-                                    TotalDupes -= 1
+                                    UnmetCriteria -= 1
                                 End If
                             End If
                         End If
                         If args.CheckSameDate Then
                             CompareTime = New DateTime(DupLastWriteTime(CurrIndex).Year, DupLastWriteTime(CurrIndex).Month, DupLastWriteTime(CurrIndex).Day, DupLastWriteTime(CurrIndex).Hour, DupLastWriteTime(CurrIndex).Minute, DupLastWriteTime(CurrIndex).Second)
                             If CompareTime = CurrLastWriteTime Then
-                                TotalDupes -= 1
+                                UnmetCriteria -= 1
                             End If
                         End If
                         If args.CheckSameCrDate Then
                             CompareTime = New DateTime(DupCreateTime(CurrIndex).Year, DupCreateTime(CurrIndex).Month, DupCreateTime(CurrIndex).Day, DupCreateTime(CurrIndex).Hour, DupCreateTime(CurrIndex).Minute, DupCreateTime(CurrIndex).Second)
                             If CompareTime = CurrCreateTime Then
-                                TotalDupes -= 1
+                                UnmetCriteria -= 1
                             End If
                         End If
 
                         If args.CheckSameSize Then
                             If DupSize(CurrIndex) = FileSize Then
-                                TotalDupes -= 1
+                                UnmetCriteria -= 1
                             End If
                         End If
                         If args.CheckSameCrc Then
                             If DupSize(CurrIndex) = FileSize Then
                                 If AppState.HashType = 0 Then
-                                    CurrentFile1.CompareFile(DC_ScanLst(DC_SubScanLst(CurrIndex)) & DC_FileLst(CurrIndex))
-                                    If CurrentFile1.IsMatch() Then
-                                        TotalDupes -= 1
+                                    ContentComparer.CompareFile(DC_ScanLst(DC_SubScanLst(CurrIndex)) & DC_FileLst(CurrIndex))
+                                    If ContentComparer.IsMatch() Then
+                                        UnmetCriteria -= 1
                                     End If
                                 Else
                                     ' Files over 40000 bytes compare the 40000-argument hash
-                                    ' first, cached per file in FoundDupesDup. Only when those
+                                    ' first, cached per file in DupPartCrc. Only when those
                                     ' agree is the 0-argument hash computed and cached in
-                                    ' FoundDupes, so each file is hashed at most once per kind.
-                                    EncodingEnabled = True
+                                    ' DupCrc, so each file is hashed at most once per kind.
+                                    PartCrcMatch = True
                                     If FileSize > 40000 Then
                                         If CurrentPartCrc = String.Empty Then
-                                            CurrentPartCrc = FileHasher.ComputeFileHash(Curr_DirSel, 40000)
-                                            JustifiedGroupID += 1
-                                            FoundDupesDup(CurrentIndex) = CurrentPartCrc
+                                            CurrentPartCrc = FileHasher.ComputeFileHash(Curr_Path, 40000)
+                                            PartCrcCount += 1
+                                            DupPartCrc(CurrentIndex) = CurrentPartCrc
                                         End If
-                                        CurrentPartCrcDup = FoundDupesDup(CurrIndex)
+                                        CurrentPartCrcDup = DupPartCrc(CurrIndex)
                                         If CurrentPartCrcDup = String.Empty Then
                                             CurrentPartCrcDup = FileHasher.ComputeFileHash(DC_ScanLst(DC_SubScanLst(CurrIndex)) & DC_FileLst(CurrIndex), 40000)
-                                            JustifiedGroupID += 1
-                                            FoundDupesDup(CurrIndex) = CurrentPartCrcDup
+                                            PartCrcCount += 1
+                                            DupPartCrc(CurrIndex) = CurrentPartCrcDup
                                         End If
                                         If Not CurrentPartCrc = CurrentPartCrcDup Then
-                                            EncodingEnabled = False
-                                            JustifiedDuplicates += 1
+                                            PartCrcMatch = False
+                                            PartCrcMismatches += 1
                                         End If
                                     End If
-                                    If EncodingEnabled Then
+                                    If PartCrcMatch Then
                                         If CurrentCrc = String.Empty Then
                                             ' Empty files are not hashed and get a fixed resource
                                             ' string as their hash.
                                             If FileSize > 0 Then
-                                                CurrentCrc = FileHasher.ComputeFileHash(Curr_DirSel, 0)
-                                                UnjustifiedGroupID += 1
+                                                CurrentCrc = FileHasher.ComputeFileHash(Curr_Path, 0)
+                                                FullCrcCount += 1
                                             Else
                                                 CurrentCrc = ResourceStrings2.GetString(1441335270)
                                             End If
-                                            FoundDupes(CurrentIndex) = CurrentCrc
+                                            DupCrc(CurrentIndex) = CurrentCrc
                                         End If
-                                        CurrentCrcDup = FoundDupes(CurrIndex)
+                                        CurrentCrcDup = DupCrc(CurrIndex)
                                         If CurrentCrcDup = String.Empty Then
                                             If FileSize > 0 Then
                                                 CurrentCrcDup = FileHasher.ComputeFileHash(DC_ScanLst(DC_SubScanLst(CurrIndex)) & DC_FileLst(CurrIndex), 0)
-                                                UnjustifiedGroupID += 1
+                                                FullCrcCount += 1
                                             Else
                                                 CurrentCrcDup = ResourceStrings2.GetString(1441335270)
                                             End If
-                                            FoundDupes(CurrIndex) = CurrentCrcDup
+                                            DupCrc(CurrIndex) = CurrentCrcDup
                                         End If
                                         If CurrentCrc = CurrentCrcDup And Not CurrentCrc = ResourceStrings2.GetString(1441349250) Then
-                                            TotalDupes = TotalDupes - 1
+                                            UnmetCriteria = UnmetCriteria - 1
                                         End If
                                     End If
                                 End If
@@ -543,58 +542,58 @@ Public Class DC_ScanForm
                             ' In Visual Basic a string equals Nothing when it is Nothing or empty,
                             ' so files without a title, artist or album never match on that field.
                             If args.CheckSameMp3Title And Not DupTitle = Nothing Then
-                                If args.DupCheck_ExifIPTCMode = 0 Then
+                                If args.DupCheck_MatchMode = 0 Then
                                     If FileID3_Title(CurrIndex) = DupTitle Then
-                                        TotalDupes = TotalDupes - 1
+                                        UnmetCriteria = UnmetCriteria - 1
                                     End If
-                                ElseIf args.DupCheck_ExifIPTCMode = 1 Then
-                                    OtherFile = PhoneticEncoder.Encode(FileID3_Title(CurrIndex))
-                                    If DupTitle1.Primary = OtherFile.Primary Or DupTitle1.Primary = OtherFile.Alternate Then
-                                        TotalDupes = TotalDupes - 1
-                                    ElseIf DupTitle1.Alternate = OtherFile.Primary Or DupTitle1.Alternate = OtherFile.Alternate Then
-                                        TotalDupes = TotalDupes - 1
+                                ElseIf args.DupCheck_MatchMode = 1 Then
+                                    OtherCode = PhoneticEncoder.Encode(FileID3_Title(CurrIndex))
+                                    If DupTitleCode.Primary = OtherCode.Primary Or DupTitleCode.Primary = OtherCode.Alternate Then
+                                        UnmetCriteria = UnmetCriteria - 1
+                                    ElseIf DupTitleCode.Alternate = OtherCode.Primary Or DupTitleCode.Alternate = OtherCode.Alternate Then
+                                        UnmetCriteria = UnmetCriteria - 1
                                     End If
-                                ElseIf args.DupCheck_ExifIPTCMode = 2 Then
+                                ElseIf args.DupCheck_MatchMode = 2 Then
                                     If TextMatcher.LevenshteinDistance(FileID3_Title(CurrIndex), DupTitle) < AppState.DefaultFuzzyLevel Then
-                                        TotalDupes = TotalDupes - 1
+                                        UnmetCriteria = UnmetCriteria - 1
                                     End If
                                 End If
                             End If
 
                             If args.CheckSameMp3Artist And Not DupArtist = Nothing Then
-                                If args.DupCheck_ExifIPTCMode = 0 Then
+                                If args.DupCheck_MatchMode = 0 Then
                                     If FileID3_Artist(CurrIndex) = DupArtist Then
-                                        TotalDupes = TotalDupes - 1
+                                        UnmetCriteria = UnmetCriteria - 1
                                     End If
-                                ElseIf args.DupCheck_ExifIPTCMode = 1 Then
-                                    OtherFile = PhoneticEncoder.Encode(FileID3_Artist(CurrIndex))
-                                    If DupArtist1.Primary = OtherFile.Primary Or DupArtist1.Primary = OtherFile.Alternate Then
-                                        TotalDupes = TotalDupes - 1
-                                    ElseIf DupArtist1.Alternate = OtherFile.Primary Or DupArtist1.Alternate = OtherFile.Alternate Then
-                                        TotalDupes = TotalDupes - 1
+                                ElseIf args.DupCheck_MatchMode = 1 Then
+                                    OtherCode = PhoneticEncoder.Encode(FileID3_Artist(CurrIndex))
+                                    If DupArtistCode.Primary = OtherCode.Primary Or DupArtistCode.Primary = OtherCode.Alternate Then
+                                        UnmetCriteria = UnmetCriteria - 1
+                                    ElseIf DupArtistCode.Alternate = OtherCode.Primary Or DupArtistCode.Alternate = OtherCode.Alternate Then
+                                        UnmetCriteria = UnmetCriteria - 1
                                     End If
-                                ElseIf args.DupCheck_ExifIPTCMode = 2 Then
+                                ElseIf args.DupCheck_MatchMode = 2 Then
                                     If TextMatcher.LevenshteinDistance(FileID3_Artist(CurrIndex), DupArtist) < AppState.DefaultFuzzyLevel Then
-                                        TotalDupes = TotalDupes - 1
+                                        UnmetCriteria = UnmetCriteria - 1
                                     End If
                                 End If
 
                             End If
                             If args.CheckSameMp3Albm And Not DupAlbum = Nothing Then
-                                If args.DupCheck_ExifIPTCMode = 0 Then
+                                If args.DupCheck_MatchMode = 0 Then
                                     If FileID3_Album(CurrIndex) = DupAlbum Then
-                                        TotalDupes = TotalDupes - 1
+                                        UnmetCriteria = UnmetCriteria - 1
                                     End If
-                                ElseIf args.DupCheck_ExifIPTCMode = 1 Then
-                                    OtherFile = PhoneticEncoder.Encode(FileID3_Album(CurrIndex))
-                                    If DupAlbum1.Primary = OtherFile.Primary Or DupAlbum1.Primary = OtherFile.Alternate Then
-                                        TotalDupes = TotalDupes - 1
-                                    ElseIf DupAlbum1.Alternate = OtherFile.Primary Or DupAlbum1.Alternate = OtherFile.Alternate Then
-                                        TotalDupes = TotalDupes - 1
+                                ElseIf args.DupCheck_MatchMode = 1 Then
+                                    OtherCode = PhoneticEncoder.Encode(FileID3_Album(CurrIndex))
+                                    If DupAlbumCode.Primary = OtherCode.Primary Or DupAlbumCode.Primary = OtherCode.Alternate Then
+                                        UnmetCriteria = UnmetCriteria - 1
+                                    ElseIf DupAlbumCode.Alternate = OtherCode.Primary Or DupAlbumCode.Alternate = OtherCode.Alternate Then
+                                        UnmetCriteria = UnmetCriteria - 1
                                     End If
-                                ElseIf args.DupCheck_ExifIPTCMode = 2 Then
+                                ElseIf args.DupCheck_MatchMode = 2 Then
                                     If TextMatcher.LevenshteinDistance(FileID3_Album(CurrIndex), DupAlbum) < AppState.DefaultFuzzyLevel Then
-                                        TotalDupes = TotalDupes - 1
+                                        UnmetCriteria = UnmetCriteria - 1
                                     End If
                                 End If
                             End If
@@ -603,17 +602,17 @@ Public Class DC_ScanForm
                         ' the reference joins the other's group; otherwise a new group number is
                         ' taken from GroupCount. Group numbers start at 1, and 0 means
                         ' ungrouped.
-                        If TotalDupes = 0 Then
-                            If FoundDupesIndex(CurrentIndex) > 0 Then
-                                FoundDupesIndex(CurrIndex) = FoundDupesIndex(CurrentIndex)
+                        If UnmetCriteria = 0 Then
+                            If DupGroup(CurrentIndex) > 0 Then
+                                DupGroup(CurrIndex) = DupGroup(CurrentIndex)
                                 DupFileCount += 1
-                            ElseIf FoundDupesIndex(CurrIndex) > 0 Then
-                                FoundDupesIndex(CurrentIndex) = FoundDupesIndex(CurrIndex)
+                            ElseIf DupGroup(CurrIndex) > 0 Then
+                                DupGroup(CurrentIndex) = DupGroup(CurrIndex)
                                 DupFileCount += 1
                             Else
                                 AppState.GroupCount += 1
-                                FoundDupesIndex(CurrentIndex) = AppState.GroupCount
-                                FoundDupesIndex(CurrIndex) = AppState.GroupCount
+                                DupGroup(CurrentIndex) = AppState.GroupCount
+                                DupGroup(CurrIndex) = AppState.GroupCount
                                 DupFileCount += 2
                             End If
                         End If
@@ -644,11 +643,11 @@ Public Class DC_ScanForm
 
         ' Runs to FoundCount inclusive, and the spare last slot is skipped because its group is 0.
         For CurrIndex = 0 To FoundCount
-            If FoundDupesIndex(CurrIndex) > 0 Then
+            If DupGroup(CurrIndex) > 0 Then
                 ShowFilename = DC_ScanLst(DC_SubScanLst(CurrIndex)) & DC_FileLst(CurrIndex)
-                ' Hard links are counted only when media tag scanning is on. Files with a nonzero
+                ' Hard links are counted only when hard-link counting is on. Files with a nonzero
                 ' count are left out when IgnoreHardLinks is set.
-                If args.DupCheck_EXIF Then
+                If args.DupCheck_HardLinks Then
                     HardLinks = HardLinkUtils.CountHardLinks(ShowFilename)
                 Else
                     HardLinks = 0
@@ -662,15 +661,15 @@ Public Class DC_ScanForm
                     Mp3Length = 0 : Mp3Bitrate = 0
                     ResultLst(0) = DC_FileLst(CurrIndex)
                     ResultLst(1) = DC_ScanLst(DC_SubScanLst(CurrIndex))
-                    ResultLst(2) = AppState.FormatFileSize(CDbl(CStr(DupSize(CurrIndex))))
+                    ResultLst(2) = AppState.FormatFileSize(DupSize(CurrIndex))
                     ResultLst(3) = CStr(DupCreateTime(CurrIndex))
                     ResultLst(4) = CStr(DupLastWriteTime(CurrIndex))
                     ResultLst(5) = FileSystemNative.GetFileTypeName(ShowFilename)
 
                     If args.CheckSameCrc Then
-                        ResultLst(6) = FoundDupes(CurrIndex)
+                        ResultLst(6) = DupCrc(CurrIndex)
                     End If
-                    ResultLst(7) = CStr(FoundDupesIndex(CurrIndex))
+                    ResultLst(7) = CStr(DupGroup(CurrIndex))
                     ResultLst(8) = CStr(HardLinks)
                     DupTotalSize += DupSize(CurrIndex)
 
@@ -709,7 +708,7 @@ Public Class DC_ScanForm
                             ResultLst(14) = CStr(SystemChecks.GetSizeKB())
                         End If
                     End If
-                    If args.DupCheck_IPTC AndAlso AppState.IsMediaFile(ShowFilename) AndAlso ExifInfo.TryLoad(ShowFilename) Then
+                    If args.DupCheck_ImageTags AndAlso AppState.IsMediaFile(ShowFilename) AndAlso ExifInfo.TryLoad(ShowFilename) Then
                         ResultLst(16) = CStr(ExifInfo.GetHeight())
                         ResultLst(15) = CStr(ExifInfo.GetWidth())
                     End If
@@ -721,7 +720,7 @@ Public Class DC_ScanForm
 
                     ' Colour alternates by group number parity so neighbouring groups differ once
                     ' the list is sorted by the group column.
-                    If FoundDupesIndex(CurrIndex) Mod 2 = 0 Then
+                    If DupGroup(CurrIndex) Mod 2 = 0 Then
                         NewItem.BackColor = AppState.PrimaryListColor
                     Else
                         NewItem.BackColor = AppState.SecondaryListColor
@@ -829,12 +828,12 @@ Public Class DC_ScanForm
     End Sub
 #End Region
     ''' <summary>
-    ''' Must run before the form is shown. It clears the main results list and sets OpenForm so
+    ''' Must run before the form is shown. It clears the main results list and sets StartScanOnShow so
     ''' Shown starts the scan.
     ''' </summary>
     Public Sub SetUpScanForm()
 
-        Button2.Text = String.Empty
+        CancelBtn.Text = String.Empty
         Me.Text = DC_Main.Text
 
         ProgLbl1.Text = String.Empty
@@ -853,7 +852,7 @@ Public Class DC_ScanForm
         ProgressBar1.Visible = False
         ScanIcon.Visible = True
         ScanFinIcon.Visible = False
-        OpenForm = True
+        StartScanOnShow = True
 
         DC_Main.FileListView.Items.Clear()
         DC_Main.ListCheckedCount = 0
@@ -864,7 +863,7 @@ Public Class DC_ScanForm
     Private Sub _GoScan()
 
         Dim DupFoundCheckBoxes As String
-        Dim ModuleBW1 As ScanOptions
+        Dim ScanArgs As ScanOptions
         Dim CurrentFolderListIndex As Integer
         Dim _index As Integer
 
@@ -872,23 +871,23 @@ Public Class DC_ScanForm
             DupFoundCheckBoxes = String.Empty
             AppState.GroupCount = 0
 
-            Button2.Enabled = True
+            CancelBtn.Enabled = True
             CloseBtn.Enabled = False
 
-            ModuleBW1.DupCheck_IncludeSub = DC_Main.mScanSubChk.Checked
-            ModuleBW1.DupCheck_ID3 = DC_Main.ReadMp3TagsItem.Checked
-            ModuleBW1.DupCheck_EXIF = DC_Main.CountHardLinksItem.Checked
-            ModuleBW1.DupCheck_IPTC = DC_Main.ReadImageTagsItem.Checked
-            ModuleBW1.DupCheck_ExifIPTCMode = 0
-            If DC_Main.FuzzyNamesItem.Checked And DC_Main.PhoneticNamesItem.Checked Then ModuleBW1.DupCheck_ExifIPTCMode = 1
-            If DC_Main.FuzzyNamesItem.Checked And DC_Main.EditDistanceItem.Checked Then ModuleBW1.DupCheck_ExifIPTCMode = 2
-            ModuleBW1.CheckCount = 0
+            ScanArgs.DupCheck_IncludeSub = DC_Main.mScanSubChk.Checked
+            ScanArgs.DupCheck_ID3 = DC_Main.ReadMp3TagsItem.Checked
+            ScanArgs.DupCheck_HardLinks = DC_Main.CountHardLinksItem.Checked
+            ScanArgs.DupCheck_ImageTags = DC_Main.ReadImageTagsItem.Checked
+            ScanArgs.DupCheck_MatchMode = 0
+            If DC_Main.FuzzyNamesItem.Checked And DC_Main.PhoneticNamesItem.Checked Then ScanArgs.DupCheck_MatchMode = 1
+            If DC_Main.FuzzyNamesItem.Checked And DC_Main.EditDistanceItem.Checked Then ScanArgs.DupCheck_MatchMode = 2
+            ScanArgs.CheckCount = 0
 
             AppState.ContentMatched = False
             If DC_Main.SameCRC.Checked Then
                 AppState.ContentMatched = True
-                ModuleBW1.CheckSameCrc = True
-                ModuleBW1.CheckCount += 1
+                ScanArgs.CheckSameCrc = True
+                ScanArgs.CheckCount += 1
                 DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameCRC.Text
                 Select Case AppState.HashType
                     Case 0
@@ -906,69 +905,69 @@ Public Class DC_ScanForm
             ' requires equal size; otherwise a pair would be credited twice. Tag criteria are
             ' likewise only added when hashing is off.
             If DC_Main.SameSize.Checked And Not DC_Main.SameCRC.Checked Then
-                ModuleBW1.CheckSameSize = True
-                ModuleBW1.CheckCount += 1
+                ScanArgs.CheckSameSize = True
+                ScanArgs.CheckCount += 1
                 DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameSize.Text & ")"
             End If
             If DC_Main.SameDate.Checked Then
-                ModuleBW1.CheckSameDate = True
-                ModuleBW1.CheckCount += 1
+                ScanArgs.CheckSameDate = True
+                ScanArgs.CheckCount += 1
                 DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameDate.Text & ")"
             End If
             If DC_Main.SameCrDateChk.Checked Then
-                ModuleBW1.CheckSameCrDate = True
-                ModuleBW1.CheckCount += 1
+                ScanArgs.CheckSameCrDate = True
+                ScanArgs.CheckCount += 1
                 DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameCrDateChk.Text & ")"
             End If
             If DC_Main.SameName.Checked Then
-                ModuleBW1.CheckSameName = True
-                ModuleBW1.CheckCount += 1
+                ScanArgs.CheckSameName = True
+                ScanArgs.CheckCount += 1
                 DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameName.Text & ")"
             End If
-            If ModuleBW1.DupCheck_ID3 Then
+            If ScanArgs.DupCheck_ID3 Then
                 If DC_Main.SameArtistMP3.Checked And Not DC_Main.SameCRC.Checked Then
-                    ModuleBW1.CheckSameMp3Artist = True
-                    ModuleBW1.CheckCount += 1
+                    ScanArgs.CheckSameMp3Artist = True
+                    ScanArgs.CheckCount += 1
                     DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameArtistMP3.Text & ")"
                 End If
                 If DC_Main.SameTitleMP3.Checked And Not DC_Main.SameCRC.Checked Then
-                    ModuleBW1.CheckSameMp3Title = True
-                    ModuleBW1.CheckCount += 1
+                    ScanArgs.CheckSameMp3Title = True
+                    ScanArgs.CheckCount += 1
                     DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameTitleMP3.Text & ")"
                 End If
                 If DC_Main.SameAlbumMP3.Checked And Not DC_Main.SameCRC.Checked Then
-                    ModuleBW1.CheckSameMp3Albm = True
-                    ModuleBW1.CheckCount += 1
+                    ScanArgs.CheckSameMp3Albm = True
+                    ScanArgs.CheckCount += 1
                     DupFoundCheckBoxes = DupFoundCheckBoxes & vbNewLine & DC_Main.SameAlbumMP3.Text & ")"
                 End If
             End If
 
-            If ModuleBW1.CheckCount = 0 Then
+            If ScanArgs.CheckCount = 0 Then
                 _GoScan_Finished()
                 Exit Sub
             End If
 
             ' Patterns are separated by semicolons and trimmed, so "*.jpg; *.png" gives "*.jpg"
             ' and "*.png".
-            ModuleBW1.ScanFiltersLst = Split(DC_Main.FileFilter.Text, ";")
-            ModuleBW1.ExcludeFiltersLst = Split(DC_Main.ExcludeFilter.Text, ";")
+            ScanArgs.ScanFiltersLst = Split(DC_Main.FileFilter.Text, ";")
+            ScanArgs.ExcludeFiltersLst = Split(DC_Main.ExcludeFilter.Text, ";")
 
-            ModuleBW1.ScanFiltersCnt = ModuleBW1.ScanFiltersLst.Length
-            ModuleBW1.ExcludeFiltersCnt = ModuleBW1.ExcludeFiltersLst.Length
-            For _index = 0 To ModuleBW1.ScanFiltersCnt - 1
-                ModuleBW1.ScanFiltersLst(_index) = Trim(ModuleBW1.ScanFiltersLst(_index))
+            ScanArgs.ScanFiltersCnt = ScanArgs.ScanFiltersLst.Length
+            ScanArgs.ExcludeFiltersCnt = ScanArgs.ExcludeFiltersLst.Length
+            For _index = 0 To ScanArgs.ScanFiltersCnt - 1
+                ScanArgs.ScanFiltersLst(_index) = Trim(ScanArgs.ScanFiltersLst(_index))
             Next
-            For _index = 0 To ModuleBW1.ExcludeFiltersCnt - 1
-                ModuleBW1.ExcludeFiltersLst(_index) = Trim(ModuleBW1.ExcludeFiltersLst(_index))
+            For _index = 0 To ScanArgs.ExcludeFiltersCnt - 1
+                ScanArgs.ExcludeFiltersLst(_index) = Trim(ScanArgs.ExcludeFiltersLst(_index))
             Next
-            If ModuleBW1.ScanFiltersCnt = 0 Then
+            If ScanArgs.ScanFiltersCnt = 0 Then
                 _GoScan_Finished()
                 Exit Sub
             End If
 
             CurrentFolderListIndex = -1
-            ModuleBW1.ScanFoldersCnt = 0
-            ReDim ModuleBW1.ScanFolderLst(0)
+            ScanArgs.ExcludeFoldersCnt = 0
+            ReDim ScanArgs.ExcludeFolderLst(0)
             ' Items carrying that tag are scan roots; all others become lowercase exclusions
             ' stored from index 1.
             For Each Curr_FolderLst As ListViewItem In DC_Main.PathListView.Items
@@ -977,25 +976,25 @@ Public Class DC_ScanForm
                     ReDim Preserve DC_ScanLst(CurrentFolderListIndex)
                     DC_ScanLst(CurrentFolderListIndex) = FileSystemNative.AppendBackslash(Curr_FolderLst.Text)
                 Else
-                    ModuleBW1.ScanFoldersCnt += 1
-                    ReDim Preserve ModuleBW1.ScanFolderLst(ModuleBW1.ScanFoldersCnt)
-                    ModuleBW1.ScanFolderLst(ModuleBW1.ScanFoldersCnt) = LCase(Curr_FolderLst.Text)
+                    ScanArgs.ExcludeFoldersCnt += 1
+                    ReDim Preserve ScanArgs.ExcludeFolderLst(ScanArgs.ExcludeFoldersCnt)
+                    ScanArgs.ExcludeFolderLst(ScanArgs.ExcludeFoldersCnt) = LCase(Curr_FolderLst.Text)
                 End If
             Next
             If AppState.ProtectWindows Then
-                ModuleBW1.ScanFoldersCnt += 1
-                ReDim Preserve ModuleBW1.ScanFolderLst(ModuleBW1.ScanFoldersCnt)
+                ScanArgs.ExcludeFoldersCnt += 1
+                ReDim Preserve ScanArgs.ExcludeFolderLst(ScanArgs.ExcludeFoldersCnt)
                 ' A trailing separator is added to match the form compared at the exclusion check.
-                ModuleBW1.ScanFolderLst(ModuleBW1.ScanFoldersCnt) = AppState.WindowsDirectory.ToLower & System.IO.Path.DirectorySeparatorChar
+                ScanArgs.ExcludeFolderLst(ScanArgs.ExcludeFoldersCnt) = AppState.WindowsDirectory.ToLower & System.IO.Path.DirectorySeparatorChar
             End If
             If AppState.ProtectProgramFiles Then
-                ModuleBW1.ScanFoldersCnt += 1
-                ReDim Preserve ModuleBW1.ScanFolderLst(ModuleBW1.ScanFoldersCnt)
-                ModuleBW1.ScanFolderLst(ModuleBW1.ScanFoldersCnt) = AppState.ProgramFilesDirectory.ToLower & System.IO.Path.DirectorySeparatorChar
+                ScanArgs.ExcludeFoldersCnt += 1
+                ReDim Preserve ScanArgs.ExcludeFolderLst(ScanArgs.ExcludeFoldersCnt)
+                ScanArgs.ExcludeFolderLst(ScanArgs.ExcludeFoldersCnt) = AppState.ProgramFilesDirectory.ToLower & System.IO.Path.DirectorySeparatorChar
                 If Not AppState.ProgramFilesDirectory = AppState.ProgramFilesRoot Then
-                    ModuleBW1.ScanFoldersCnt += 1
-                    ReDim Preserve ModuleBW1.ScanFolderLst(ModuleBW1.ScanFoldersCnt)
-                    ModuleBW1.ScanFolderLst(ModuleBW1.ScanFoldersCnt) = AppState.ProgramFilesRoot.ToLower & System.IO.Path.DirectorySeparatorChar
+                    ScanArgs.ExcludeFoldersCnt += 1
+                    ReDim Preserve ScanArgs.ExcludeFolderLst(ScanArgs.ExcludeFoldersCnt)
+                    ScanArgs.ExcludeFolderLst(ScanArgs.ExcludeFoldersCnt) = AppState.ProgramFilesRoot.ToLower & System.IO.Path.DirectorySeparatorChar
                 End If
             End If
 
@@ -1012,26 +1011,26 @@ Public Class DC_ScanForm
             If Not DC_Main.AnySizeCheck.Checked Then
                 ' Input is in KB, and Val gives 0 for non-numeric text, so "500" becomes 512000
                 ' bytes. A maximum below the minimum means no upper limit.
-                ModuleBW1.MinFileSize = Val(DC_Main.MinFileSizeTxt.Text) * 1024
-                ModuleBW1.MaxFileSize = Val(DC_Main.MaxFileSizeTxt.Text) * 1024
-                If ModuleBW1.MaxFileSize < ModuleBW1.MinFileSize Then
-                    ModuleBW1.MaxFileSize = -1
+                ScanArgs.MinFileSize = Val(DC_Main.MinFileSizeTxt.Text) * 1024
+                ScanArgs.MaxFileSize = Val(DC_Main.MaxFileSizeTxt.Text) * 1024
+                If ScanArgs.MaxFileSize < ScanArgs.MinFileSize Then
+                    ScanArgs.MaxFileSize = -1
                 End If
             Else
-                ModuleBW1.MinFileSize = 0
-                ModuleBW1.MaxFileSize = -1
+                ScanArgs.MinFileSize = 0
+                ScanArgs.MaxFileSize = -1
             End If
 
-            ModuleBW1.DateType = 0
+            ScanArgs.DateType = 0
             If DC_Main.LastWriteDateRadio.Checked Then
-                ModuleBW1.DateType = 1
+                ScanArgs.DateType = 1
             End If
             ' Checked last, so it wins if both buttons are checked.
             If DC_Main.CreationDateRadio.Checked Then
-                ModuleBW1.DateType = 2
+                ScanArgs.DateType = 2
             End If
-            ModuleBW1.StartDate = DC_Main.MinDatePicker.Value
-            ModuleBW1.EndDate = DC_Main.MaxDatePicker.Value
+            ScanArgs.StartDate = DC_Main.MinDatePicker.Value
+            ScanArgs.EndDate = DC_Main.MaxDatePicker.Value
 
             DC_Main.ResultsHintLabel.Visible = False
             ' The main window is hidden during the scan and shown again by _GoScan_Finished.
@@ -1043,7 +1042,7 @@ Public Class DC_ScanForm
             DC_Timer = New Stopwatch()
             DC_Timer.Start()
 
-            BW1.RunWorkerAsync(ModuleBW1)
+            BW1.RunWorkerAsync(ScanArgs)
         Catch ex As Exception
             MsgBox(ResourceStrings2.GetString(1441349123) & ex.Message)
             _GoScan_Finished()
@@ -1065,11 +1064,11 @@ Public Class DC_ScanForm
 
         End Try
         CloseBtn.Enabled = True
-        Button2.Enabled = False
+        CancelBtn.Enabled = False
         DC_Main.Visible = True
         DC_Main.Refresh()
     End Sub
-    Private Sub DC_CancelScan(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub DC_CancelScan(sender As Object, e As EventArgs) Handles CancelBtn.Click
         If MsgBox(AppState.GetTranslation(179, String.Empty, String.Empty, String.Empty), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             BW1.CancelAsync()
         End If

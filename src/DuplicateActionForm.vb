@@ -664,7 +664,7 @@ Friend NotInheritable Class DuplicateActionForm
             Else
                 Try
                     If AppState.DeleteToRecycleBin Then
-                        ReturnLevel = ShellFileHelper.DeleteDirectory(SplitLevel)
+                        ReturnLevel = ShellFileHelper.RecycleSilently(SplitLevel)
                     Else
                         ReturnLevel = ShellFileHelper.DeleteSilently(SplitLevel)
                     End If

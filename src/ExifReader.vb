@@ -8,9 +8,9 @@ Public NotInheritable Class ExifReader
 
     Private _Maker As String
     Private _Camera As String
-    Private _Author As String
-    Private _ExposureF As Single
-    Private _ExposureB As Single
+    Private _UserComment As String
+    Private _ExposureTime As Single
+    Private _FNumber As Single
     Private _ISO As Integer
     Private _HorizontalResolution As Double
     Private _VerticalResolution As Double
@@ -35,7 +35,7 @@ Public NotInheritable Class ExifReader
     End Function
 
     Public Function GetUserComment() As String
-        Return Me._Author
+        Return Me._UserComment
     End Function
 
     Public Function GetCopyright() As String
@@ -47,11 +47,11 @@ Public NotInheritable Class ExifReader
     End Function
 
     Public Function GetFNumber() As Single
-        Return Me._ExposureB
+        Return Me._FNumber
     End Function
 
     Public Function GetExposureTime() As Single
-        Return Me._ExposureF
+        Return Me._ExposureTime
     End Function
 
     Public Function GetIsoSpeed() As Integer
@@ -117,8 +117,8 @@ Public NotInheritable Class ExifReader
                     Me._HorizontalResolution = ImageFile.HorizontalResolution
                     Me._VerticalResolution = ImageFile.VerticalResolution
 
-                    Dim exposureBase As Single
-                    Dim exposureFocal As Single
+                    Dim shutterSpeedValue As Single
+                    Dim apertureValue As Single
 
                     ' If a file has both a direct tag and its APEX counterpart, the later item in
                     ' PropertyItems wins.
@@ -133,24 +133,24 @@ Public NotInheritable Class ExifReader
                             Case 305   ' *   Software used 
                                 Me._Software = ConvertByteArrayToString(propItem.Value)
                             Case 37510 ' *   Exif User Comment 
-                                Me._Author = ConvertByteArrayToString(propItem.Value)
+                                Me._UserComment = ConvertByteArrayToString(propItem.Value)
                             Case 33434 ' *   Exposure time 
-                                Me._ExposureF = ConvertByteArrayToSingle(propItem.Value)
+                                Me._ExposureTime = ConvertByteArrayToSingle(propItem.Value)
                             Case 37377 ' *   ShutterSpeedValue 
-                                exposureBase = ConvertByteArrayToSingle(propItem.Value)
+                                shutterSpeedValue = ConvertByteArrayToSingle(propItem.Value)
                                 ' APEX shutter value to seconds. For example, 8 gives 1 / 2^8 =
                                 ' 0.0039 s, about 1/256.
-                                Me._ExposureF = 1 / (2 ^ exposureBase)
+                                Me._ExposureTime = 1 / (2 ^ shutterSpeedValue)
                             Case 33437 ' *   F-Number 
-                                Me._ExposureB = ConvertByteArrayToSingle(propItem.Value)
+                                Me._FNumber = ConvertByteArrayToSingle(propItem.Value)
                             Case 37378 ' *   ApertureValue 
-                                exposureFocal = ConvertByteArrayToSingle(propItem.Value)
+                                apertureValue = ConvertByteArrayToSingle(propItem.Value)
                                 ' APEX aperture value to f-number. For example, 4 gives 2^2 = f/4
                                 ' and 5 gives 2^2.5 ≈ f/5.66.
-                                Me._ExposureB = (2 ^ (exposureFocal / 2))
+                                Me._FNumber = (2 ^ (apertureValue / 2))
                             Case 34855 ' *   ISO Speed 
                                 ' Only the first 16-bit value is read.
-                                Me._ISO = ConvertByteArrayToInt16(propItem.Value)
+                                Me._ISO = ConvertByteArrayToUInt16(propItem.Value)
                             Case 306
                                 ' A text that does not match the format throws, so TryLoad returns
                                 ' False for the whole file. Nothing as the provider means the
@@ -196,9 +196,9 @@ Public NotInheritable Class ExifReader
         ' *
         Me._Maker = String.Empty
         Me._Camera = String.Empty
-        Me._Author = String.Empty
-        Me._ExposureF = 0
-        Me._ExposureB = 0
+        Me._UserComment = String.Empty
+        Me._ExposureTime = 0
+        Me._FNumber = 0
         Me._ISO = 0
         Me._HorizontalResolution = 0.0
         Me._VerticalResolution = 0.0
@@ -267,7 +267,7 @@ Public NotInheritable Class ExifReader
     ''' <returns>
     '''   The unsigned 16-bit value as an Integer.
     ''' </returns>
-    Private Function ConvertByteArrayToInt16(ByVal ByteData() As Byte) As Integer
+    Private Function ConvertByteArrayToUInt16(ByVal ByteData() As Byte) As Integer
         Try
             ' An array shorter than 2 bytes returns 0.
             Return BitConverter.ToUInt16(ByteData, 0)

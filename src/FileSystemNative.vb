@@ -12,7 +12,7 @@ Friend Module FileSystemNative
         Dim IconHandle As Integer
         Dim IconIndex As Integer
         Dim Attributes As Integer
-        <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=260)> Public DisplayName As String
+        <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=MAX_PATH)> Public DisplayName As String
         <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=80)> Public TypeName As String
     End Structure
 
@@ -101,17 +101,17 @@ Friend Module FileSystemNative
         End Try
     End Function
 
-    Public Function ComputeFileSize(ByRef loSize As UInteger, ByRef hiSize As UInteger) As Decimal
+    Public Function ComputeFileSize(ByRef hiSize As UInteger, ByRef loSize As UInteger) As Decimal
         Try
             Dim TotalSize As Decimal
-            Dim lo As Decimal = CDec(loSize)
             Dim hi As Decimal = CDec(hiSize)
-            TotalSize = hi
-            If hi < 0 Then
+            Dim lo As Decimal = CDec(loSize)
+            TotalSize = lo
+            If lo < 0 Then
                 TotalSize += 4294967296D
             End If
-            If lo > 0 Then
-                TotalSize += lo * 4294967296D
+            If hi > 0 Then
+                TotalSize += hi * 4294967296D
             End If
             ComputeFileSize = TotalSize
         Catch ex As Exception

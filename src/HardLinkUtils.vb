@@ -60,7 +60,7 @@ Partial Friend Module HardLinkUtils
         Try
             handle = CreateFile(fileName, AccessRights.GenericRead, ShareMode.Read, IntPtr.Zero, CreationMode.OpenExisting, FileSystemNative.FileFlags.Normal, IntPtr.Zero)
             If Not handle.IsInvalid Then
-                Dim success As Integer = CInt(GetFileInformationByHandle(handle, info))
+                GetFileInformationByHandle(handle, info)
                 ' NumberOfLinks counts every name, including this one. A file with three names
                 ' gives 2.
                 count = info.NumberOfLinks - 1

@@ -135,8 +135,7 @@ Partial Public NotInheritable Class ShellFileHelper
             Dim lngCharCount As Integer
             lngCharCount = FormatMessage(&H1200, IntPtr.Zero, pErrorNumber, 0, sb, sb.Capacity, IntPtr.Zero)
             If lngCharCount <> 0 Then
-                Dim s As String = sb.ToString()
-                Return s
+                Return sb.ToString()
             Else
                 ' Both failure paths return the same text. For example, code 5 gives "Format
                 ' Message failed. Error5.".
@@ -175,7 +174,7 @@ Partial Public NotInheritable Class ShellFileHelper
 
             End If
 
-        Catch generatedExceptionName As System.Exception
+        Catch ex As System.Exception
             Return -1
         End Try
 
@@ -205,7 +204,7 @@ Partial Public NotInheritable Class ShellFileHelper
 
             End If
 
-        Catch generatedExceptionName As System.Exception
+        Catch ex As System.Exception
             Return -1
         End Try
 
@@ -235,7 +234,7 @@ Partial Public NotInheritable Class ShellFileHelper
 
             End If
 
-        Catch generatedExceptionName As System.Exception
+        Catch ex As System.Exception
             Return -1
         End Try
 
@@ -261,7 +260,7 @@ Partial Public NotInheritable Class ShellFileHelper
     ''' This also passes FOF_ALLOWUNDO, so items go to the Recycle Bin, with no progress,
     ''' confirmation or error dialogs.
     ''' </summary>
-    Public Shared Function DeleteDirectory(ByVal SourceFile As String) As Integer
+    Public Shared Function RecycleSilently(ByVal SourceFile As String) As Integer
         Return DeletePath(SourceFile, FileOperationFlags.FOF_SILENT Or FileOperationFlags.FOF_NOCONFIRMATION Or FileOperationFlags.FOF_ALLOWUNDO Or FileOperationFlags.FOF_NOERRORUI)
     End Function
 
@@ -276,7 +275,7 @@ Partial Public NotInheritable Class ShellFileHelper
     ''' <summary>
     ''' Opens the shell's properties dialog for the file, owned by the given window.
     ''' </summary>
-    Public Shared Sub OpenFileWithShell(ByVal FilePath As String, ByVal OwnerHandle As IntPtr)
+    Public Shared Sub ShowFileProperties(ByVal FilePath As String, ByVal OwnerHandle As IntPtr)
         Dim startInfo As New ProcessStartInfo(FilePath)
         startInfo.Verb = "properties"
         startInfo.UseShellExecute = True
