@@ -36,9 +36,9 @@ Partial Class AboutForm
         Me.LblDisclaimer = New System.Windows.Forms.Label()
         Me.AGVersion = New System.Windows.Forms.Label()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.LogoPictureBox = New System.Windows.Forms.PictureBox()
         CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'ChkUpdateBtn
@@ -135,16 +135,16 @@ Partial Class AboutForm
         Me.PictureBox2.TabIndex = 12
         Me.PictureBox2.TabStop = False
         '
-        'PictureBox1
+        'LogoPictureBox
         '
-        Me.PictureBox1.BackColor = System.Drawing.Color.Transparent
-        Me.PictureBox1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
-        Me.PictureBox1.Location = New System.Drawing.Point(31, 12)
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(272, 77)
-        Me.PictureBox1.TabIndex = 11
-        Me.PictureBox1.TabStop = False
+        Me.LogoPictureBox.BackColor = System.Drawing.Color.Transparent
+        Me.LogoPictureBox.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LogoPictureBox.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.LogoPictureBox.Location = New System.Drawing.Point(31, 12)
+        Me.LogoPictureBox.Name = "PictureBox1"
+        Me.LogoPictureBox.Size = New System.Drawing.Size(272, 77)
+        Me.LogoPictureBox.TabIndex = 11
+        Me.LogoPictureBox.TabStop = False
         '
         'AboutForm
         '
@@ -154,7 +154,7 @@ Partial Class AboutForm
         Me.CancelButton = Me.CmdOK
         Me.ClientSize = New System.Drawing.Size(330, 353)
         Me.Controls.Add(Me.PictureBox2)
-        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.LogoPictureBox)
         Me.Controls.Add(Me.AGVersion)
         Me.Controls.Add(Me.ChkUpdateBtn)
         Me.Controls.Add(Me.CmdOK)
@@ -172,12 +172,12 @@ Partial Class AboutForm
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
     Public WithEvents PictureBox2 As System.Windows.Forms.PictureBox
-    Public WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Public WithEvents LogoPictureBox As System.Windows.Forms.PictureBox
 
 End Class

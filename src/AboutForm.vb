@@ -37,7 +37,7 @@ Partial Friend Class AboutForm
    End Sub
    Private Sub InitializeForm()
    End Sub
-   Private Sub Logo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+   Private Sub Logo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogoPictureBox.Click
       AppState.OpenFile("http://www.product-site.example")
    End Sub
 End Class

@@ -24,13 +24,13 @@
     Public WithEvents MoveFolderText As System.Windows.Forms.TextBox
     Public WithEvents MoveButton As System.Windows.Forms.Button
     Public WithEvents RetainStructureCheck As System.Windows.Forms.CheckBox
-    Public WithEvents StatusLabel As System.Windows.Forms.Label
-    Public WithEvents SecondImage As System.Windows.Forms.PictureBox
-    Public WithEvents SecondGroup As System.Windows.Forms.GroupBox
+    Public WithEvents MoveFolderLabel As System.Windows.Forms.Label
+    Public WithEvents MoveIcon As System.Windows.Forms.PictureBox
+    Public WithEvents MoveGroup As System.Windows.Forms.GroupBox
     Public WithEvents DeleteRecycleCheck As System.Windows.Forms.CheckBox
     Public WithEvents DeleteButton As System.Windows.Forms.Button
-    Public WithEvents FirstImage As System.Windows.Forms.PictureBox
-    Public WithEvents FirstGroup As System.Windows.Forms.GroupBox
+    Public WithEvents DeleteIcon As System.Windows.Forms.PictureBox
+    Public WithEvents DeleteGroup As System.Windows.Forms.GroupBox
     Public WithEvents CloseButton As System.Windows.Forms.Button
     Public WithEvents SelectionLabel As System.Windows.Forms.Label
     'NOTE: The following procedure is required by the Windows Form Designer
@@ -44,17 +44,17 @@
         Me.ProgressBar = New System.Windows.Forms.ProgressBar
         Me.HideOrphanCheck = New System.Windows.Forms.CheckBox
         Me.RemoveEmptyCheck = New System.Windows.Forms.CheckBox
-        Me.SecondGroup = New System.Windows.Forms.GroupBox
+        Me.MoveGroup = New System.Windows.Forms.GroupBox
         Me.CopyButton = New System.Windows.Forms.Button
         Me.MoveFolderText = New System.Windows.Forms.TextBox
         Me.MoveButton = New System.Windows.Forms.Button
-        Me.SecondImage = New System.Windows.Forms.PictureBox
+        Me.MoveIcon = New System.Windows.Forms.PictureBox
         Me.RetainStructureCheck = New System.Windows.Forms.CheckBox
-        Me.StatusLabel = New System.Windows.Forms.Label
-        Me.FirstGroup = New System.Windows.Forms.GroupBox
+        Me.MoveFolderLabel = New System.Windows.Forms.Label
+        Me.DeleteGroup = New System.Windows.Forms.GroupBox
         Me.DeleteButton = New System.Windows.Forms.Button
         Me.DeleteRecycleCheck = New System.Windows.Forms.CheckBox
-        Me.FirstImage = New System.Windows.Forms.PictureBox
+        Me.DeleteIcon = New System.Windows.Forms.PictureBox
         Me.CloseButton = New System.Windows.Forms.Button
         Me.SelectionLabel = New System.Windows.Forms.Label
         Me.FolderBrowser = New System.Windows.Forms.FolderBrowserDialog
@@ -71,10 +71,10 @@
         Me.HardlinkIcon = New System.Windows.Forms.PictureBox
         Me.Worker = New System.ComponentModel.BackgroundWorker
         Me.StopButton = New System.Windows.Forms.Button
-        Me.SecondGroup.SuspendLayout()
-        CType(Me.SecondImage, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.FirstGroup.SuspendLayout()
-        CType(Me.FirstImage, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MoveGroup.SuspendLayout()
+        CType(Me.MoveIcon, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.DeleteGroup.SuspendLayout()
+        CType(Me.DeleteIcon, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.RenameGroup.SuspendLayout()
         CType(Me.RenameIcon, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.HardlinkGroup.SuspendLayout()
@@ -136,26 +136,26 @@
         Me.RemoveEmptyCheck.Text = ResourceStrings2.GetString(1441343211)
         Me.RemoveEmptyCheck.UseVisualStyleBackColor = False
         '
-        'SecondGroup
+        'MoveGroup
         '
-        Me.SecondGroup.BackColor = System.Drawing.Color.Transparent
-        Me.SecondGroup.Controls.Add(Me.CopyButton)
-        Me.SecondGroup.Controls.Add(Me.FolderButton)
-        Me.SecondGroup.Controls.Add(Me.MoveFolderText)
-        Me.SecondGroup.Controls.Add(Me.MoveButton)
-        Me.SecondGroup.Controls.Add(Me.SecondImage)
-        Me.SecondGroup.Controls.Add(Me.RetainStructureCheck)
-        Me.SecondGroup.Controls.Add(Me.StatusLabel)
-        Me.SecondGroup.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SecondGroup.ForeColor = System.Drawing.Color.Gray
-        Me.SecondGroup.Location = New System.Drawing.Point(8, 129)
-        Me.SecondGroup.Name = ResourceStrings2.GetString(1441343116)
-        Me.SecondGroup.Padding = New System.Windows.Forms.Padding(0)
-        Me.SecondGroup.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.SecondGroup.Size = New System.Drawing.Size(357, 134)
-        Me.SecondGroup.TabIndex = 2
-        Me.SecondGroup.TabStop = False
-        Me.SecondGroup.Text = ResourceStrings2.GetString(1441343107)
+        Me.MoveGroup.BackColor = System.Drawing.Color.Transparent
+        Me.MoveGroup.Controls.Add(Me.CopyButton)
+        Me.MoveGroup.Controls.Add(Me.FolderButton)
+        Me.MoveGroup.Controls.Add(Me.MoveFolderText)
+        Me.MoveGroup.Controls.Add(Me.MoveButton)
+        Me.MoveGroup.Controls.Add(Me.MoveIcon)
+        Me.MoveGroup.Controls.Add(Me.RetainStructureCheck)
+        Me.MoveGroup.Controls.Add(Me.MoveFolderLabel)
+        Me.MoveGroup.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.MoveGroup.ForeColor = System.Drawing.Color.Gray
+        Me.MoveGroup.Location = New System.Drawing.Point(8, 129)
+        Me.MoveGroup.Name = ResourceStrings2.GetString(1441343116)
+        Me.MoveGroup.Padding = New System.Windows.Forms.Padding(0)
+        Me.MoveGroup.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.MoveGroup.Size = New System.Drawing.Size(357, 134)
+        Me.MoveGroup.TabIndex = 2
+        Me.MoveGroup.TabStop = False
+        Me.MoveGroup.Text = ResourceStrings2.GetString(1441343107)
         '
         'CopyButton
         '
@@ -199,15 +199,15 @@
         Me.MoveButton.Text = ResourceStrings2.GetString(1441341805)
         Me.MoveButton.UseVisualStyleBackColor = False
         '
-        'SecondImage
+        'MoveIcon
         '
-        Me.SecondImage.Cursor = System.Windows.Forms.Cursors.Default
-        Me.SecondImage.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441341798)), System.Drawing.Image)
-        Me.SecondImage.Location = New System.Drawing.Point(8, 54)
-        Me.SecondImage.Name = ResourceStrings2.GetString(1441341811)
-        Me.SecondImage.Size = New System.Drawing.Size(32, 32)
-        Me.SecondImage.TabIndex = 16
-        Me.SecondImage.TabStop = False
+        Me.MoveIcon.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MoveIcon.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441341798)), System.Drawing.Image)
+        Me.MoveIcon.Location = New System.Drawing.Point(8, 54)
+        Me.MoveIcon.Name = ResourceStrings2.GetString(1441341811)
+        Me.MoveIcon.Size = New System.Drawing.Size(32, 32)
+        Me.MoveIcon.TabIndex = 16
+        Me.MoveIcon.TabStop = False
         '
         'RetainStructureCheck
         '
@@ -223,36 +223,36 @@
         Me.RetainStructureCheck.Text = ResourceStrings2.GetString(1441341740)
         Me.RetainStructureCheck.UseVisualStyleBackColor = False
         '
-        'StatusLabel
+        'MoveFolderLabel
         '
-        Me.StatusLabel.AutoSize = True
-        Me.StatusLabel.BackColor = System.Drawing.Color.Transparent
-        Me.StatusLabel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.StatusLabel.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.StatusLabel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.StatusLabel.Location = New System.Drawing.Point(61, 25)
-        Me.StatusLabel.Name = ResourceStrings2.GetString(1441333828)
-        Me.StatusLabel.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.StatusLabel.Size = New System.Drawing.Size(113, 14)
-        Me.StatusLabel.TabIndex = 2
-        Me.StatusLabel.Text = ResourceStrings2.GetString(1441341746)
+        Me.MoveFolderLabel.AutoSize = True
+        Me.MoveFolderLabel.BackColor = System.Drawing.Color.Transparent
+        Me.MoveFolderLabel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MoveFolderLabel.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.MoveFolderLabel.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MoveFolderLabel.Location = New System.Drawing.Point(61, 25)
+        Me.MoveFolderLabel.Name = ResourceStrings2.GetString(1441333828)
+        Me.MoveFolderLabel.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.MoveFolderLabel.Size = New System.Drawing.Size(113, 14)
+        Me.MoveFolderLabel.TabIndex = 2
+        Me.MoveFolderLabel.Text = ResourceStrings2.GetString(1441341746)
         '
-        'FirstGroup
+        'DeleteGroup
         '
-        Me.FirstGroup.BackColor = System.Drawing.Color.Transparent
-        Me.FirstGroup.Controls.Add(Me.DeleteButton)
-        Me.FirstGroup.Controls.Add(Me.DeleteRecycleCheck)
-        Me.FirstGroup.Controls.Add(Me.FirstImage)
-        Me.FirstGroup.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.FirstGroup.ForeColor = System.Drawing.Color.Gray
-        Me.FirstGroup.Location = New System.Drawing.Point(8, 28)
-        Me.FirstGroup.Name = ResourceStrings2.GetString(1441341905)
-        Me.FirstGroup.Padding = New System.Windows.Forms.Padding(0)
-        Me.FirstGroup.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.FirstGroup.Size = New System.Drawing.Size(357, 95)
-        Me.FirstGroup.TabIndex = 1
-        Me.FirstGroup.TabStop = False
-        Me.FirstGroup.Text = ResourceStrings2.GetString(1441341924)
+        Me.DeleteGroup.BackColor = System.Drawing.Color.Transparent
+        Me.DeleteGroup.Controls.Add(Me.DeleteButton)
+        Me.DeleteGroup.Controls.Add(Me.DeleteRecycleCheck)
+        Me.DeleteGroup.Controls.Add(Me.DeleteIcon)
+        Me.DeleteGroup.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DeleteGroup.ForeColor = System.Drawing.Color.Gray
+        Me.DeleteGroup.Location = New System.Drawing.Point(8, 28)
+        Me.DeleteGroup.Name = ResourceStrings2.GetString(1441341905)
+        Me.DeleteGroup.Padding = New System.Windows.Forms.Padding(0)
+        Me.DeleteGroup.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.DeleteGroup.Size = New System.Drawing.Size(357, 95)
+        Me.DeleteGroup.TabIndex = 1
+        Me.DeleteGroup.TabStop = False
+        Me.DeleteGroup.Text = ResourceStrings2.GetString(1441341924)
         '
         'DeleteButton
         '
@@ -282,15 +282,15 @@
         Me.DeleteRecycleCheck.Text = ResourceStrings2.GetString(1441341857)
         Me.DeleteRecycleCheck.UseVisualStyleBackColor = False
         '
-        'FirstImage
+        'DeleteIcon
         '
-        Me.FirstImage.Cursor = System.Windows.Forms.Cursors.Default
-        Me.FirstImage.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441341509)), System.Drawing.Image)
-        Me.FirstImage.Location = New System.Drawing.Point(8, 27)
-        Me.FirstImage.Name = ResourceStrings2.GetString(1441341526)
-        Me.FirstImage.Size = New System.Drawing.Size(32, 32)
-        Me.FirstImage.TabIndex = 15
-        Me.FirstImage.TabStop = False
+        Me.DeleteIcon.Cursor = System.Windows.Forms.Cursors.Default
+        Me.DeleteIcon.Image = CType(resources.GetObject(ResourceStrings2.GetString(1441341509)), System.Drawing.Image)
+        Me.DeleteIcon.Location = New System.Drawing.Point(8, 27)
+        Me.DeleteIcon.Name = ResourceStrings2.GetString(1441341526)
+        Me.DeleteIcon.Size = New System.Drawing.Size(32, 32)
+        Me.DeleteIcon.TabIndex = 15
+        Me.DeleteIcon.TabStop = False
         '
         'CloseButton
         '
@@ -510,8 +510,8 @@
         Me.Controls.Add(Me.ProgressBar)
         Me.Controls.Add(Me.HideOrphanCheck)
         Me.Controls.Add(Me.RemoveEmptyCheck)
-        Me.Controls.Add(Me.SecondGroup)
-        Me.Controls.Add(Me.FirstGroup)
+        Me.Controls.Add(Me.MoveGroup)
+        Me.Controls.Add(Me.DeleteGroup)
         Me.Controls.Add(Me.CloseButton)
         Me.Controls.Add(Me.SelectionLabel)
         Me.Controls.Add(Me.StopButton)
@@ -526,11 +526,11 @@
         Me.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = ResourceStrings2.GetString(1441342456)
-        Me.SecondGroup.ResumeLayout(False)
-        Me.SecondGroup.PerformLayout()
-        CType(Me.SecondImage, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.FirstGroup.ResumeLayout(False)
-        CType(Me.FirstImage, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MoveGroup.ResumeLayout(False)
+        Me.MoveGroup.PerformLayout()
+        CType(Me.MoveIcon, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.DeleteGroup.ResumeLayout(False)
+        CType(Me.DeleteIcon, System.ComponentModel.ISupportInitialize).EndInit()
         Me.RenameGroup.ResumeLayout(False)
         Me.RenameGroup.PerformLayout()
         CType(Me.RenameIcon, System.ComponentModel.ISupportInitialize).EndInit()

@@ -7,21 +7,21 @@ Friend NotInheritable Class DuplicateActionForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' ListChecked and ByteLevel are filled only by the full-list mode of StoreList, ScanFileLevel
-    ''' only by the checked mode; OldIndex holds file names and an empty entry marks a processed
+    ''' ListChecked and GroupIds are filled only by the full-list mode of StoreList, ListRows
+    ''' only by the checked mode; FileNames holds file names and an empty entry marks a processed
     ''' row.
     ''' </summary>
     Private ListChecked() As Boolean
-    Private ByteLevel() As Integer
-    Private OldIndex() As String
-    Private OldFullPath() As String
-    Private ScanFileLevel() As Integer
-    Private MoveItem As String
-    Private ListLevels As Integer
+    Private GroupIds() As Integer
+    Private FileNames() As String
+    Private FolderPaths() As String
+    Private ListRows() As Integer
+    Private ActionKind As String
+    Private CheckedCount As Integer
     Private Skipped As Integer
     Private Failures As Integer
     Private Success As Integer
-    Private DeleteFail As Integer
+    Private RemovedFolderCount As Integer
     Private Messagelist As String
     Private TargetFolder As String
     Private KeepStructure As Boolean
@@ -85,8 +85,8 @@ Friend NotInheritable Class DuplicateActionForm
     Private Sub LanguageChangeAction()
 
         Text = AppState.GetTranslation(10, String.Empty, String.Empty, String.Empty)
-        FirstGroup.Text = AppState.GetTranslation(13, String.Empty, String.Empty, String.Empty)
-        SecondGroup.Text = AppState.GetTranslation(32, String.Empty, String.Empty, String.Empty)
+        DeleteGroup.Text = AppState.GetTranslation(13, String.Empty, String.Empty, String.Empty)
+        MoveGroup.Text = AppState.GetTranslation(32, String.Empty, String.Empty, String.Empty)
         RenameGroup.Text = AppState.GetTranslation(194, String.Empty, String.Empty, String.Empty)
         HardlinkGroup.Text = AppState.GetTranslation(17, String.Empty, String.Empty, String.Empty)
         PrefixLabel.Text = AppState.GetTranslation(225, String.Empty, String.Empty, String.Empty)
@@ -95,7 +95,7 @@ Friend NotInheritable Class DuplicateActionForm
         DeleteRecycleCheck.Text = AppState.GetTranslation(11, String.Empty, String.Empty, String.Empty)
         RemoveEmptyCheck.Text = AppState.GetTranslation(12, String.Empty, String.Empty, String.Empty)
         DeleteButton.Text = AppState.GetTranslation(13, String.Empty, String.Empty, String.Empty)
-        StatusLabel.Text = AppState.GetTranslation(14, String.Empty, String.Empty, String.Empty)
+        MoveFolderLabel.Text = AppState.GetTranslation(14, String.Empty, String.Empty, String.Empty)
         RetainStructureCheck.Text = AppState.GetTranslation(15, String.Empty, String.Empty, String.Empty)
         MoveButton.Text = AppState.GetTranslation(16, String.Empty, String.Empty, String.Empty)
         Hints.SetToolTip(FolderButton, AppState.GetTranslation(19, String.Empty, String.Empty, String.Empty))
@@ -113,7 +113,7 @@ Friend NotInheritable Class DuplicateActionForm
     '//Save the settings and close the form...
     Private Sub CloseForm()
         ' Settings are stored before the form closes so the next opening restores them.
-        SaveButtonClick()
+        SaveSettings()
         Close()
     End Sub
 
@@ -122,7 +122,7 @@ Friend NotInheritable Class DuplicateActionForm
     End Sub
 
     '//Store the settings of the form...
-    Private Sub SaveButtonClick()
+    Private Sub SaveSettings()
         AppState.MoveFolderPath = MoveFolderText.Text
         AppState.RetainFileSystem = RetainStructureCheck.Checked
         AppState.DeleteToRecycleBin = DeleteRecycleCheck.Checked
@@ -135,15 +135,15 @@ Friend NotInheritable Class DuplicateActionForm
     '//Enable or disable the action buttons... 
     Private Sub ManageButtons()
 
-        Dim Selllevel As Integer = My.Forms.DC_Main.FileListView.CheckedIndices.Count
-        Dim SellSize As Double = 0
+        Dim SelectedCount As Integer = My.Forms.DC_Main.FileListView.CheckedIndices.Count
+        Dim SelectedSize As Double = 0
 
         For Each i As Integer In My.Forms.DC_Main.FileListView.CheckedIndices
             ' The byte size is read from the tag of column 2 and summed for the selection label.
-            SellSize += Val(My.Forms.DC_Main.FileListView.Items(i).SubItems(2).Tag)
+            SelectedSize += Val(My.Forms.DC_Main.FileListView.Items(i).SubItems(2).Tag)
         Next
 
-        If Selllevel = 0 Then
+        If SelectedCount = 0 Then
             SelectionLabel.Text = AppState.GetTranslation(20, String.Empty, String.Empty, String.Empty)
             DeleteButton.Enabled = False
             MoveButton.Enabled = False
@@ -151,7 +151,7 @@ Friend NotInheritable Class DuplicateActionForm
             RenameButton.Enabled = False
             HardlinkButton.Enabled = False
         Else
-            SelectionLabel.Text = AppState.GetTranslation(21, CStr(Selllevel), AppState.FormatFileSize(SellSize), String.Empty)
+            SelectionLabel.Text = AppState.GetTranslation(21, CStr(SelectedCount), AppState.FormatFileSize(SelectedSize), String.Empty)
             DeleteButton.Enabled = True
             MoveButton.Enabled = True
             CopyButton.Enabled = True
@@ -168,7 +168,7 @@ Friend NotInheritable Class DuplicateActionForm
     End Sub
 
     '//Check whether whole groups are selected and ask what to do
-    Private Function ManageListView(ByVal Dir As Boolean) As Boolean
+    Private Function ManageListView(ByVal HardLink As Boolean) As Boolean
 
         ' Both arrays are indexed by the group id in column 7, so every id must lie between 0 and
         ' AppState.GroupCount.
@@ -224,7 +224,7 @@ Friend NotInheritable Class DuplicateActionForm
         If Similar_Total > 0 Then
             ' A hard link needs an unchecked file of the same group as its target, so fully
             ' checked groups block this action; the other actions only ask for confirmation.
-            If Dir Then
+            If HardLink Then
                 MsgBox(AppState.GetTranslation(40, CStr(Similar_Total), String.Empty, String.Empty), MsgBoxStyle.Exclamation, AppState.GetTranslation(13, String.Empty, String.Empty, String.Empty))
                 Return False
             Else
@@ -244,8 +244,8 @@ Friend NotInheritable Class DuplicateActionForm
         ' while the worker runs.
         CloseButton.Visible = Cancel
         StopButton.Visible = Not Cancel
-        FirstGroup.Enabled = Cancel
-        SecondGroup.Enabled = Cancel
+        DeleteGroup.Enabled = Cancel
+        MoveGroup.Enabled = Cancel
         RenameGroup.Enabled = Cancel
         HardlinkGroup.Enabled = Cancel
         RemoveEmptyCheck.Enabled = Cancel
@@ -261,22 +261,22 @@ Friend NotInheritable Class DuplicateActionForm
 
         ' Saving first pushes the checkbox states into AppState, which the worker reads for the
         ' recycle bin and empty-folder choices.
-        Call SaveButtonClick()
+        Call SaveSettings()
 
         If ManageListView(False) Then
 
-            ListLevels = My.Forms.DC_Main.FileListView.CheckedIndices.Count
-            If MsgBox(AppState.GetTranslation(23, CStr(ListLevels), String.Empty, String.Empty), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, AppState.GetTranslation(13, String.Empty, String.Empty, String.Empty)) = MsgBoxResult.Yes Then
+            CheckedCount = My.Forms.DC_Main.FileListView.CheckedIndices.Count
+            If MsgBox(AppState.GetTranslation(23, CStr(CheckedCount), String.Empty, String.Empty), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, AppState.GetTranslation(13, String.Empty, String.Empty, String.Empty)) = MsgBoxResult.Yes Then
                 Call StoreList(True)
 
                 '//Change captions
                 My.Forms.DC_Main.StatusLabel.Text = AppState.GetTranslation(24, String.Empty, String.Empty, String.Empty)
                 SelectionLabel.Text = AppState.GetTranslation(24, String.Empty, String.Empty, String.Empty)
                 ProgressBar.Value = 0
-                ProgressBar.Maximum = ListLevels
+                ProgressBar.Maximum = CheckedCount
 
                 '//Set the variable to say that deleting is selected
-                MoveItem = ResourceStrings2.GetString(1441342350)
+                ActionKind = ResourceStrings2.GetString(1441342350)
                 ManageMovingVisual(False)
                 Worker.RunWorkerAsync()
             End If
@@ -299,12 +299,12 @@ Friend NotInheritable Class DuplicateActionForm
             Return
         End If
 
-        Call SaveButtonClick()
+        Call SaveSettings()
 
         If ManageListView(True) Then
 
-            ListLevels = My.Forms.DC_Main.FileListView.CheckedIndices.Count
-            If MsgBox(AppState.GetTranslation(34, CStr(ListLevels), String.Empty, String.Empty), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, AppState.GetTranslation(17, String.Empty, String.Empty, String.Empty)) = MsgBoxResult.Yes Then
+            CheckedCount = My.Forms.DC_Main.FileListView.CheckedIndices.Count
+            If MsgBox(AppState.GetTranslation(34, CStr(CheckedCount), String.Empty, String.Empty), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, AppState.GetTranslation(17, String.Empty, String.Empty, String.Empty)) = MsgBoxResult.Yes Then
                 ' The whole list is stored because the link targets are unchecked rows.
                 Call StoreList(False)
 
@@ -312,10 +312,10 @@ Friend NotInheritable Class DuplicateActionForm
                 My.Forms.DC_Main.StatusLabel.Text = AppState.GetTranslation(41, String.Empty, String.Empty, String.Empty)
                 SelectionLabel.Text = AppState.GetTranslation(41, String.Empty, String.Empty, String.Empty)
                 ProgressBar.Value = 0
-                ProgressBar.Maximum = ListLevels
+                ProgressBar.Maximum = CheckedCount
 
                 '//Set the variable to say that linking is selected
-                MoveItem = ResourceStrings2.GetString(1441342336)
+                ActionKind = ResourceStrings2.GetString(1441342336)
                 ManageMovingVisual(False)
                 Worker.RunWorkerAsync()
             End If
@@ -330,25 +330,25 @@ Friend NotInheritable Class DuplicateActionForm
             Return
         End If
 
-        Call SaveButtonClick()
+        Call SaveSettings()
 
         If ManageListView(False) Then
 
-            ListLevels = My.Forms.DC_Main.FileListView.CheckedIndices.Count
+            CheckedCount = My.Forms.DC_Main.FileListView.CheckedIndices.Count
             RenPre = RenamePrefixBox.Text
             RenSuf = RenameSuffixBox.Text
             ' With no prefix and no suffix the new name would equal the old one, so nothing runs.
             If (RenPre = String.Empty And RenSuf = String.Empty) Then Exit Sub
-            If MsgBox(AppState.GetTranslation(191, CStr(ListLevels), String.Empty, String.Empty), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, AppState.GetTranslation(194, String.Empty, String.Empty, String.Empty)) = MsgBoxResult.Yes Then
+            If MsgBox(AppState.GetTranslation(191, CStr(CheckedCount), String.Empty, String.Empty), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, AppState.GetTranslation(194, String.Empty, String.Empty, String.Empty)) = MsgBoxResult.Yes Then
                 Call StoreList(True)
 
                 My.Forms.DC_Main.StatusLabel.Text = AppState.GetTranslation(36, String.Empty, String.Empty, String.Empty)
                 SelectionLabel.Text = AppState.GetTranslation(36, String.Empty, String.Empty, String.Empty)
                 ProgressBar.Value = 0
-                ProgressBar.Maximum = ListLevels
+                ProgressBar.Maximum = CheckedCount
 
                 '//Set the variable to say that renaming is selected
-                MoveItem = ResourceStrings2.GetString(1441342363)
+                ActionKind = ResourceStrings2.GetString(1441342363)
                 ManageMovingVisual(False)
 
                 Worker.RunWorkerAsync()
@@ -365,7 +365,7 @@ Friend NotInheritable Class DuplicateActionForm
             Return
         End If
 
-        Call SaveButtonClick()
+        Call SaveSettings()
 
         ' CheckState converts to False only when Unchecked; Checked and Indeterminate both give
         ' True.
@@ -392,13 +392,13 @@ Friend NotInheritable Class DuplicateActionForm
 
         If ManageListView(False) Then
 
-            ListLevels = My.Forms.DC_Main.FileListView.CheckedIndices.Count
+            CheckedCount = My.Forms.DC_Main.FileListView.CheckedIndices.Count
 
             Dim ConfirmMessage As String
             If Move Then
-                ConfirmMessage = AppState.GetTranslation(35, CStr(ListLevels), String.Empty, String.Empty)
+                ConfirmMessage = AppState.GetTranslation(35, CStr(CheckedCount), String.Empty, String.Empty)
             Else
-                ConfirmMessage = AppState.GetTranslation(188, CStr(ListLevels), String.Empty, String.Empty)
+                ConfirmMessage = AppState.GetTranslation(188, CStr(CheckedCount), String.Empty, String.Empty)
             End If
 
             If MsgBox(ConfirmMessage, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, AppState.GetTranslation(16, String.Empty, String.Empty, String.Empty)) = MsgBoxResult.Yes Then
@@ -409,12 +409,12 @@ Friend NotInheritable Class DuplicateActionForm
                 My.Forms.DC_Main.StatusLabel.Text = AppState.GetTranslation(36, String.Empty, String.Empty, String.Empty)
                 SelectionLabel.Text = AppState.GetTranslation(36, String.Empty, String.Empty, String.Empty)
                 ProgressBar.Value = 0
-                ProgressBar.Maximum = ListLevels
+                ProgressBar.Maximum = CheckedCount
 
                 If Move Then
-                    MoveItem = ResourceStrings2.GetString(1441342030)
+                    ActionKind = ResourceStrings2.GetString(1441342030)
                 Else
-                    MoveItem = ResourceStrings2.GetString(1441342019)
+                    ActionKind = ResourceStrings2.GetString(1441342019)
                 End If
 
                 ManageMovingVisual(False)
@@ -432,12 +432,12 @@ Friend NotInheritable Class DuplicateActionForm
         Failures = 0
         Skipped = 0
         Success = 0
-        DeleteFail = 0
+        RemovedFolderCount = 0
         Messagelist = String.Empty
 
-        ' MoveItem picks the branch here and the summary texts in the completed handler; all
+        ' ActionKind picks the branch here and the summary texts in the completed handler; all
         ' compare against the same resource strings, so a value matching no case does no work.
-        Select Case MoveItem
+        Select Case ActionKind
             Case ResourceStrings2.GetString(1441342350)
                 Call DeleteAction()
             Case ResourceStrings2.GetString(1441342030)
@@ -471,29 +471,29 @@ Friend NotInheritable Class DuplicateActionForm
         Dim MoveMessage As String
 
         '//Update or remove the processed files in the list.
-        If Success > 0 And Not MoveItem = ResourceStrings2.GetString(1441342019) Then
-            ' Walk backwards so RemoveAt only shifts rows already handled; ScanFileLevel holds
+        If Success > 0 And Not ActionKind = ResourceStrings2.GetString(1441342019) Then
+            ' Walk backwards so RemoveAt only shifts rows already handled; ListRows holds
             ' list rows in ascending order, so each stored row stays valid as the loop moves down.
-            For i = OldIndex.Length - 1 To 0 Step -1
-                If MoveItem = ResourceStrings2.GetString(1441342363) Then
-                    My.Forms.DC_Main.FileListView.Items(ScanFileLevel(i)).Text = OldIndex(i)
-                ElseIf MoveItem = ResourceStrings2.GetString(1441342336) Then
+            For i = FileNames.Length - 1 To 0 Step -1
+                If ActionKind = ResourceStrings2.GetString(1441342363) Then
+                    My.Forms.DC_Main.FileListView.Items(ListRows(i)).Text = FileNames(i)
+                ElseIf ActionKind = ResourceStrings2.GetString(1441342336) Then
                     ' Hard-link mode stored the whole list, so i is the list row; the other modes
-                    ' map through ScanFileLevel.
-                    If OldIndex(i) = String.Empty Then
+                    ' map through ListRows.
+                    If FileNames(i) = String.Empty Then
                         ' Keep the main form's checked counter in step with the rows being
                         ' removed.
                         If My.Forms.DC_Main.FileListView.Items(i).Checked = True Then My.Forms.DC_Main.ListCheckedCount -= 1
                         My.Forms.DC_Main.FileListView.Items.RemoveAt(i)
                     End If
-                ElseIf OldIndex(i) = String.Empty Then
-                    If My.Forms.DC_Main.FileListView.Items(ScanFileLevel(i)).Checked = True Then My.Forms.DC_Main.ListCheckedCount -= 1
-                    My.Forms.DC_Main.FileListView.Items.RemoveAt(ScanFileLevel(i))
+                ElseIf FileNames(i) = String.Empty Then
+                    If My.Forms.DC_Main.FileListView.Items(ListRows(i)).Checked = True Then My.Forms.DC_Main.ListCheckedCount -= 1
+                    My.Forms.DC_Main.FileListView.Items.RemoveAt(ListRows(i))
                 End If
             Next
 
             ' Renaming keeps list membership, so orphan removal and row colouring are not needed.
-            If MoveItem <> ResourceStrings2.GetString(1441342363) Then
+            If ActionKind <> ResourceStrings2.GetString(1441342363) Then
                 If AppState.RemoveOrphans Then
                     ListViewHelpers.RemoveUniqueItems()
                 End If
@@ -513,7 +513,7 @@ Friend NotInheritable Class DuplicateActionForm
 
         If Failures > 0 Then
             '//Get the correct index of the language string to use
-            Select Case MoveItem
+            Select Case ActionKind
                 Case ResourceStrings2.GetString(1441342350)
                     MessageIndex = 27
                 Case ResourceStrings2.GetString(1441342030), ResourceStrings2.GetString(1441342019), ResourceStrings2.GetString(1441342363)
@@ -526,15 +526,15 @@ Friend NotInheritable Class DuplicateActionForm
             MoveMessage &= ResourceStrings2.GetString(1441345606)
         End If
 
-        If MoveItem = ResourceStrings2.GetString(1441342350) Then
+        If ActionKind = ResourceStrings2.GetString(1441342350) Then
             MoveMessage &= AppState.GetTranslation(29, CStr(Success), String.Empty, String.Empty)
         End If
 
-        If MoveItem = ResourceStrings2.GetString(1441342336) Then
+        If ActionKind = ResourceStrings2.GetString(1441342336) Then
             MoveMessage &= AppState.GetTranslation(43, CStr(Success), String.Empty, String.Empty)
         End If
 
-        If MoveItem = ResourceStrings2.GetString(1441342363) Then
+        If ActionKind = ResourceStrings2.GetString(1441342363) Then
             MoveMessage &= AppState.GetTranslation(193, CStr(Success), String.Empty, String.Empty)
         End If
 
@@ -547,18 +547,18 @@ Friend NotInheritable Class DuplicateActionForm
         End If
 
         '//Removed folders
-        If DeleteFail > 0 Then MoveMessage = MoveMessage & ResourceStrings2.GetString(1441345606) & AppState.GetTranslation(30, CStr(DeleteFail), String.Empty, String.Empty)
+        If RemovedFolderCount > 0 Then MoveMessage = MoveMessage & ResourceStrings2.GetString(1441345606) & AppState.GetTranslation(30, CStr(RemovedFolderCount), String.Empty, String.Empty)
 
         '//Enable the buttons...
         My.Forms.DC_Main.ResetButtons()
         My.Forms.DC_Main.StatusLabel.Text = AppState.GetTranslation(5, String.Empty, String.Empty, String.Empty)
 
         ' Copy and rename leave every row in the list, so the checked count does not change.
-        If Not (MoveItem = ResourceStrings2.GetString(1441342019) Or MoveItem = ResourceStrings2.GetString(1441342363)) Then
+        If Not (ActionKind = ResourceStrings2.GetString(1441342019) Or ActionKind = ResourceStrings2.GetString(1441342363)) Then
             My.Forms.DC_Main.UpdateCheckedCount(False)
         End If
 
-        Select Case MoveItem
+        Select Case ActionKind
             Case ResourceStrings2.GetString(1441342350)
                 MessageIndex = 31
             Case ResourceStrings2.GetString(1441342030), ResourceStrings2.GetString(1441342019)
@@ -575,7 +575,7 @@ Friend NotInheritable Class DuplicateActionForm
         End If
 
         '//If in move or copy mode, ask to view the directory...
-        If Success > 0 And (MoveItem = ResourceStrings2.GetString(1441342030) Or MoveItem = ResourceStrings2.GetString(1441342019)) Then
+        If Success > 0 And (ActionKind = ResourceStrings2.GetString(1441342030) Or ActionKind = ResourceStrings2.GetString(1441342019)) Then
             My.Forms.DC_Main.ResetButtons()
             '//Ask if you want to go to the directory...
             MoveMessage = String.Empty
@@ -601,20 +601,20 @@ Friend NotInheritable Class DuplicateActionForm
         '//Store only the checked files, or the whole list
         If Checked_Only Then
 
-            ' The arrays are sized from ListLevels, so every caller sets ListLevels to the checked
-            ' count before calling this; slot n maps back to list row ScanFileLevel(n).
-            ReDim OldIndex(ListLevels - 1)
-            ReDim OldFullPath(ListLevels - 1)
-            ReDim ScanFileLevel(ListLevels - 1)
+            ' The arrays are sized from CheckedCount, so every caller sets CheckedCount to the checked
+            ' count before calling this; slot n maps back to list row ListRows(n).
+            ReDim FileNames(CheckedCount - 1)
+            ReDim FolderPaths(CheckedCount - 1)
+            ReDim ListRows(CheckedCount - 1)
             Dim ii As Integer = 0
 
             For Each i As Integer In My.Forms.DC_Main.FileListView.CheckedIndices
                 With My.Forms.DC_Main.FileListView.Items(i)
                     ' Column 1 holds the folder and the item text the file name; the actions join
                     ' them with Path.Combine.
-                    OldFullPath(ii) = .SubItems(1).Text
-                    OldIndex(ii) = .Text
-                    ScanFileLevel(ii) = i
+                    FolderPaths(ii) = .SubItems(1).Text
+                    FileNames(ii) = .Text
+                    ListRows(ii) = i
                     ii = ii + 1
                 End With
             Next
@@ -623,19 +623,19 @@ Friend NotInheritable Class DuplicateActionForm
 
             Dim ListCount As Integer = My.Forms.DC_Main.FileListView.Items.Count - 1
 
-            ReDim OldIndex(ListCount)
-            ReDim OldFullPath(ListCount)
+            ReDim FileNames(ListCount)
+            ReDim FolderPaths(ListCount)
             ReDim ListChecked(ListCount)
-            ReDim ByteLevel(ListCount)
+            ReDim GroupIds(ListCount)
 
             For ij As Integer = 0 To ListCount
                 With My.Forms.DC_Main.FileListView.Items(ij)
-                    OldFullPath(ij) = .SubItems(1).Text
-                    OldIndex(ij) = .Text
+                    FolderPaths(ij) = .SubItems(1).Text
+                    FileNames(ij) = .Text
                     ListChecked(ij) = .Checked
                     ' Val yields 0 for text that does not start with a number, which then reads as
                     ' group 0.
-                    ByteLevel(ij) = CInt(Val(.SubItems(7).Text))
+                    GroupIds(ij) = CInt(Val(.SubItems(7).Text))
                 End With
             Next
 
@@ -644,81 +644,81 @@ Friend NotInheritable Class DuplicateActionForm
 
     Private Sub DeleteAction()
 
-        Dim ReturnLevel As Integer
-        Dim FilesColl As New ArrayList
+        Dim ReturnCode As Integer
+        Dim EmptyFolders As New ArrayList
         Dim i As Integer
-        Dim SplitLevel As String
+        Dim FilePath As String
 
-        For i = 0 To ListLevels - 1
+        For i = 0 To CheckedCount - 1
 
             ' Checked before each file, so a cancel stops between files.
             If Worker.CancellationPending Then
                 Exit For
             End If
 
-            SplitLevel = System.IO.Path.Combine(OldFullPath(i), OldIndex(i))
+            FilePath = System.IO.Path.Combine(FolderPaths(i), FileNames(i))
 
-            If AppState.IsProtectedPath(SplitLevel) Then
+            If AppState.IsProtectedPath(FilePath) Then
                 Skipped = Skipped + 1
-                Messagelist = Messagelist & ResourceStrings2.GetString(1441342079) & SplitLevel & ResourceStrings2.GetString(1441345606)
+                Messagelist = Messagelist & ResourceStrings2.GetString(1441342079) & FilePath & ResourceStrings2.GetString(1441345606)
             Else
                 Try
                     If AppState.DeleteToRecycleBin Then
-                        ReturnLevel = ShellFileHelper.RecycleSilently(SplitLevel)
+                        ReturnCode = ShellFileHelper.RecycleSilently(FilePath)
                     Else
-                        ReturnLevel = ShellFileHelper.DeleteSilently(SplitLevel)
+                        ReturnCode = ShellFileHelper.DeleteSilently(FilePath)
                     End If
                 Catch ex As Exception
-                    ReturnLevel = -1
+                    ReturnCode = -1
                 End Try
 
                 ' A failed call whose file is gone anyway counts as a success.
-                If ReturnLevel <> 0 Then
-                    If Not IO.File.Exists(SplitLevel) Then
-                        ReturnLevel = 0
+                If ReturnCode <> 0 Then
+                    If Not IO.File.Exists(FilePath) Then
+                        ReturnCode = 0
                     Else
-                        Messagelist = Messagelist & ResourceStrings2.GetString(1441341956) & SplitLevel & ResourceStrings2.GetString(1441341971) & ShellFileHelper.GetErrorText(ReturnLevel) & ResourceStrings2.GetString(1441345606)
+                        Messagelist = Messagelist & ResourceStrings2.GetString(1441341956) & FilePath & ResourceStrings2.GetString(1441341971) & ShellFileHelper.GetErrorText(ReturnCode) & ResourceStrings2.GetString(1441345606)
                     End If
                 End If
-                If ReturnLevel <> 0 Then
+                If ReturnCode <> 0 Then
                     Failures = Failures + 1
                 Else
                     Success = Success + 1
                     ' An empty name marks the row for removal from the list when the run
                     ' completes.
-                    OldIndex(i) = String.Empty
+                    FileNames(i) = String.Empty
                     If AppState.RemoveEmptyFolders Then
                         ' The folder is recorded when it is reported empty right after this file
                         ' went.
-                        If FileSystemNative.IsDirectoryEmpty(OldFullPath(i)) Then FilesColl.Add(OldFullPath(i))
+                        If FileSystemNative.IsDirectoryEmpty(FolderPaths(i)) Then EmptyFolders.Add(FolderPaths(i))
                     End If
                 End If
             End If
 
-            ' Progress carries a file count, not a percentage; ProgressBar.Maximum is ListLevels,
+            ' Progress carries a file count, not a percentage; ProgressBar.Maximum is CheckedCount,
             ' so 3 files done out of 10 shows as 3 of 10.
             Worker.ReportProgress(i + 1)
 
         Next
 
-        DeleteFail = RemoveEmptyFolders(FilesColl)
+        RemovedFolderCount = RemoveEmptyFolders(EmptyFolders)
 
     End Sub
 
-    Public Function RemoveEmptyFolders(ByVal FilesColl As ArrayList) As Integer
+    Public Function RemoveEmptyFolders(ByVal EmptyFolders As ArrayList) As Integer
 
         Dim RemovedCount As Integer = 0
         Dim DirectoryDelete As String
 
         '//First sort the list to make deleting easier
-        If FilesColl.Count > 0 And AppState.RemoveEmptyFolders Then
+        If EmptyFolders.Count > 0 And AppState.RemoveEmptyFolders Then
             ' After an ascending sort a parent sorts before its subfolders, so walking backwards
             ' visits deeper folders first and a parent can be emptied before it is reached.
-            FilesColl.Sort()
+            EmptyFolders.Sort()
             '//Then check and potentially delete the folder if it's empty...
 
-            For a As Integer = FilesColl.Count - 1 To 0 Step -1
-                DirectoryDelete = CStr(FilesColl(a))
+            For a As Integer = EmptyFolders.Count - 1 To 0 Step -1
+                DirectoryDelete = CStr(EmptyFolders(a))
 
                 '//If it's got a separator at the end then remove it...
                 If Strings.Right(DirectoryDelete, 1) = ResourceStrings2.GetString(1441346461) Then
@@ -738,58 +738,56 @@ Friend NotInheritable Class DuplicateActionForm
 
         End If
 
-        ' The number of removed folders, which the callers store in DeleteFail for the summary.
+        ' The number of removed folders, which the callers store in RemovedFolderCount for the summary.
         Return RemovedCount
 
     End Function
 
     Private Sub CopyAction(ByVal MoveFiles As Boolean)
 
-        Dim SplitLevelMove As String
-        Dim FilesColl As New ArrayList
-        Dim ReturnLevel As Integer
-        Dim SplitLevel As String
+        Dim EmptyFolders As New ArrayList
+        Dim ReturnCode As Integer
+        Dim FilePath As String
         Dim i As Integer
 
-        For i = 0 To ListLevels - 1
+        For i = 0 To CheckedCount - 1
 
             If Worker.CancellationPending Then
                 Exit For
             End If
 
-            SplitLevel = System.IO.Path.Combine(OldFullPath(i), OldIndex(i))
-            SplitLevelMove = System.IO.Path.Combine(TargetFolder, OldIndex(i))
+            FilePath = System.IO.Path.Combine(FolderPaths(i), FileNames(i))
 
             ' Only moves are checked against protected paths, because a copy leaves the source in
             ' place.
-            If MoveFiles And AppState.IsProtectedPath(SplitLevel) Then
+            If MoveFiles And AppState.IsProtectedPath(FilePath) Then
                 Skipped = Skipped + 1
-                Messagelist = Messagelist & ResourceStrings2.GetString(1441342079) & SplitLevel & ResourceStrings2.GetString(1441345606)
+                Messagelist = Messagelist & ResourceStrings2.GetString(1441342079) & FilePath & ResourceStrings2.GetString(1441345606)
             Else
                 If KeepStructure Then
-                    ReturnLevel = MoveCopyFileWithStructure(SplitLevel, TargetFolder, MoveFiles)
+                    ReturnCode = MoveCopyFileWithStructure(FilePath, TargetFolder, MoveFiles)
                 ElseIf MoveFiles Then
                     ' The flags run the shell operation without progress, prompts or error
                     ' dialogs, and rename on a name clash instead of overwriting.
-                    ReturnLevel = ShellFileHelper.MovePath(SplitLevel, TargetFolder, ShellFileHelper.FileOperationFlags.FOF_SILENT Or ShellFileHelper.FileOperationFlags.FOF_RENAMEONCOLLISION Or ShellFileHelper.FileOperationFlags.FOF_NOCONFIRMATION Or ShellFileHelper.FileOperationFlags.FOF_NOERRORUI)
+                    ReturnCode = ShellFileHelper.MovePath(FilePath, TargetFolder, ShellFileHelper.FileOperationFlags.FOF_SILENT Or ShellFileHelper.FileOperationFlags.FOF_RENAMEONCOLLISION Or ShellFileHelper.FileOperationFlags.FOF_NOCONFIRMATION Or ShellFileHelper.FileOperationFlags.FOF_NOERRORUI)
                 Else
-                    ReturnLevel = ShellFileHelper.CopyPath(SplitLevel, TargetFolder, ShellFileHelper.FileOperationFlags.FOF_SILENT Or ShellFileHelper.FileOperationFlags.FOF_RENAMEONCOLLISION Or ShellFileHelper.FileOperationFlags.FOF_NOCONFIRMATION Or ShellFileHelper.FileOperationFlags.FOF_NOERRORUI)
+                    ReturnCode = ShellFileHelper.CopyPath(FilePath, TargetFolder, ShellFileHelper.FileOperationFlags.FOF_SILENT Or ShellFileHelper.FileOperationFlags.FOF_RENAMEONCOLLISION Or ShellFileHelper.FileOperationFlags.FOF_NOCONFIRMATION Or ShellFileHelper.FileOperationFlags.FOF_NOERRORUI)
                 End If
 
-                If ReturnLevel <> 0 Then
+                If ReturnCode <> 0 Then
                     Failures = Failures + 1
-                    Messagelist = Messagelist & ResourceStrings2.GetString(1441341989) & SplitLevel & ResourceStrings2.GetString(1441341971) & ShellFileHelper.GetErrorText(ReturnLevel) & ResourceStrings2.GetString(1441345606)
+                    Messagelist = Messagelist & ResourceStrings2.GetString(1441341989) & FilePath & ResourceStrings2.GetString(1441341971) & ShellFileHelper.GetErrorText(ReturnCode) & ResourceStrings2.GetString(1441345606)
                 Else
                     '//Add to the success count for every successful move or copy
                     Success = Success + 1
                     ' Copied files stay in the list; only moved rows are marked for removal.
                     If MoveFiles Then
-                        OldIndex(i) = String.Empty
+                        FileNames(i) = String.Empty
                     End If
 
                     '//When moving, remember the folder for the empty folder check...
-                    If AppState.RemoveEmptyFolders And MoveFiles AndAlso FileSystemNative.IsDirectoryEmpty(OldFullPath(i)) Then
-                        FilesColl.Add(OldFullPath(i))
+                    If AppState.RemoveEmptyFolders And MoveFiles AndAlso FileSystemNative.IsDirectoryEmpty(FolderPaths(i)) Then
+                        EmptyFolders.Add(FolderPaths(i))
                     End If
                 End If
             End If
@@ -800,7 +798,7 @@ Friend NotInheritable Class DuplicateActionForm
 
         If MoveFiles Then
             '//Delete any folder that was affected
-            DeleteFail = RemoveEmptyFolders(FilesColl)
+            RemovedFolderCount = RemoveEmptyFolders(EmptyFolders)
         End If
 
     End Sub
@@ -808,7 +806,7 @@ Friend NotInheritable Class DuplicateActionForm
     '//Move or copy a file, recreating its folder structure in the target folder
     Private Function MoveCopyFileWithStructure(ByRef SourceFile As String, ByRef TargetRoot As String, ByVal MoveFiles As Boolean) As Integer
 
-        Dim ReturnLevel As Integer
+        Dim ReturnCode As Integer
         Dim i As Integer
         ' Parts(0) is the drive part and the last part the file name, so only the folders in
         ' between are recreated. Example: C:\a\b\f.txt under D:\T creates D:\T\a and D:\T\a\b,
@@ -831,12 +829,12 @@ Friend NotInheritable Class DuplicateActionForm
         End While
 
         If MoveFiles Then
-            ReturnLevel = ShellFileHelper.MovePath(SourceFile, System.IO.Path.Combine(TargetPath, FileName), ShellFileHelper.FileOperationFlags.FOF_SILENT Or ShellFileHelper.FileOperationFlags.FOF_RENAMEONCOLLISION Or ShellFileHelper.FileOperationFlags.FOF_NOCONFIRMATION Or ShellFileHelper.FileOperationFlags.FOF_NOERRORUI)
+            ReturnCode = ShellFileHelper.MovePath(SourceFile, System.IO.Path.Combine(TargetPath, FileName), ShellFileHelper.FileOperationFlags.FOF_SILENT Or ShellFileHelper.FileOperationFlags.FOF_RENAMEONCOLLISION Or ShellFileHelper.FileOperationFlags.FOF_NOCONFIRMATION Or ShellFileHelper.FileOperationFlags.FOF_NOERRORUI)
         Else
-            ReturnLevel = ShellFileHelper.CopyPath(SourceFile, System.IO.Path.Combine(TargetPath, FileName), ShellFileHelper.FileOperationFlags.FOF_SILENT Or ShellFileHelper.FileOperationFlags.FOF_RENAMEONCOLLISION Or ShellFileHelper.FileOperationFlags.FOF_NOCONFIRMATION Or ShellFileHelper.FileOperationFlags.FOF_NOERRORUI)
+            ReturnCode = ShellFileHelper.CopyPath(SourceFile, System.IO.Path.Combine(TargetPath, FileName), ShellFileHelper.FileOperationFlags.FOF_SILENT Or ShellFileHelper.FileOperationFlags.FOF_RENAMEONCOLLISION Or ShellFileHelper.FileOperationFlags.FOF_NOCONFIRMATION Or ShellFileHelper.FileOperationFlags.FOF_NOERRORUI)
         End If
 
-        Return ReturnLevel
+        Return ReturnCode
 
     End Function
 
@@ -844,8 +842,8 @@ Friend NotInheritable Class DuplicateActionForm
     Private Sub HardlinkAction()
 
         Dim GroupId As Integer
-        Dim ReturnLevel As Integer
-        Dim SplitLevel As String
+        Dim ReturnCode As Integer
+        Dim FilePath As String
         Dim j As Integer
         Dim LinkResult As Integer
         Dim MatchPath As String
@@ -855,7 +853,7 @@ Friend NotInheritable Class DuplicateActionForm
 
         ' The whole list was stored, so i is the list row itself; ListChecked picks the rows to
         ' replace and unchecked rows serve as link targets.
-        For i As Integer = 0 To UBound(OldIndex)
+        For i As Integer = 0 To UBound(FileNames)
 
             If Worker.CancellationPending Then
                 Exit For
@@ -863,40 +861,40 @@ Friend NotInheritable Class DuplicateActionForm
 
             If ListChecked(i) Then
                 Processed = Processed + 1
-                SplitLevel = System.IO.Path.Combine(OldFullPath(i), OldIndex(i))
+                FilePath = System.IO.Path.Combine(FolderPaths(i), FileNames(i))
                 ' The link is built under a temporary name beside the original, so the original is
                 ' deleted only after a link exists; the temporary link is then renamed to the
                 ' original name.
-                TempPath = System.IO.Path.Combine(OldFullPath(i), ResourceStrings2.GetString(1441342157) & OldIndex(i))
+                TempPath = System.IO.Path.Combine(FolderPaths(i), ResourceStrings2.GetString(1441342157) & FileNames(i))
 
-                If AppState.IsProtectedPath(SplitLevel) Then
+                If AppState.IsProtectedPath(FilePath) Then
                     Skipped = Skipped + 1
-                    Messagelist = Messagelist & ResourceStrings2.GetString(1441342079) & SplitLevel & ResourceStrings2.GetString(1441345606)
+                    Messagelist = Messagelist & ResourceStrings2.GetString(1441342079) & FilePath & ResourceStrings2.GetString(1441345606)
                 Else
                     MatchPath = String.Empty
-                    GroupId = ByteLevel(i)
+                    GroupId = GroupIds(i)
 
                     '//Find an unchecked file of the same group to link to
-                    For j = 0 To UBound(OldIndex)
+                    For j = 0 To UBound(FileNames)
                         ' The first unchecked member of the group becomes the link target; with
                         ' none found, the file counts as a failure and stays in place.
-                        If Not ListChecked(j) And ByteLevel(j) = GroupId Then
-                            MatchPath = System.IO.Path.Combine(OldFullPath(j), OldIndex(j))
+                        If Not ListChecked(j) And GroupIds(j) = GroupId Then
+                            MatchPath = System.IO.Path.Combine(FolderPaths(j), FileNames(j))
                             Exit For
                         End If
                     Next
 
                     If MatchPath <> String.Empty Then
                         Try
-                            System.IO.File.Move(SplitLevel, SplitLevel)
+                            System.IO.File.Move(FilePath, FilePath)
                             ' A zero result is treated as failure and the original file is kept.
                             LinkResult = CInt(HardLinkUtils.CreateHardLink(TempPath & ResourceStrings2.GetString(1441343083), MatchPath & ResourceStrings2.GetString(1441343083), IntPtr.Zero))
                             If LinkResult = 0 Then
-                                Messagelist = Messagelist & ResourceStrings2.GetString(1441342147) & SplitLevel & ResourceStrings2.GetString(1441345606)
+                                Messagelist = Messagelist & ResourceStrings2.GetString(1441342147) & FilePath & ResourceStrings2.GetString(1441345606)
                             End If
                         Catch ex As Exception
                             LinkResult = 0
-                            Messagelist = Messagelist & ResourceStrings2.GetString(1441342184) & SplitLevel & ResourceStrings2.GetString(1441341971) & ex.Message & ResourceStrings2.GetString(1441345606)
+                            Messagelist = Messagelist & ResourceStrings2.GetString(1441342184) & FilePath & ResourceStrings2.GetString(1441341971) & ex.Message & ResourceStrings2.GetString(1441345606)
                         End Try
 
                         If LinkResult <> 0 Then
@@ -910,18 +908,18 @@ Friend NotInheritable Class DuplicateActionForm
 
                             If Not RenameFailed Then
                                 Try
-                                    ReturnLevel = ShellFileHelper.DeleteSilently(SplitLevel)
-                                    System.IO.File.Move(TempPath, SplitLevel)
+                                    ReturnCode = ShellFileHelper.DeleteSilently(FilePath)
+                                    System.IO.File.Move(TempPath, FilePath)
                                     Success = Success + 1
-                                    OldIndex(i) = String.Empty
+                                    FileNames(i) = String.Empty
                                 Catch ex As Exception
                                     ' A nonzero delete result means the original could not be
                                     ' removed, and the temporary link is removed so no extra file
                                     ' is left beside it; otherwise the failure came from renaming
                                     ' the link into place, and the link, now the only copy, stays.
-                                    If ReturnLevel <> 0 Then
+                                    If ReturnCode <> 0 Then
                                         ShellFileHelper.DeleteSilently(TempPath)
-                                        Messagelist = Messagelist & ResourceStrings2.GetString(1441341956) & SplitLevel & ResourceStrings2.GetString(1441341971) & ShellFileHelper.GetErrorText(ReturnLevel) & ResourceStrings2.GetString(1441345606)
+                                        Messagelist = Messagelist & ResourceStrings2.GetString(1441341956) & FilePath & ResourceStrings2.GetString(1441341971) & ShellFileHelper.GetErrorText(ReturnCode) & ResourceStrings2.GetString(1441345606)
                                     Else
                                         Messagelist = Messagelist & ResourceStrings2.GetString(1441341956) & TempPath & ResourceStrings2.GetString(1441341971) & ex.Message & ResourceStrings2.GetString(1441345606)
                                     End If
@@ -963,35 +961,35 @@ Friend NotInheritable Class DuplicateActionForm
     '//Start renaming files...
     Private Sub RenameAction()
 
-        Dim OFP As String
+        Dim OldName As String
         Dim IsError As Integer
-        Dim SplitLevel As String
-        Dim SplitMessage As String = String.Empty
+        Dim FilePath As String
+        Dim NewName As String = String.Empty
         Dim i As Integer
 
-        For i = 0 To ListLevels - 1
+        For i = 0 To CheckedCount - 1
 
             If Worker.CancellationPending Then
                 Exit For
             End If
 
-            OFP = OldIndex(i)
-            SplitLevel = System.IO.Path.Combine(OldFullPath(i), OldIndex(i))
+            OldName = FileNames(i)
+            FilePath = System.IO.Path.Combine(FolderPaths(i), FileNames(i))
 
-            If AppState.IsProtectedPath(SplitLevel) Then
+            If AppState.IsProtectedPath(FilePath) Then
                 Skipped = Skipped + 1
-                Messagelist = Messagelist & ResourceStrings2.GetString(1441342079) & SplitLevel & ResourceStrings2.GetString(1441345606)
+                Messagelist = Messagelist & ResourceStrings2.GetString(1441342079) & FilePath & ResourceStrings2.GetString(1441345606)
             Else
                 '//Now do the file name
-                SplitMessage = RenPre & System.IO.Path.GetFileNameWithoutExtension(OFP) & RenSuf & System.IO.Path.GetExtension(OFP)
+                NewName = RenPre & System.IO.Path.GetFileNameWithoutExtension(OldName) & RenSuf & System.IO.Path.GetExtension(OldName)
                 IsError = 0
                 Try
                     ' Example: prefix old_, suffix _2 and photo.jpg give old_photo_2.jpg in the
                     ' same folder; the extension stays last.
-                    System.IO.File.Move(SplitLevel, System.IO.Path.Combine(OldFullPath(i), SplitMessage))
+                    System.IO.File.Move(FilePath, System.IO.Path.Combine(FolderPaths(i), NewName))
                 Catch ex As Exception
                     IsError = 1
-                    Messagelist = Messagelist & ResourceStrings2.GetString(1441342105) & SplitLevel & ResourceStrings2.GetString(1441341971) & ex.Message & ResourceStrings2.GetString(1441345606)
+                    Messagelist = Messagelist & ResourceStrings2.GetString(1441342105) & FilePath & ResourceStrings2.GetString(1441341971) & ex.Message & ResourceStrings2.GetString(1441345606)
                 End Try
 
                 If IsError <> 0 Then
@@ -1000,7 +998,7 @@ Friend NotInheritable Class DuplicateActionForm
                     Success = Success + 1
                     ' The new name is kept so the completed handler can write it into the list
                     ' row.
-                    OldIndex(i) = SplitMessage
+                    FileNames(i) = NewName
                 End If
             End If
 

@@ -36,17 +36,17 @@ Partial Class Options
         Me.DLGroupBox = New System.Windows.Forms.GroupBox()
         Me.CheckedFontBtn = New System.Windows.Forms.Button()
         Me.CheckedFontLbl = New System.Windows.Forms.Label()
-        Me.lbl2 = New System.Windows.Forms.Label()
+        Me.CheckedFontTitleLbl = New System.Windows.Forms.Label()
         Me.SelFontBtn = New System.Windows.Forms.Button()
         Me.ListFontLbl = New System.Windows.Forms.Label()
-        Me.Lbl1 = New System.Windows.Forms.Label()
+        Me.ListFontTitleLbl = New System.Windows.Forms.Label()
         Me.FontDialog1 = New System.Windows.Forms.FontDialog()
-        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.FileOpsGroupBox = New System.Windows.Forms.GroupBox()
         Me.HashTypeCombo = New System.Windows.Forms.ComboBox()
         Me.HashTypeLbl = New System.Windows.Forms.Label()
         Me.GenGroupBox.SuspendLayout()
         Me.DLGroupBox.SuspendLayout()
-        Me.GroupBox1.SuspendLayout()
+        Me.FileOpsGroupBox.SuspendLayout()
         Me.SuspendLayout()
         '
         'GenGroupBox
@@ -136,10 +136,10 @@ Partial Class Options
         '
         Me.DLGroupBox.Controls.Add(Me.CheckedFontBtn)
         Me.DLGroupBox.Controls.Add(Me.CheckedFontLbl)
-        Me.DLGroupBox.Controls.Add(Me.lbl2)
+        Me.DLGroupBox.Controls.Add(Me.CheckedFontTitleLbl)
         Me.DLGroupBox.Controls.Add(Me.SelFontBtn)
         Me.DLGroupBox.Controls.Add(Me.ListFontLbl)
-        Me.DLGroupBox.Controls.Add(Me.Lbl1)
+        Me.DLGroupBox.Controls.Add(Me.ListFontTitleLbl)
         Me.DLGroupBox.Controls.Add(Me.LRBackBtn2)
         Me.DLGroupBox.Controls.Add(Me.LRBackLbl1)
         Me.DLGroupBox.Controls.Add(Me.LRBackBtn1)
@@ -169,19 +169,19 @@ Partial Class Options
         Me.CheckedFontLbl.TabIndex = 50
         Me.CheckedFontLbl.Text = "Label Font"
         '
-        'lbl2
+        'CheckedFontTitleLbl
         '
-        Me.lbl2.BackColor = System.Drawing.Color.Transparent
-        Me.lbl2.Cursor = System.Windows.Forms.Cursors.Default
-        Me.lbl2.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl2.ForeColor = System.Drawing.Color.Black
-        Me.lbl2.Location = New System.Drawing.Point(6, 130)
-        Me.lbl2.Name = "lbl2"
-        Me.lbl2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lbl2.Size = New System.Drawing.Size(122, 13)
-        Me.lbl2.TabIndex = 49
-        Me.lbl2.Text = "Checked Files Label Font"
-        Me.lbl2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.CheckedFontTitleLbl.BackColor = System.Drawing.Color.Transparent
+        Me.CheckedFontTitleLbl.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckedFontTitleLbl.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckedFontTitleLbl.ForeColor = System.Drawing.Color.Black
+        Me.CheckedFontTitleLbl.Location = New System.Drawing.Point(6, 130)
+        Me.CheckedFontTitleLbl.Name = "lbl2"
+        Me.CheckedFontTitleLbl.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckedFontTitleLbl.Size = New System.Drawing.Size(122, 13)
+        Me.CheckedFontTitleLbl.TabIndex = 49
+        Me.CheckedFontTitleLbl.Text = "Checked Files Label Font"
+        Me.CheckedFontTitleLbl.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'SelFontBtn
         '
@@ -201,30 +201,30 @@ Partial Class Options
         Me.ListFontLbl.TabIndex = 47
         Me.ListFontLbl.Text = "Label Font"
         '
-        'Lbl1
+        'ListFontTitleLbl
         '
-        Me.Lbl1.BackColor = System.Drawing.Color.Transparent
-        Me.Lbl1.Cursor = System.Windows.Forms.Cursors.Default
-        Me.Lbl1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Lbl1.ForeColor = System.Drawing.Color.Black
-        Me.Lbl1.Location = New System.Drawing.Point(6, 103)
-        Me.Lbl1.Name = "Lbl1"
-        Me.Lbl1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Lbl1.Size = New System.Drawing.Size(122, 13)
-        Me.Lbl1.TabIndex = 46
-        Me.Lbl1.Text = "All Files Label Font"
-        Me.Lbl1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.ListFontTitleLbl.BackColor = System.Drawing.Color.Transparent
+        Me.ListFontTitleLbl.Cursor = System.Windows.Forms.Cursors.Default
+        Me.ListFontTitleLbl.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ListFontTitleLbl.ForeColor = System.Drawing.Color.Black
+        Me.ListFontTitleLbl.Location = New System.Drawing.Point(6, 103)
+        Me.ListFontTitleLbl.Name = "Lbl1"
+        Me.ListFontTitleLbl.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.ListFontTitleLbl.Size = New System.Drawing.Size(122, 13)
+        Me.ListFontTitleLbl.TabIndex = 46
+        Me.ListFontTitleLbl.Text = "All Files Label Font"
+        Me.ListFontTitleLbl.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'GroupBox1
+        'FileOpsGroupBox
         '
-        Me.GroupBox1.Controls.Add(Me.HashTypeCombo)
-        Me.GroupBox1.Controls.Add(Me.HashTypeLbl)
-        Me.GroupBox1.Location = New System.Drawing.Point(12, 99)
-        Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(368, 81)
-        Me.GroupBox1.TabIndex = 1
-        Me.GroupBox1.TabStop = False
-        Me.GroupBox1.Text = "File Operations"
+        Me.FileOpsGroupBox.Controls.Add(Me.HashTypeCombo)
+        Me.FileOpsGroupBox.Controls.Add(Me.HashTypeLbl)
+        Me.FileOpsGroupBox.Location = New System.Drawing.Point(12, 99)
+        Me.FileOpsGroupBox.Name = "GroupBox1"
+        Me.FileOpsGroupBox.Size = New System.Drawing.Size(368, 81)
+        Me.FileOpsGroupBox.TabIndex = 1
+        Me.FileOpsGroupBox.TabStop = False
+        Me.FileOpsGroupBox.Text = "File Operations"
         '
         'HashTypeCombo
         '
@@ -250,7 +250,7 @@ Partial Class Options
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(393, 415)
-        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.FileOpsGroupBox)
         Me.Controls.Add(Me.DLGroupBox)
         Me.Controls.Add(Me.Cancel)
         Me.Controls.Add(Me.OKBtn)
@@ -266,8 +266,8 @@ Partial Class Options
         Me.GenGroupBox.PerformLayout()
         Me.DLGroupBox.ResumeLayout(False)
         Me.DLGroupBox.PerformLayout()
-        Me.GroupBox1.ResumeLayout(False)
-        Me.GroupBox1.PerformLayout()
+        Me.FileOpsGroupBox.ResumeLayout(False)
+        Me.FileOpsGroupBox.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
@@ -284,12 +284,12 @@ Partial Class Options
     Friend WithEvents optConfirmExit As System.Windows.Forms.CheckBox
     Friend WithEvents CheckedFontBtn As System.Windows.Forms.Button
     Friend WithEvents CheckedFontLbl As System.Windows.Forms.Label
-    Public WithEvents lbl2 As System.Windows.Forms.Label
+    Public WithEvents CheckedFontTitleLbl As System.Windows.Forms.Label
     Friend WithEvents SelFontBtn As System.Windows.Forms.Button
     Friend WithEvents ListFontLbl As System.Windows.Forms.Label
-    Public WithEvents Lbl1 As System.Windows.Forms.Label
+    Public WithEvents ListFontTitleLbl As System.Windows.Forms.Label
     Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
-    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents FileOpsGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents HashTypeLbl As System.Windows.Forms.Label
     Friend WithEvents HashTypeCombo As System.Windows.Forms.ComboBox
 End Class

@@ -7,13 +7,13 @@ Public Class Options
     ''' Set only when a colour dialog returns OK. SaveSettings reads it to decide whether to
     ''' recolour the listed files.
     ''' </summary>
-    Private _optchange As Boolean = False
+    Private _colorChanged As Boolean = False
     ''' <summary>
     ''' Pending fonts are held here and written to AppState only by SaveSettings. Cancel therefore
     ''' leaves the current fonts unchanged.
     ''' </summary>
-    Private int1 As Font
-    Private int2 As Font
+    Private PendingListFont As Font
+    Private PendingCheckedFont As Font
 
     Public Sub New()
 
@@ -31,8 +31,8 @@ Public Class Options
         LRBackBtn2.BackColor = AppState.SecondaryListColor
         ListFontLbl.Text = FontString(AppState.ListFont)
         CheckedFontLbl.Text = FontString(AppState.CheckedListFont)
-        int1 = AppState.ListFont
-        int2 = AppState.CheckedListFont
+        PendingListFont = AppState.ListFont
+        PendingCheckedFont = AppState.CheckedListFont
 
         ' Items are added only on the first load. Their order matters because SelectedIndex is
         ' stored as AppState.HashType, with MD5 = 0 through SHA 512 = 3.
@@ -51,7 +51,7 @@ Public Class Options
     Private Sub LoadLanguage()
         Me.Text = AppState.GetTranslation(109, String.Empty, String.Empty, String.Empty)
         GenGroupBox.Text = AppState.GetTranslation(231, String.Empty, String.Empty, String.Empty)
-        GroupBox1.Text = AppState.GetTranslation(229, String.Empty, String.Empty, String.Empty)
+        FileOpsGroupBox.Text = AppState.GetTranslation(229, String.Empty, String.Empty, String.Empty)
         DLGroupBox.Text = AppState.GetTranslation(24, String.Empty, String.Empty, String.Empty)
         optConfirmExit.Text = AppState.GetTranslation(233, String.Empty, String.Empty, String.Empty)
         optShowSplashChk.Text = AppState.GetTranslation(232, String.Empty, String.Empty, String.Empty)
@@ -60,8 +60,8 @@ Public Class Options
         HashTypeLbl.Text = AppState.GetTranslation(234, String.Empty, String.Empty, String.Empty)
         LRBackLbl1.Text = AppState.GetTranslation(235, String.Empty, String.Empty, String.Empty) & " "
         LRBackLbl2.Text = AppState.GetTranslation(235, String.Empty, String.Empty, String.Empty) & " "
-        Lbl1.Text = AppState.GetTranslation(236, String.Empty, String.Empty, String.Empty)
-        lbl2.Text = AppState.GetTranslation(237, String.Empty, String.Empty, String.Empty)
+        ListFontTitleLbl.Text = AppState.GetTranslation(236, String.Empty, String.Empty, String.Empty)
+        CheckedFontTitleLbl.Text = AppState.GetTranslation(237, String.Empty, String.Empty, String.Empty)
     End Sub
 
     Private Sub OKBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKBtn.Click
@@ -81,59 +81,59 @@ Public Class Options
         My.Settings.ConfirmExit = optConfirmExit.Checked
         AppState.PrimaryListColor = LRBackBtn1.BackColor
         AppState.SecondaryListColor = LRBackBtn2.BackColor
-        AppState.ListFont = int1
-        AppState.CheckedListFont = int2
+        AppState.ListFont = PendingListFont
+        AppState.CheckedListFont = PendingCheckedFont
         AppState.HashType = HashTypeCombo.SelectedIndex
 
-        ' Only colour picks set _optchange, so a font change alone never recolours the list.
+        ' Only colour picks set _colorChanged, so a font change alone never recolours the list.
         ' AndAlso skips reading the list view when no colour changed.
-        If _optchange AndAlso My.Forms.DC_Main.FileListView.Items.Count > 0 Then
+        If _colorChanged AndAlso My.Forms.DC_Main.FileListView.Items.Count > 0 Then
             ListViewHelpers.ColorAlternateRows()
         End If
     End Sub
-    Private Sub LRBackCBtn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LRBackBtn1.Click
+    Private Sub LRBackBtn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LRBackBtn1.Click
         Dim dialog = ColorDialog1
         dialog.Color = LRBackBtn1.BackColor
 
-        ' On Cancel the button colour and _optchange keep their values.
+        ' On Cancel the button colour and _colorChanged keep their values.
         If dialog.ShowDialog() = DialogResult.OK Then
             LRBackBtn1.BackColor = dialog.Color
-            _optchange = True
+            _colorChanged = True
         End If
         dialog = Nothing
     End Sub
 
-    Private Sub LRBackCBtn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LRBackBtn2.Click
+    Private Sub LRBackBtn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LRBackBtn2.Click
         Dim dialog = ColorDialog1
         dialog.Color = LRBackBtn2.BackColor
 
         If dialog.ShowDialog() = DialogResult.OK Then
             LRBackBtn2.BackColor = dialog.Color
-            _optchange = True
+            _colorChanged = True
         End If
         dialog = Nothing
     End Sub
 
     Private Sub SelFontBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelFontBtn.Click
         Dim dialog = FontDialog1
-        dialog.Font = int1
+        dialog.Font = PendingListFont
         dialog.FontMustExist = True
-        ' The result is not checked. A cancelled dialog returns the Font set above, so int1 keeps
+        ' The result is not checked. A cancelled dialog returns the Font set above, so PendingListFont keeps
         ' its value.
         dialog.ShowDialog()
-        int1 = dialog.Font
+        PendingListFont = dialog.Font
         dialog = Nothing
-        ListFontLbl.Text = FontString(int1)
+        ListFontLbl.Text = FontString(PendingListFont)
     End Sub
 
     Private Sub CheckedFontBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckedFontBtn.Click
         Dim dialog = FontDialog1
-        dialog.Font = int2
+        dialog.Font = PendingCheckedFont
         dialog.FontMustExist = True
         dialog.ShowDialog()
-        int2 = dialog.Font
+        PendingCheckedFont = dialog.Font
         dialog = Nothing
-        CheckedFontLbl.Text = FontString(int2)
+        CheckedFontLbl.Text = FontString(PendingCheckedFont)
     End Sub
 
     ''' <summary>
