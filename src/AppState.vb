@@ -349,7 +349,7 @@ Module AppState
                 Dim anEntryEnumerator As System.Collections.Specialized.StringEnumerator = My.Settings.SelectionPatterns.GetEnumerator
                 While anEntryEnumerator.MoveNext
                     anEntry = anEntryEnumerator.Current
-                    My.Forms.SelectionDialog.PatternTextBox.Items.Add(anEntry)
+                    My.Forms.SelectionDialog.PatternComboBox.Items.Add(anEntry)
                 End While
             End If
             My.Forms.DC_Main.AnySizeCheck.Checked = My.Settings.FileSizeAny
@@ -477,7 +477,7 @@ Module AppState
             Next
             Dim ThisEntryArray As New Specialized.StringCollection
             Dim tmpEntry As String
-            For Each tmpEntry In My.Forms.SelectionDialog.PatternTextBox.Items
+            For Each tmpEntry In My.Forms.SelectionDialog.PatternComboBox.Items
                 ThisEntryArray.Add(tmpEntry)
             Next
             My.Settings.SelectionPatterns = ThisEntryArray

@@ -37,7 +37,7 @@ Friend Class FilterSelectionForm
         Me.Text = AppState.GetTranslation(44, String.Empty, String.Empty, String.Empty)
     End Sub
 
-    Private Sub FileTypeSelector_Select(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OkButton.Click
+    Private Sub OkButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OkButton.Click
         ' The extra unnamed entry sits past the named range, so choosing it keeps the main form's
         ' filter unchanged.
         If FilterList.SelectedIndex > -1 And FilterList.SelectedIndex < AppState.FileTypeNames.Length Then
@@ -46,15 +46,15 @@ Friend Class FilterSelectionForm
         Me.Close()
     End Sub
 
-    Private Sub FileTypeSelector_Unload(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CancelDialogButton.Click
+    Private Sub CancelDialogButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CancelDialogButton.Click
         Me.Close()
     End Sub
 
-    Private Sub List1_DblClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles FilterList.DoubleClick
-        FileTypeSelector_Select(OkButton, New System.EventArgs())
+    Private Sub FilterList_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles FilterList.DoubleClick
+        OkButton_Click(OkButton, New System.EventArgs())
     End Sub
 
-    Private Sub SaveCustBtn_Click(sender As System.Object, e As System.EventArgs) Handles SaveButton.Click
+    Private Sub SaveButton_Click(sender As System.Object, e As System.EventArgs) Handles SaveButton.Click
         Try
             Dim ListItemIndex As Integer = -1
 
@@ -92,7 +92,7 @@ Friend Class FilterSelectionForm
         End Try
     End Sub
 
-    Private Sub List1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles FilterList.SelectedIndexChanged
+    Private Sub FilterList_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles FilterList.SelectedIndexChanged
         If FilterList.SelectedIndex > -1 And FilterList.SelectedIndex < AppState.FileTypeNames.Length Then
             SelectedTypeLabel.Text = AppState.FileTypeFilters(FilterList.SelectedIndex)
         Else

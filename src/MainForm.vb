@@ -74,8 +74,7 @@ Partial Friend Class MainForm
                 ' inside Using releases the lock, so the file can be deleted while still
                 ' previewed.
                 Using img As Image = Image.FromFile(FileName)
-                    Dim lowResBmp = New Bitmap(img)
-                    ImageBox.Image = DirectCast(lowResBmp, Image)
+                    ImageBox.Image = New Bitmap(img)
                 End Using
                 ' Only images larger than the box in either dimension are shrunk to fit. Smaller
                 ' ones are shown centred at their own size rather than enlarged.

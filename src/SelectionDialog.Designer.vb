@@ -5,11 +5,11 @@ Partial Class SelectionDialog
 
   'Form overrides dispose to clean up the component list.
   <System.Diagnostics.DebuggerNonUserCode()> _
-  Protected Overrides Sub Dispose(ByVal e As Boolean)
-    If e AndAlso components IsNot Nothing Then
+  Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+    If disposing AndAlso components IsNot Nothing Then
       components.Dispose()
     End If
-    MyBase.Dispose(e)
+    MyBase.Dispose(disposing)
   End Sub
 
   'Required by the Windows Form Designer
@@ -21,8 +21,8 @@ Partial Class SelectionDialog
   Public WithEvents TimeBitRateFrame As System.Windows.Forms.GroupBox
   Public WithEvents SelectAllButOneOption As System.Windows.Forms.RadioButton
   Public WithEvents SelectionOptionsFrame As System.Windows.Forms.GroupBox
-  Public WithEvents UnselectMatchesButton As System.Windows.Forms.Button
-  Public WithEvents PatternTextBox As System.Windows.Forms.ComboBox
+  Public WithEvents SelectPatternButton As System.Windows.Forms.Button
+  Public WithEvents PatternComboBox As System.Windows.Forms.ComboBox
   Public WithEvents ColumnComboBox As System.Windows.Forms.ComboBox
   Public WithEvents ColumnLabel As System.Windows.Forms.Label
   Public WithEvents PatternLabel As System.Windows.Forms.Label
@@ -50,8 +50,8 @@ Partial Class SelectionDialog
   Public WithEvents UnselectPatternButton As System.Windows.Forms.Button
   Public WithEvents LongestNameOption As System.Windows.Forms.RadioButton
   Public WithEvents ShortestNameOption As System.Windows.Forms.RadioButton
-  Public WithEvents NewestCountOption As System.Windows.Forms.RadioButton
-  Public WithEvents OldestCountOption As System.Windows.Forms.RadioButton
+  Public WithEvents NewestCreatedOption As System.Windows.Forms.RadioButton
+  Public WithEvents OldestCreatedOption As System.Windows.Forms.RadioButton
   Public WithEvents NewestOption As System.Windows.Forms.RadioButton
   Public WithEvents OldestOption As System.Windows.Forms.RadioButton
   Public WithEvents LargestValueOption As System.Windows.Forms.RadioButton
@@ -68,7 +68,7 @@ Partial Class SelectionDialog
   Public WithEvents SelectFolderButton As System.Windows.Forms.Button
   Friend WithEvents FileLengthLabel As System.Windows.Forms.Label
   Friend WithEvents FileSizeLabel As System.Windows.Forms.Label
-  Friend WithEvents FileCountLabel As System.Windows.Forms.Label
+  Friend WithEvents CreatedLabel As System.Windows.Forms.Label
   Friend WithEvents ModifiedLabel As System.Windows.Forms.Label
   Friend WithEvents GroupLabel As System.Windows.Forms.Label
   Friend WithEvents KeepSelectionCheckBox As System.Windows.Forms.CheckBox
@@ -95,24 +95,24 @@ Partial Class SelectionDialog
     Me.GenerateUnselectButton = New System.Windows.Forms.Button()
     Me.FileSizeLabel = New System.Windows.Forms.Label()
     Me.GenerateSelectButton = New System.Windows.Forms.Button()
-    Me.FileCountLabel = New System.Windows.Forms.Label()
+    Me.CreatedLabel = New System.Windows.Forms.Label()
     Me.ModifiedLabel = New System.Windows.Forms.Label()
     Me.GroupLabel = New System.Windows.Forms.Label()
     Me.LongestNameOption = New System.Windows.Forms.RadioButton()
-    Me.NewestCountOption = New System.Windows.Forms.RadioButton()
+    Me.NewestCreatedOption = New System.Windows.Forms.RadioButton()
     Me.ShortestNameOption = New System.Windows.Forms.RadioButton()
     Me.LargestValueOption = New System.Windows.Forms.RadioButton()
     Me.NewestOption = New System.Windows.Forms.RadioButton()
     Me.SmallestValueOption = New System.Windows.Forms.RadioButton()
-    Me.OldestCountOption = New System.Windows.Forms.RadioButton()
+    Me.OldestCreatedOption = New System.Windows.Forms.RadioButton()
     Me.OldestOption = New System.Windows.Forms.RadioButton()
     Me.SelectAllButOneOption = New System.Windows.Forms.RadioButton()
     Me.PatternFrame = New System.Windows.Forms.GroupBox()
     Me.UnselectPatternButton = New System.Windows.Forms.Button()
     Me.RegExCheckBox = New System.Windows.Forms.CheckBox()
     Me.ExactMatchCheckBox = New System.Windows.Forms.CheckBox()
-    Me.UnselectMatchesButton = New System.Windows.Forms.Button()
-    Me.PatternTextBox = New System.Windows.Forms.ComboBox()
+    Me.SelectPatternButton = New System.Windows.Forms.Button()
+    Me.PatternComboBox = New System.Windows.Forms.ComboBox()
     Me.ColumnComboBox = New System.Windows.Forms.ComboBox()
     Me.HintLabel = New System.Windows.Forms.Label()
     Me.PatternLabel = New System.Windows.Forms.Label()
@@ -228,16 +228,16 @@ Partial Class SelectionDialog
     Me.SelectionOptionsFrame.Controls.Add(Me.GenerateUnselectButton)
     Me.SelectionOptionsFrame.Controls.Add(Me.FileSizeLabel)
     Me.SelectionOptionsFrame.Controls.Add(Me.GenerateSelectButton)
-    Me.SelectionOptionsFrame.Controls.Add(Me.FileCountLabel)
+    Me.SelectionOptionsFrame.Controls.Add(Me.CreatedLabel)
     Me.SelectionOptionsFrame.Controls.Add(Me.ModifiedLabel)
     Me.SelectionOptionsFrame.Controls.Add(Me.GroupLabel)
     Me.SelectionOptionsFrame.Controls.Add(Me.LongestNameOption)
-    Me.SelectionOptionsFrame.Controls.Add(Me.NewestCountOption)
+    Me.SelectionOptionsFrame.Controls.Add(Me.NewestCreatedOption)
     Me.SelectionOptionsFrame.Controls.Add(Me.ShortestNameOption)
     Me.SelectionOptionsFrame.Controls.Add(Me.LargestValueOption)
     Me.SelectionOptionsFrame.Controls.Add(Me.NewestOption)
     Me.SelectionOptionsFrame.Controls.Add(Me.SmallestValueOption)
-    Me.SelectionOptionsFrame.Controls.Add(Me.OldestCountOption)
+    Me.SelectionOptionsFrame.Controls.Add(Me.OldestCreatedOption)
     Me.SelectionOptionsFrame.Controls.Add(Me.OldestOption)
     Me.SelectionOptionsFrame.Controls.Add(Me.SelectAllButOneOption)
     Me.SelectionOptionsFrame.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -323,14 +323,14 @@ Partial Class SelectionDialog
     Me.GenerateSelectButton.Text = ResourceStrings2.GetString(1441333360)
     Me.GenerateSelectButton.UseVisualStyleBackColor = True
     '
-    'FileCountLabel
+    'CreatedLabel
     '
-    Me.FileCountLabel.AutoSize = True
-    Me.FileCountLabel.Location = New System.Drawing.Point(11, 128)
-    Me.FileCountLabel.Name = ResourceStrings2.GetString(1441351435)
-    Me.FileCountLabel.Size = New System.Drawing.Size(23, 14)
-    Me.FileCountLabel.TabIndex = 13
-    Me.FileCountLabel.Text = ResourceStrings2.GetString(1441350837)
+    Me.CreatedLabel.AutoSize = True
+    Me.CreatedLabel.Location = New System.Drawing.Point(11, 128)
+    Me.CreatedLabel.Name = ResourceStrings2.GetString(1441351435)
+    Me.CreatedLabel.Size = New System.Drawing.Size(23, 14)
+    Me.CreatedLabel.TabIndex = 13
+    Me.CreatedLabel.Text = ResourceStrings2.GetString(1441350837)
     '
     'ModifiedLabel
     '
@@ -364,19 +364,19 @@ Partial Class SelectionDialog
     Me.LongestNameOption.Text = ResourceStrings2.GetString(1441351622)
     Me.LongestNameOption.UseVisualStyleBackColor = False
     '
-    'NewestCountOption
+    'NewestCreatedOption
     '
-    Me.NewestCountOption.BackColor = System.Drawing.Color.Transparent
-    Me.NewestCountOption.Cursor = System.Windows.Forms.Cursors.Default
-    Me.NewestCountOption.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-    Me.NewestCountOption.ForeColor = System.Drawing.SystemColors.ControlText
-    Me.NewestCountOption.Location = New System.Drawing.Point(14, 167)
-    Me.NewestCountOption.Name = ResourceStrings2.GetString(1441351669)
-    Me.NewestCountOption.RightToLeft = System.Windows.Forms.RightToLeft.No
-    Me.NewestCountOption.Size = New System.Drawing.Size(337, 17)
-    Me.NewestCountOption.TabIndex = 15
-    Me.NewestCountOption.Text = ResourceStrings2.GetString(1441351559)
-    Me.NewestCountOption.UseVisualStyleBackColor = False
+    Me.NewestCreatedOption.BackColor = System.Drawing.Color.Transparent
+    Me.NewestCreatedOption.Cursor = System.Windows.Forms.Cursors.Default
+    Me.NewestCreatedOption.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.NewestCreatedOption.ForeColor = System.Drawing.SystemColors.ControlText
+    Me.NewestCreatedOption.Location = New System.Drawing.Point(14, 167)
+    Me.NewestCreatedOption.Name = ResourceStrings2.GetString(1441351669)
+    Me.NewestCreatedOption.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.NewestCreatedOption.Size = New System.Drawing.Size(337, 17)
+    Me.NewestCreatedOption.TabIndex = 15
+    Me.NewestCreatedOption.Text = ResourceStrings2.GetString(1441351559)
+    Me.NewestCreatedOption.UseVisualStyleBackColor = False
     '
     'ShortestNameOption
     '
@@ -434,19 +434,19 @@ Partial Class SelectionDialog
     Me.SmallestValueOption.Text = ResourceStrings2.GetString(1441351380)
     Me.SmallestValueOption.UseVisualStyleBackColor = False
     '
-    'OldestCountOption
+    'OldestCreatedOption
     '
-    Me.OldestCountOption.BackColor = System.Drawing.Color.Transparent
-    Me.OldestCountOption.Cursor = System.Windows.Forms.Cursors.Default
-    Me.OldestCountOption.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-    Me.OldestCountOption.ForeColor = System.Drawing.SystemColors.ControlText
-    Me.OldestCountOption.Location = New System.Drawing.Point(14, 145)
-    Me.OldestCountOption.Name = ResourceStrings2.GetString(1441351310)
-    Me.OldestCountOption.RightToLeft = System.Windows.Forms.RightToLeft.No
-    Me.OldestCountOption.Size = New System.Drawing.Size(337, 17)
-    Me.OldestCountOption.TabIndex = 14
-    Me.OldestCountOption.Text = ResourceStrings2.GetString(1441351320)
-    Me.OldestCountOption.UseVisualStyleBackColor = False
+    Me.OldestCreatedOption.BackColor = System.Drawing.Color.Transparent
+    Me.OldestCreatedOption.Cursor = System.Windows.Forms.Cursors.Default
+    Me.OldestCreatedOption.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.OldestCreatedOption.ForeColor = System.Drawing.SystemColors.ControlText
+    Me.OldestCreatedOption.Location = New System.Drawing.Point(14, 145)
+    Me.OldestCreatedOption.Name = ResourceStrings2.GetString(1441351310)
+    Me.OldestCreatedOption.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.OldestCreatedOption.Size = New System.Drawing.Size(337, 17)
+    Me.OldestCreatedOption.TabIndex = 14
+    Me.OldestCreatedOption.Text = ResourceStrings2.GetString(1441351320)
+    Me.OldestCreatedOption.UseVisualStyleBackColor = False
     '
     'OldestOption
     '
@@ -484,8 +484,8 @@ Partial Class SelectionDialog
     Me.PatternFrame.Controls.Add(Me.UnselectPatternButton)
     Me.PatternFrame.Controls.Add(Me.RegExCheckBox)
     Me.PatternFrame.Controls.Add(Me.ExactMatchCheckBox)
-    Me.PatternFrame.Controls.Add(Me.UnselectMatchesButton)
-    Me.PatternFrame.Controls.Add(Me.PatternTextBox)
+    Me.PatternFrame.Controls.Add(Me.SelectPatternButton)
+    Me.PatternFrame.Controls.Add(Me.PatternComboBox)
     Me.PatternFrame.Controls.Add(Me.ColumnComboBox)
     Me.PatternFrame.Controls.Add(Me.HintLabel)
     Me.PatternFrame.Controls.Add(Me.PatternLabel)
@@ -537,31 +537,31 @@ Partial Class SelectionDialog
     Me.ExactMatchCheckBox.Text = ResourceStrings2.GetString(1441350018)
     Me.ExactMatchCheckBox.UseVisualStyleBackColor = True
     '
-    'UnselectMatchesButton
+    'SelectPatternButton
     '
-    Me.UnselectMatchesButton.BackColor = System.Drawing.SystemColors.Control
-    Me.UnselectMatchesButton.Cursor = System.Windows.Forms.Cursors.Default
-    Me.UnselectMatchesButton.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-    Me.UnselectMatchesButton.ForeColor = System.Drawing.SystemColors.ControlText
-    Me.UnselectMatchesButton.Location = New System.Drawing.Point(111, 113)
-    Me.UnselectMatchesButton.Name = ResourceStrings2.GetString(1441350053)
-    Me.UnselectMatchesButton.RightToLeft = System.Windows.Forms.RightToLeft.No
-    Me.UnselectMatchesButton.Size = New System.Drawing.Size(109, 25)
-    Me.UnselectMatchesButton.TabIndex = 15
-    Me.UnselectMatchesButton.Text = ResourceStrings2.GetString(1441333360)
-    Me.UnselectMatchesButton.UseVisualStyleBackColor = True
+    Me.SelectPatternButton.BackColor = System.Drawing.SystemColors.Control
+    Me.SelectPatternButton.Cursor = System.Windows.Forms.Cursors.Default
+    Me.SelectPatternButton.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.SelectPatternButton.ForeColor = System.Drawing.SystemColors.ControlText
+    Me.SelectPatternButton.Location = New System.Drawing.Point(111, 113)
+    Me.SelectPatternButton.Name = ResourceStrings2.GetString(1441350053)
+    Me.SelectPatternButton.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.SelectPatternButton.Size = New System.Drawing.Size(109, 25)
+    Me.SelectPatternButton.TabIndex = 15
+    Me.SelectPatternButton.Text = ResourceStrings2.GetString(1441333360)
+    Me.SelectPatternButton.UseVisualStyleBackColor = True
     '
-    'PatternTextBox
+    'PatternComboBox
     '
-    Me.PatternTextBox.BackColor = System.Drawing.SystemColors.Window
-    Me.PatternTextBox.Cursor = System.Windows.Forms.Cursors.Default
-    Me.PatternTextBox.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-    Me.PatternTextBox.ForeColor = System.Drawing.SystemColors.WindowText
-    Me.PatternTextBox.Location = New System.Drawing.Point(111, 59)
-    Me.PatternTextBox.Name = ResourceStrings2.GetString(1441350074)
-    Me.PatternTextBox.RightToLeft = System.Windows.Forms.RightToLeft.No
-    Me.PatternTextBox.Size = New System.Drawing.Size(335, 22)
-    Me.PatternTextBox.TabIndex = 14
+    Me.PatternComboBox.BackColor = System.Drawing.SystemColors.Window
+    Me.PatternComboBox.Cursor = System.Windows.Forms.Cursors.Default
+    Me.PatternComboBox.Font = New System.Drawing.Font(ResourceStrings2.GetString(1441340112), 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.PatternComboBox.ForeColor = System.Drawing.SystemColors.WindowText
+    Me.PatternComboBox.Location = New System.Drawing.Point(111, 59)
+    Me.PatternComboBox.Name = ResourceStrings2.GetString(1441350074)
+    Me.PatternComboBox.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.PatternComboBox.Size = New System.Drawing.Size(335, 22)
+    Me.PatternComboBox.TabIndex = 14
     '
     'ColumnComboBox
     '

@@ -85,13 +85,13 @@ Friend NotInheritable Class SelectionDialog
     GroupLabel.Text = AppState.GetTranslation(159, String.Empty, String.Empty, String.Empty)
     PatternFrame.Text = AppState.GetTranslation(160, String.Empty, String.Empty, String.Empty)
     FileLengthLabel.Text = AppState.GetTranslation(265, String.Empty, String.Empty, String.Empty)
-    FileCountLabel.Text = AppState.GetTranslation(268, String.Empty, String.Empty, String.Empty)
+    CreatedLabel.Text = AppState.GetTranslation(268, String.Empty, String.Empty, String.Empty)
     SelectionTab.Text = AppState.GetTranslation(273, String.Empty, String.Empty, String.Empty)
     ExtrasTab.Text = AppState.GetTranslation(161, String.Empty, String.Empty, String.Empty)
     TimeAndRateTab.Text = AppState.GetTranslation(274, String.Empty, String.Empty, String.Empty)
     PatternTab.Text = AppState.GetTranslation(160, String.Empty, String.Empty, String.Empty)
     GenerateSelectButton.Text = AppState.GetTranslation(249, String.Empty, String.Empty, String.Empty)
-    UnselectMatchesButton.Text = AppState.GetTranslation(249, String.Empty, String.Empty, String.Empty)
+    SelectPatternButton.Text = AppState.GetTranslation(249, String.Empty, String.Empty, String.Empty)
     GenerateUnselectButton.Text = AppState.GetTranslation(162, String.Empty, String.Empty, String.Empty)
     SelectedRowsOnlyCheckBox.Text = AppState.GetTranslation(264, String.Empty, String.Empty, String.Empty)
     ShortestNameOption.Text = AppState.GetTranslation(266, String.Empty, String.Empty, String.Empty)
@@ -104,8 +104,8 @@ Friend NotInheritable Class SelectionDialog
     SelectTimeButton.Text = AppState.GetTranslation(165, String.Empty, String.Empty, String.Empty)
     OldestOption.Text = AppState.GetTranslation(166, String.Empty, String.Empty, String.Empty)
     NewestOption.Text = AppState.GetTranslation(167, String.Empty, String.Empty, String.Empty)
-    OldestCountOption.Text = AppState.GetTranslation(166, String.Empty, String.Empty, String.Empty)
-    NewestCountOption.Text = AppState.GetTranslation(167, String.Empty, String.Empty, String.Empty)
+    OldestCreatedOption.Text = AppState.GetTranslation(166, String.Empty, String.Empty, String.Empty)
+    NewestCreatedOption.Text = AppState.GetTranslation(167, String.Empty, String.Empty, String.Empty)
     SmallestValueOption.Text = AppState.GetTranslation(168, String.Empty, String.Empty, String.Empty)
     LargestValueOption.Text = AppState.GetTranslation(169, String.Empty, String.Empty, String.Empty)
     SelectAllButOneOption.Text = AppState.GetTranslation(170, String.Empty, String.Empty, String.Empty)
@@ -203,29 +203,29 @@ Friend NotInheritable Class SelectionDialog
   Private Sub SelectByOption(ByVal DoSel As Boolean)
     ' The flag is inverted. With KeepSelectionCheckBox unchecked, the exempt row of each group is
     ' explicitly unchecked. With it checked, that row's state is left alone.
-    Dim LeaveOldChecked As Boolean = Not KeepSelectionCheckBox.Checked
+    Dim UncheckExempt As Boolean = Not KeepSelectionCheckBox.Checked
     If SelectAllButOneOption.Checked Then
-      SelectDups(DoSel, LeaveOldChecked)
+      SelectDups(DoSel, UncheckExempt)
     ElseIf OldestOption.Checked Then
       ' Largest True makes the latest date the exempt one, so Oldest gives DoSel to the older
       ' rows. Columns 4 and 3 are parsed from their text with CDate.
-      SelectDateTime(DoSel, 4, True, False, LeaveOldChecked)
+      SelectDateTime(DoSel, 4, True, False, UncheckExempt)
     ElseIf NewestOption.Checked Then
-      SelectDateTime(DoSel, 4, False, False, LeaveOldChecked)
-    ElseIf OldestCountOption.Checked Then
-      SelectDateTime(DoSel, 3, True, False, LeaveOldChecked)
-    ElseIf NewestCountOption.Checked Then
-      SelectDateTime(DoSel, 3, False, False, LeaveOldChecked)
+      SelectDateTime(DoSel, 4, False, False, UncheckExempt)
+    ElseIf OldestCreatedOption.Checked Then
+      SelectDateTime(DoSel, 3, True, False, UncheckExempt)
+    ElseIf NewestCreatedOption.Checked Then
+      SelectDateTime(DoSel, 3, False, False, UncheckExempt)
     ElseIf SmallestValueOption.Checked Then
       ' Size uses the numeric overload on column 2's Tag. SmallestValueOption also passes Largest
       ' True, so the largest row per group is exempt.
-      SelectDateTime(DoSel, 2, True, True, LeaveOldChecked, False)
+      SelectExtremeValue(DoSel, 2, True, True, UncheckExempt, False)
     ElseIf LargestValueOption.Checked Then
-      SelectDateTime(DoSel, 2, False, True, LeaveOldChecked, False)
+      SelectExtremeValue(DoSel, 2, False, True, UncheckExempt, False)
     ElseIf ShortestNameOption.Checked Then
-      SelectExtremeName(DoSel, True, LeaveOldChecked)
+      SelectExtremeName(DoSel, True, UncheckExempt)
     ElseIf LongestNameOption.Checked Then
-      SelectExtremeName(DoSel, False, LeaveOldChecked)
+      SelectExtremeName(DoSel, False, UncheckExempt)
     End If
   End Sub
 
@@ -235,7 +235,7 @@ Friend NotInheritable Class SelectionDialog
   ''' group with three rows counts 3; the second pass drops the count to 2, 1, 0, so only the third
   ''' row is exempt.
   ''' </summary>
-  Private Sub SelectDups(ByVal DoSel As Boolean, ByVal LeaveOldChecked As Boolean)
+  Private Sub SelectDups(ByVal DoSel As Boolean, ByVal UncheckExempt As Boolean)
     Dim WorkingListView As ListView = DC_Main.FileListView
 
     WorkingListView.SuspendLayout()
@@ -250,26 +250,26 @@ Friend NotInheritable Class SelectionDialog
     Dim NameCount(AppState.GroupCount) As Integer
 
     'Loop through the list of items to be selected and increment the NameCount Array accordingly
-    Dim CheckedIndex As Integer
-    Dim ItemIndex As Integer
-    For Each CheckedIndex In ItemsToSelect
+    Dim RowIndex As Integer
+    Dim GroupIndex As Integer
+    For Each RowIndex In ItemsToSelect
       'Determine the array index for the item
-      ItemIndex = CInt(WorkingListView.Items(CheckedIndex).SubItems(7).Text)
-      NameCount(ItemIndex) = NameCount(ItemIndex) + 1
-    Next CheckedIndex
+      GroupIndex = CInt(WorkingListView.Items(RowIndex).SubItems(7).Text)
+      NameCount(GroupIndex) = NameCount(GroupIndex) + 1
+    Next RowIndex
 
     'Loop through the list of items 
-    For Each CheckedIndex In ItemsToSelect
-      ItemIndex = CInt(WorkingListView.Items(CheckedIndex).SubItems(7).Text)
-      NameCount(ItemIndex) = NameCount(ItemIndex) - 1
-      If NameCount(ItemIndex) > 0 Then
+    For Each RowIndex In ItemsToSelect
+      GroupIndex = CInt(WorkingListView.Items(RowIndex).SubItems(7).Text)
+      NameCount(GroupIndex) = NameCount(GroupIndex) - 1
+      If NameCount(GroupIndex) > 0 Then
         'Select all but the last file with a given name
-        WorkingListView.Items(CheckedIndex).Checked = DoSel
-      ElseIf LeaveOldChecked Then
+        WorkingListView.Items(RowIndex).Checked = DoSel
+      ElseIf UncheckExempt Then
         'Uncheck the last item with the name in question
-        WorkingListView.Items(CheckedIndex).Checked = False
+        WorkingListView.Items(RowIndex).Checked = False
       End If
-    Next CheckedIndex
+    Next RowIndex
 
     WorkingListView.ResumeLayout()
 
@@ -281,24 +281,24 @@ Friend NotInheritable Class SelectionDialog
   Private Sub SelectTimeButton_Click(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles SelectTimeButton.Click
     ' Time (12) and bit rate (13) compare Tag values. Rows with empty text are left as they are,
     ' and the greatest value per group is exempt.
-    SelectDateTime(True, 12, True, True, True, True)
+    SelectExtremeValue(True, 12, True, True, True, True)
   End Sub
 
   Private Sub SelectBitRateButton_Click(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles SelectBitRateButton.Click
-    SelectDateTime(True, 13, True, True, True, True)
+    SelectExtremeValue(True, 13, True, True, True, True)
   End Sub
 
   Private Sub SelectSampleRateButton_Click(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles SelectSampleRateButton.Click
     ' Sample rate compares column 14's text through Val.
-    SelectDateTime(True, 14, True, False, True, True)
+    SelectExtremeValue(True, 14, True, False, True, True)
   End Sub
 
-  Private Sub SelectDateTime(ByVal DoSel As Boolean, ByVal SelectedColumnIndex As Integer, ByVal Largest As Boolean, ByVal UseTagVal As Boolean, ByVal LeaveOldChecked As Boolean, ByVal SetEmptyUnselected As Boolean)
+  Private Sub SelectExtremeValue(ByVal DoSel As Boolean, ByVal SelectedColumnIndex As Integer, ByVal Largest As Boolean, ByVal UseTagVal As Boolean, ByVal UncheckExempt As Boolean, ByVal SkipEmpty As Boolean)
     'Works for those fields with a numeric value in the text or in the Tag
     Dim WorkingListView As ListView
     ' The bound is an upper bound, so group indices 0..AppState.GroupCount fit.
     Dim GrpLastDT(AppState.GroupCount) As Double
-    Dim ItemIndex As Integer
+    Dim GroupIndex As Integer
 
     'Obtain the list of items to be processed
     Dim ItemsToSelect(0) As Integer
@@ -306,55 +306,55 @@ Friend NotInheritable Class SelectionDialog
 
     WorkingListView = DC_Main.FileListView
     DC_Main.AllowListChkUpdate = False
-    Dim CheckedIndex As Integer
+    Dim RowIndex As Integer
     Dim CurrentLoc As Double
     'Loop through the list of items to be selected and determine the extreme value per file
-    For Each CheckedIndex In ItemsToSelect
+    For Each RowIndex In ItemsToSelect
       'Determine the array indexes for the item
-      ItemIndex = CInt(WorkingListView.Items(CheckedIndex).SubItems(7).Text)
+      GroupIndex = CInt(WorkingListView.Items(RowIndex).SubItems(7).Text)
       If UseTagVal Then
         ' Val reads a leading number and yields 0 for text that does not start with one.
-        CurrentLoc = Val(WorkingListView.Items(CheckedIndex).SubItems(SelectedColumnIndex).Tag)
+        CurrentLoc = Val(WorkingListView.Items(RowIndex).SubItems(SelectedColumnIndex).Tag)
       Else
-        CurrentLoc = Val(WorkingListView.Items(CheckedIndex).SubItems(SelectedColumnIndex).Text)
+        CurrentLoc = Val(WorkingListView.Items(RowIndex).SubItems(SelectedColumnIndex).Text)
       End If
       'If it's a new one just stick it in the array
-      If GrpLastDT(ItemIndex) = 0 Then
+      If GrpLastDT(GroupIndex) = 0 Then
         ' A stored 0 means the group has no value yet, so whatever value comes next replaces it,
         ' whatever Largest is.
-        GrpLastDT(ItemIndex) = CurrentLoc
+        GrpLastDT(GroupIndex) = CurrentLoc
       ElseIf Largest Then
-        If CurrentLoc > GrpLastDT(ItemIndex) Then
-          GrpLastDT(ItemIndex) = CurrentLoc
+        If CurrentLoc > GrpLastDT(GroupIndex) Then
+          GrpLastDT(GroupIndex) = CurrentLoc
         End If
       Else
-        If CurrentLoc < GrpLastDT(ItemIndex) Then
-          GrpLastDT(ItemIndex) = CurrentLoc
+        If CurrentLoc < GrpLastDT(GroupIndex) Then
+          GrpLastDT(GroupIndex) = CurrentLoc
         End If
       End If
-    Next CheckedIndex
+    Next RowIndex
 
     'Loop back through the items verifying against the array the contents of this item
-    For Each CheckedIndex In ItemsToSelect
-      ' With SetEmptyUnselected, rows whose column text is empty are skipped here and keep their
+    For Each RowIndex In ItemsToSelect
+      ' With SkipEmpty, rows whose column text is empty are skipped here and keep their
       ' check state. The first pass still read their values.
-      If Not (WorkingListView.Items(CheckedIndex).SubItems(SelectedColumnIndex).Text = String.Empty And SetEmptyUnselected) Then
-        ItemIndex = CInt(WorkingListView.Items(CheckedIndex).SubItems(7).Text)
+      If Not (WorkingListView.Items(RowIndex).SubItems(SelectedColumnIndex).Text = String.Empty And SkipEmpty) Then
+        GroupIndex = CInt(WorkingListView.Items(RowIndex).SubItems(7).Text)
         If UseTagVal Then
-          CurrentLoc = Val(WorkingListView.Items(CheckedIndex).SubItems(SelectedColumnIndex).Tag)
+          CurrentLoc = Val(WorkingListView.Items(RowIndex).SubItems(SelectedColumnIndex).Tag)
         Else
-          CurrentLoc = Val(WorkingListView.Items(CheckedIndex).SubItems(SelectedColumnIndex).Text)
+          CurrentLoc = Val(WorkingListView.Items(RowIndex).SubItems(SelectedColumnIndex).Text)
         End If
         ' Every row whose value differs from its group's extreme gets DoSel, and all rows tied
         ' with the extreme are exempt. Example: sizes 10, 20, 20 with Largest True leave both 20s
         ' alone and give the 10 DoSel.
-        If CurrentLoc <> GrpLastDT(ItemIndex) Then
-          WorkingListView.Items(CheckedIndex).Checked = DoSel
-        ElseIf LeaveOldChecked Then
-          WorkingListView.Items(CheckedIndex).Checked = False
+        If CurrentLoc <> GrpLastDT(GroupIndex) Then
+          WorkingListView.Items(RowIndex).Checked = DoSel
+        ElseIf UncheckExempt Then
+          WorkingListView.Items(RowIndex).Checked = False
         End If
       End If
-    Next CheckedIndex
+    Next RowIndex
     WorkingListView.Refresh()
 
     DC_Main.AllowListChkUpdate = True
@@ -365,11 +365,11 @@ Friend NotInheritable Class SelectionDialog
   ''' <summary>
   ''' Date overload. CDate throws if a Tag or text value does not convert to a date.
   ''' </summary>
-  Private Sub SelectDateTime(ByVal DoSel As Boolean, ByVal SelectedColumnIndex As Integer, ByVal Largest As Boolean, ByVal UseTagVal As Boolean, ByVal LeaveOldChecked As Boolean)
+  Private Sub SelectDateTime(ByVal DoSel As Boolean, ByVal SelectedColumnIndex As Integer, ByVal Largest As Boolean, ByVal UseTagVal As Boolean, ByVal UncheckExempt As Boolean)
     'Works for those fields with the text value saved as a valid DateTime in the Tag
     Dim WorkingListView As ListView
     Dim GrpLastDT(AppState.GroupCount) As Date
-    Dim ItemIndex As Integer
+    Dim GroupIndex As Integer
     Dim ItemsToSelect(0) As Integer
 
     'Obtain the list of items to be processed
@@ -377,46 +377,46 @@ Friend NotInheritable Class SelectionDialog
 
     WorkingListView = DC_Main.FileListView
     DC_Main.AllowListChkUpdate = False
-    Dim CheckedIndex As Integer
+    Dim RowIndex As Integer
     Dim CurrentLoc As Date
     'Loop through the list of items to be selected and determine the most recent date per file
-    For Each CheckedIndex In ItemsToSelect
+    For Each RowIndex In ItemsToSelect
       'Determine the array indexes for the item
-      ItemIndex = CInt(WorkingListView.Items(CheckedIndex).SubItems(7).Text)
+      GroupIndex = CInt(WorkingListView.Items(RowIndex).SubItems(7).Text)
       If UseTagVal Then
-        CurrentLoc = CDate(WorkingListView.Items(CheckedIndex).SubItems(SelectedColumnIndex).Tag)
+        CurrentLoc = CDate(WorkingListView.Items(RowIndex).SubItems(SelectedColumnIndex).Tag)
       Else
-        CurrentLoc = CDate(WorkingListView.Items(CheckedIndex).SubItems(SelectedColumnIndex).Text)
+        CurrentLoc = CDate(WorkingListView.Items(RowIndex).SubItems(SelectedColumnIndex).Text)
       End If
       'If it's a new one just stick it in the array
-      If GrpLastDT(ItemIndex) = Nothing Then
+      If GrpLastDT(GroupIndex) = Nothing Then
         ' An unset Date equals Nothing (Date.MinValue), which marks a group not yet seen.
-        GrpLastDT(ItemIndex) = CurrentLoc
+        GrpLastDT(GroupIndex) = CurrentLoc
       ElseIf Largest Then
-        If CurrentLoc > GrpLastDT(ItemIndex) Then
-          GrpLastDT(ItemIndex) = CurrentLoc
+        If CurrentLoc > GrpLastDT(GroupIndex) Then
+          GrpLastDT(GroupIndex) = CurrentLoc
         End If
       Else
-        If CurrentLoc < GrpLastDT(ItemIndex) Then
-          GrpLastDT(ItemIndex) = CurrentLoc
+        If CurrentLoc < GrpLastDT(GroupIndex) Then
+          GrpLastDT(GroupIndex) = CurrentLoc
         End If
       End If
-    Next CheckedIndex
+    Next RowIndex
 
     'Loop back through the items verifying against the array the contents of this item
-    For Each CheckedIndex In ItemsToSelect
-      ItemIndex = CInt(WorkingListView.Items(CheckedIndex).SubItems(7).Text)
+    For Each RowIndex In ItemsToSelect
+      GroupIndex = CInt(WorkingListView.Items(RowIndex).SubItems(7).Text)
       If UseTagVal Then
-        CurrentLoc = CDate(WorkingListView.Items(CheckedIndex).SubItems(SelectedColumnIndex).Tag)
+        CurrentLoc = CDate(WorkingListView.Items(RowIndex).SubItems(SelectedColumnIndex).Tag)
       Else
-        CurrentLoc = CDate(WorkingListView.Items(CheckedIndex).SubItems(SelectedColumnIndex).Text)
+        CurrentLoc = CDate(WorkingListView.Items(RowIndex).SubItems(SelectedColumnIndex).Text)
       End If
-      If CurrentLoc <> GrpLastDT(ItemIndex) Then
-        WorkingListView.Items(CheckedIndex).Checked = DoSel
-      ElseIf LeaveOldChecked Then
-        WorkingListView.Items(CheckedIndex).Checked = False
+      If CurrentLoc <> GrpLastDT(GroupIndex) Then
+        WorkingListView.Items(RowIndex).Checked = DoSel
+      ElseIf UncheckExempt Then
+        WorkingListView.Items(RowIndex).Checked = False
       End If
-    Next CheckedIndex
+    Next RowIndex
     WorkingListView.Refresh()
 
     DC_Main.AllowListChkUpdate = True
@@ -427,10 +427,10 @@ Friend NotInheritable Class SelectionDialog
   ''' <summary>
   ''' Uses the same two-pass scheme as SelectDateTime, applied to name length.
   ''' </summary>
-  Private Sub SelectExtremeName(ByVal DoSel As Boolean, ByVal Largest As Boolean, ByVal LeaveOldChecked As Boolean)
+  Private Sub SelectExtremeName(ByVal DoSel As Boolean, ByVal Largest As Boolean, ByVal UncheckExempt As Boolean)
     Dim WorkingListView As ListView
     Dim SelLen(AppState.GroupCount) As Double
-    Dim ItemIndex As Integer
+    Dim GroupIndex As Integer
 
     'Obtain the list of items to be processed
     Dim ItemsToSelect(0) As Integer
@@ -439,39 +439,39 @@ Friend NotInheritable Class SelectionDialog
     WorkingListView = DC_Main.FileListView
     DC_Main.AllowListChkUpdate = False
     'Loop through the list of items to be selected and record the extreme name length per file
-    Dim CheckedIndex As Integer
+    Dim RowIndex As Integer
     Dim CurrentLen As Integer
-    For Each CheckedIndex In ItemsToSelect
+    For Each RowIndex In ItemsToSelect
       'Determine the array indexes for the item
-      ItemIndex = CInt(WorkingListView.Items(CheckedIndex).SubItems(7).Text)
+      GroupIndex = CInt(WorkingListView.Items(RowIndex).SubItems(7).Text)
       ' This is the length of the item's own text, the first column.
-      CurrentLen = WorkingListView.Items(CheckedIndex).Text.Length
+      CurrentLen = WorkingListView.Items(RowIndex).Text.Length
       'If it's a new one just stick it in the array
-      If SelLen(ItemIndex) = 0 Then
+      If SelLen(GroupIndex) = 0 Then
         ' 0 marks a group not yet seen, so an empty name's length is replaced by the next row of
         ' its group.
-        SelLen(ItemIndex) = CurrentLen
+        SelLen(GroupIndex) = CurrentLen
       ElseIf Largest Then
-        If CurrentLen > SelLen(ItemIndex) Then
-          SelLen(ItemIndex) = CurrentLen
+        If CurrentLen > SelLen(GroupIndex) Then
+          SelLen(GroupIndex) = CurrentLen
         End If
       Else
-        If CurrentLen < SelLen(ItemIndex) Then
-          SelLen(ItemIndex) = CurrentLen
+        If CurrentLen < SelLen(GroupIndex) Then
+          SelLen(GroupIndex) = CurrentLen
         End If
       End If
-    Next CheckedIndex
+    Next RowIndex
 
     'Loop back through the items verifying against the array the contents of this item
-    For Each CheckedIndex In ItemsToSelect
-      ItemIndex = CInt(WorkingListView.Items(CheckedIndex).SubItems(7).Text)
-      CurrentLen = WorkingListView.Items(CheckedIndex).Text.Length
-      If CurrentLen <> SelLen(ItemIndex) Then
-        WorkingListView.Items(CheckedIndex).Checked = DoSel
-      ElseIf LeaveOldChecked Then
-        WorkingListView.Items(CheckedIndex).Checked = False
+    For Each RowIndex In ItemsToSelect
+      GroupIndex = CInt(WorkingListView.Items(RowIndex).SubItems(7).Text)
+      CurrentLen = WorkingListView.Items(RowIndex).Text.Length
+      If CurrentLen <> SelLen(GroupIndex) Then
+        WorkingListView.Items(RowIndex).Checked = DoSel
+      ElseIf UncheckExempt Then
+        WorkingListView.Items(RowIndex).Checked = False
       End If
-    Next CheckedIndex
+    Next RowIndex
     WorkingListView.Refresh()
 
     DC_Main.AllowListChkUpdate = True
@@ -498,8 +498,7 @@ Friend NotInheritable Class SelectionDialog
   Private Sub CopyPathButton_Click(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles CopyPathButton.Click
     If DC_Main.FileListView.SelectedIndices.Count > 0 Then
       ' The first selected row's column 1 text becomes the path.
-      Dim CurrentMasterPath As String = DC_Main.FileListView.SelectedItems(0).SubItems(1).Text
-      Me.MasterPathComboBox.Text = CurrentMasterPath
+      Me.MasterPathComboBox.Text = DC_Main.FileListView.SelectedItems(0).SubItems(1).Text
     End If
   End Sub
 
@@ -516,17 +515,17 @@ Friend NotInheritable Class SelectionDialog
   End Sub
 
   Private Sub SelectFolderButton_Click(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles SelectFolderButton.Click
-    Dim Str2 As String = MasterPathComboBox.Text
+    Dim FolderPath As String = MasterPathComboBox.Text
     With FolderDialog
-      .SelectedPath = Str2
+      .SelectedPath = FolderPath
       .ShowNewFolderButton = False
       ' On cancel, SelectedPath keeps the value set above, so the path box keeps its text.
       .ShowDialog()
     End With
-    Str2 = FolderDialog.SelectedPath
+    FolderPath = FolderDialog.SelectedPath
     ' An empty path is never written into the box.
-    If Str2 <> String.Empty Then
-      Me.MasterPathComboBox.Text = Str2
+    If FolderPath <> String.Empty Then
+      Me.MasterPathComboBox.Text = FolderPath
     End If
   End Sub
 
@@ -564,21 +563,21 @@ Friend NotInheritable Class SelectionDialog
 #Region "Select based on Pattern"
 
   ''' <summary>
-  ''' True here means matching rows are unchecked (Checked = Not DoSel). UnselectMatchesButton
+  ''' True here means matching rows are unchecked (Checked = Not DoUnsel). SelectPatternButton
   ''' passes False and checks them.
   ''' </summary>
   Private Sub UnselectPatternButton_Click(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles UnselectPatternButton.Click
     SelByPattern(True)
   End Sub
 
-  Private Sub UnselectMatchesButton_Click(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles UnselectMatchesButton.Click
+  Private Sub SelectPatternButton_Click(ByVal EventSender As Object, ByVal EventArgs As System.EventArgs) Handles SelectPatternButton.Click
     SelByPattern(False)
   End Sub
 
   ''' <summary>
-  ''' Sets matching rows in the chosen column to Not DoSel and leaves non-matching rows untouched.
+  ''' Sets matching rows in the chosen column to Not DoUnsel and leaves non-matching rows untouched.
   ''' </summary>
-  Private Sub SelByPattern(ByVal DoSel As Boolean)
+  Private Sub SelByPattern(ByVal DoUnsel As Boolean)
     Dim SelectedColumnIndex As Integer
     Dim WorkingListView As ListView = DC_Main.FileListView
 
@@ -589,14 +588,14 @@ Friend NotInheritable Class SelectionDialog
     GetSelectedIndices(ItemsToSelect)
 
     'Create regex object if the relevant checkbox is checked
-    Dim CheckedIndex As Integer
+    Dim RowIndex As Integer
     Dim SearchPattern As String
     Dim MatchExpr As Regex
     Dim UseRegex As Boolean = False
     MatchExpr = Nothing
 
     'Get the pattern from the pattern box
-    SearchPattern = PatternTextBox.Text
+    SearchPattern = PatternComboBox.Text
 
     If RegExCheckBox.Checked Then
       UseRegex = True
@@ -620,19 +619,19 @@ Friend NotInheritable Class SelectionDialog
     SelectedColumnIndex = ColumnComboBox.SelectedIndex
 
     'Loop through the list of items and set the check state of the matching ones
-    For Each CheckedIndex In ItemsToSelect
+    For Each RowIndex In ItemsToSelect
       If UseRegex Then
-        If MatchExpr.IsMatch(WorkingListView.Items(CheckedIndex).SubItems(SelectedColumnIndex).Text) Then
-          WorkingListView.Items(CheckedIndex).Checked = Not DoSel
+        If MatchExpr.IsMatch(WorkingListView.Items(RowIndex).SubItems(SelectedColumnIndex).Text) Then
+          WorkingListView.Items(RowIndex).Checked = Not DoUnsel
         End If
       Else
         ' Option Compare Text makes Like case-insensitive. The Regex above is built without
         ' IgnoreCase, so it is case-sensitive.
-        If WorkingListView.Items(CheckedIndex).SubItems(SelectedColumnIndex).Text Like SearchPattern Then
-          WorkingListView.Items(CheckedIndex).Checked = Not DoSel
+        If WorkingListView.Items(RowIndex).SubItems(SelectedColumnIndex).Text Like SearchPattern Then
+          WorkingListView.Items(RowIndex).Checked = Not DoUnsel
         End If
       End If
-    Next CheckedIndex
+    Next RowIndex
 
     MatchExpr = Nothing
 
@@ -643,7 +642,7 @@ Friend NotInheritable Class SelectionDialog
     FriendlyUpdateCheckCount()
 
     'Add the pattern to the combo history
-    AppState.AddToComboHistory(PatternTextBox.Text, PatternTextBox)
+    AppState.AddToComboHistory(PatternComboBox.Text, PatternComboBox)
   End Sub
 
 #End Region
