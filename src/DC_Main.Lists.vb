@@ -9,7 +9,7 @@ Partial Public Class DC_Main
             Dim AddPathOK As Boolean
             Dim i As Integer
             Dim SrcPathStr As String
-            Dim ErrorGoingTo As String = String.Empty
+            Dim RemovedPathsMessage As String = String.Empty
 
             ' Comparing with vbNullString is true for both Nothing and an empty string, so either
             ' falls back to the tree selection.
@@ -55,7 +55,7 @@ Partial Public Class DC_Main
                             Exit Sub
                         End If
                     ElseIf InStr(SrcPathStr, ListPathStr) > 0 And PathListView.Items(i).Tag = ResourceStrings2.GetString(1441345614) Then
-                        ErrorGoingTo &= AppState.GetTranslation(75, PathListView.Items(i).Text, ListPathStr, String.Empty) & ResourceStrings2.GetString(1441345606)
+                        RemovedPathsMessage &= AppState.GetTranslation(75, PathListView.Items(i).Text, ListPathStr, String.Empty) & ResourceStrings2.GetString(1441345606)
                         PathListView.Items(i).Tag = ResourceStrings2.GetString(1441346066)
                     End If
                 Next
@@ -67,7 +67,7 @@ Partial Public Class DC_Main
             ' Must follow AddPathLine so keep-out entries tagged in the loop are removed and all
             ' rows get their display text again.
             RefreshPathStates()
-            If ErrorGoingTo <> vbNullString Then MsgBox(ErrorGoingTo, MsgBoxStyle.Information)
+            If RemovedPathsMessage <> vbNullString Then MsgBox(RemovedPathsMessage, MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox(ResourceStrings2.GetString(1441346245) & ex.Message, MsgBoxStyle.Exclamation)
         End Try
