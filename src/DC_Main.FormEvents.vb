@@ -57,7 +57,7 @@ Partial Public Class DC_Main
 
             AppState.LoadSettingsToForm()
 
-            ' If this fails, the show-hidden option is unchecked and disabled so it cannot be
+            ' If this fails, the MP3 tag option is unchecked and disabled so it cannot be
             ' turned on.
             If Not AppState.TryInitialize() Then
                 ReadMp3TagsItem.Checked = False
